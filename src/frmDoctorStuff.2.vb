@@ -1,0 +1,405 @@
+Imports System.Data.SqlClient
+Imports System.Drawing.Imaging
+Imports System.ComponentModel
+
+Partial Public Class frmDoctorStuff
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbSpeciality As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbDesignation As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbDesiSearch As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbdepartment As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSeDepartment As System.Windows.Forms.ComboBox
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents pAdd As System.Windows.Forms.Panel
+    Friend WithEvents nCurr As System.Windows.Forms.TextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents DCurr As System.Windows.Forms.TextBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents SCurr As System.Windows.Forms.TextBox
+
+#Region "Variables"
+
+    ''' <summary>
+    ''' Employees.empId of the doctor last picked from the results grid.
+    ''' </summary>
+    Dim empID As Integer
+#End Region
+
+#Region "form procs"
+
+    ''' <summary>
+    ''' Lists doctors matching the search box. N = True matches the mobile number and N = False
+    ''' matches the first or last name, both as a prefix and both limited to the ids in
+    ''' MRights.All_Doctors. With an empty box there is no where clause and all employees are listed
+    ''' by first name descending.
+    ''' </summary>
+    Private Sub subGridResult(ByVal N As Boolean)
+        Dim CriteriaJoin As String = "" 'at what level put the selection into the query
+        If N = True Then
+            If Trim(txtNameSearch.Text) <> "" Then
+                If CriteriaJoin = "" Then
+                    ' Single quotes are doubled so the typed text stays inside the SQL string
+                    ' literal. The trailing % makes this a prefix match, so "98" finds "9812…" but
+                    ' not "1998…".
+                    CriteriaJoin = "(Employees.emp_mobileno like '" & Replace(Trim(txtNameSearch.Text), "'", "''") & "%') and Employees.empId in (" & MRights.All_Doctors & ")"
+                Else
+                    CriteriaJoin = " and (Employees.emp_mobileno like '" & Replace(Trim(txtNameSearch.Text), "'", "''") & "%') and Employees.empId in (" & MRights.All_Doctors & ")"
+                End If
+            End If
+        Else
+            If Trim(txtNameSearch.Text) <> "" Then
+                If CriteriaJoin = "" Then
+                    CriteriaJoin = "(Employees.emp_firstname like '" & Replace(Trim(txtNameSearch.Text), "'", "''") & "%' or Employees.emp_lastname like '" & Replace(Trim(txtNameSearch.Text), "'", "''") & "%') and Employees.empId in (" & MRights.All_Doctors & ")"
+                Else
+                    CriteriaJoin = " and (Employees.emp_firstname like '" & Replace(Trim(txtNameSearch.Text), "'", "''") & "%' or Employees.emp_lastname like '" & Replace(Trim(txtNameSearch.Text), "'", "''") & "%') and Employees.empId in (" & MRights.All_Doctors & ")"
+                End If
+            End If
+        End If
+
+        State()
+        ' Fill adds rows to an existing "Employees" table, so the tables are cleared first to keep
+        ' repeated searches from stacking results.
+        ds.Tables.Clear()
+        Sql = "Select Employees.empId,Employees.emp_firstname+' '+Employees.emp_lastname as DoctorName,Employees.emp_mobileno,Employees.emp_firstname,Employees.emp_lastname from Employees "
+        If CriteriaJoin <> "" Then
+            Sql += " where (" & CriteriaJoin & ") ORDER BY Employees.emp_firstname"
+        Else
+            Sql += " ORDER BY Employees.emp_firstname Desc"
+        End If
+
+        cmd.CommandText = Sql
+        ad.SelectCommand = cmd
+        ad.Fill(ds, "Employees")
+        gridse_Doc.DataSource = ds.Tables("Employees")
+        With gridse_Doc
+            ' Column indexes follow the select list: 0 empId, 1 DoctorName, 2 mobile, 3 first
+            ' name, 4 last name. Reordering the select breaks these lines and the reads in
+            ' gridse_Doc_CellClick.
+            .Columns(0).Visible = False
+            .Columns(1).HeaderCell.Value = "Doctor Name"
+            .Columns(2).HeaderCell.Value = "Mobile"
+            .Columns(2).Visible = False
+            .Columns(3).Visible = False
+            .Columns(4).Visible = False
+        End With
+    End Sub
+
+    Private Sub picExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        panse_Doc.Visible = False
+        gridse_Doc.Visible = False
+        picExit.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Takes the id from column 0 and the name from column 1 of the current row, then hides the
+    ''' results panel. If anything throws, such as with no current cell, the panel stays open and
+    ''' empID keeps its old value.
+    ''' </summary>
+    Private Sub gridse_Doc_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        Try
+            With gridse_Doc
+                .ReadOnly = True
+                Dim slectRowIndex As Integer = .CurrentCell.RowIndex
+                empID = CInt(.Rows(slectRowIndex).Cells(0).Value)
+                txtNameSearch.Text = .Rows(slectRowIndex).Cells(1).Value.ToString
+            End With
+            panse_Doc.Visible = False
+            gridse_Doc.Visible = False
+            picExit.Visible = False
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        nCurr.Text = ""
+        pAdd.Visible = True
+    End Sub
+
+    Private Sub Label28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        pAdd.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' TextValidation runs over the whole form first. Only after it passes is the blank-name check
+    ''' on nCurr made.
+    ''' </summary>
+    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim booResult As Boolean = True 'check all textboxes are filled
+        booResult = TextValidation(Me) 'boxes and combo
+
+        If booResult = False Then
+            Exit Sub
+        End If
+
+        If Trim(nCurr.Text).Equals("") Then
+            Err.SetError(nCurr, "Cannot leave Currancy Blank !")
+
+        Else
+            Err.Clear()
+
+
+            State()
+
+            ' Dr and cmd share a connection, and an open reader there makes the next execute fail,
+            ' so it is closed first.
+            If Not Dr.IsClosed Then Dr.Close()
+
+            ' A new designation starts with status 1 and with created and modified dates both set
+            ' to today in LocalFormat.
+            Sql = "Insert into DESIGNATIONS(desig_name,desig_status,desig_date_created,desig_date_modified) values('" & Replace(Trim(nCurr.Text), "'", "''") & "',1,'" & Format(Date.Today, LocalFormat) & "','" & Format(Date.Today, LocalFormat) & "')"
+            cmd.CommandText = Sql
+
+            cmd.ExecuteNonQuery()
+
+            cmbDesignation.Items.Clear()
+            LoadCombo(cmbDesignation, "DESIGNATIONS", "select desigId as code,desig_name as name from DESIGNATIONS order by desig_name", "-- Select --", 0)
+            LoadCombo(cmbDesiSearch, "DESIGNATIONS", "select desigId as code,desig_name as name from DESIGNATIONS order by desig_name", "-- Select --", 0)
+            nCurr.Text = ""
+            pAdd.Visible = False
+            MsgBox(msgSuccess, , msgTitle)
+        End If
+
+    End Sub
+
+    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        nCurr.Text = ""
+        pAdd.Visible = False
+
+        ' The code of the selected item, as returned by GetItemData, is used as the desigId.
+        Dim i As Integer = GetItemData(cmbDesignation)
+
+        Select Case i
+            ' Ids 1, 2 and 3 are the core Admin, Doctor and Nurse designations and are never
+            ' deleted here.
+            Case 1, 2, 3
+                MsgBox("Cannot delete 'Admin,Doctor or Nurse' DESIGNATION", vbCritical, Clinic)
+            Case Else
+                If MsgBox("Are You Sure ! You want to delete this DESIGNATION", vbOKCancel, Clinic) = vbOK Then
+                    State()
+                    If Not Dr.IsClosed Then Dr.Close()
+
+                    Sql = "Delete * from DESIGNATIONS where desigId = " & i & ""
+                    cmd.CommandText = Sql
+                    cmd.ExecuteNonQuery()
+                    cmbDesignation.Items.Clear()
+                    LoadCombo(cmbDesignation, "DESIGNATIONS", "select desigId as code,desig_name as name from DESIGNATIONS order by desig_name", "-- Select --", 0)
+                End If
+        End Select
+
+    End Sub
+
+    Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DCurr.Text = ""
+        Panel3.Visible = True
+    End Sub
+
+    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SCurr.Text = ""
+        Panel2.Visible = True
+    End Sub
+
+    Private Sub Label41_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Panel3.Visible = False
+    End Sub
+
+    Private Sub Label39_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Panel2.Visible = False
+    End Sub
+
+    Private Sub btnDepartment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim booResult As Boolean = True 'check all textboxes are filled
+        booResult = TextValidation(Me) 'boxes and combo
+
+        If booResult = False Then
+            Exit Sub
+        End If
+
+        If Trim(DCurr.Text).Equals("") Then
+            Err.SetError(DCurr, "Cannot leave Currancy Blank !")
+
+        Else
+            Err.Clear()
+            State()
+            If Not Dr.IsClosed Then Dr.Close()
+            ' The same SType goes into the insert and the reload filter below, so the new
+            ' department shows up in both lists.
+            Sql = "Insert Into DoctorDepartments(Department,SType)Values('" & Replace(DCurr.Text, "'", "''") & "'," & SType & ")"
+            cmd.CommandText = Sql
+            cmd.ExecuteNonQuery()
+            MsgBox(msgSuccess, , msgTitle)
+            cmbdepartment.Items.Clear()
+            LoadCombo(cmbdepartment, "DoctorDepartments", "Select ID as code,Department as name From DoctorDepartments where SType=" & SType & "", "--Select-", 0)
+            LoadCombo(cmbSeDepartment, "DoctorDepartments", "Select ID as code,Department as name From DoctorDepartments where SType=" & SType & "", "--Select-", 0)
+            DCurr.Text = ""
+            Panel3.Visible = False
+        End If
+    End Sub
+
+    Private Sub btnSpecialty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim booResult As Boolean = True 'check all textboxes are filled
+        booResult = TextValidation(Me) 'boxes and combo
+
+        If booResult = False Then
+            Exit Sub
+        End If
+
+        If Trim(SCurr.Text).Equals("") Then
+            Err.SetError(SCurr, "Cannot leave Currancy Blank !")
+        Else
+            Err.Clear()
+            State()
+            If Not Dr.IsClosed Then Dr.Close()
+            State()
+            Sql = "Insert Into DEPARTMENTS(dept_name,SType)Values('" & Replace(SCurr.Text, "'", "''") & "'," & SType & ")"
+            cmd.CommandText = Sql
+            cmd.ExecuteNonQuery()
+            cmbSpeciality.Items.Clear()
+            LoadCombo(cmbSpeciality, "DEPARTMENTS", "Select deptId as code,dept_name as name From DEPARTMENTS where SType=" & SType & " ", "--Select-", 0)
+            SCurr.Text = ""
+            Panel2.Visible = False
+        End If
+    End Sub
+
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Index 0 is taken as the placeholder entry, so there is nothing to delete.
+        If cmbdepartment.SelectedIndex = 0 Then
+            Exit Sub
+        End If
+        State()
+        If Not Dr.IsClosed Then Dr.Close()
+        DCurr.Text = ""
+        Panel3.Visible = False
+        If MsgBox(msgDeleteCo, vbOKCancel, Clinic) = vbOK Then
+            ' The id is read before the combo is reloaded, since reloading changes the selection.
+            Sql = "Delete * from DoctorDepartments where ID = " & GetItemData(cmbdepartment)
+            cmd.CommandText = Sql
+            cmd.ExecuteNonQuery()
+            cmbdepartment.Items.Clear()
+            LoadCombo(cmbdepartment, "DoctorDepartments", "select ID as code,Department as name from DoctorDepartments where SType=" & SType & " order by Department", "-Select-", 0)
+            LoadCombo(cmbSeDepartment, "DoctorDepartments", "Select ID as code,Department as name From DoctorDepartments where SType=" & SType & " ", "--Select-", 0)
+            Sql = "Delete * From DEPARTMENTS Where deptId=" & GetItemData(cmbdepartment)
+            clearMe()
+            subGridView()
+        End If
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If cmbSpeciality.SelectedIndex = 0 Then
+            Exit Sub
+        End If
+        State()
+        If Not Dr.IsClosed Then Dr.Close()
+        ' A speciality still named in EMPLOYEES.emp_dept is refused before the confirm box is
+        ' shown.
+        Sql = "Select emp_dept From EMPLOYEES Where emp_dept =" & GetItemData(cmbSpeciality)
+        cmd.CommandText = Sql
+        Dr = cmd.ExecuteReader
+        ' One matching row is enough to block the delete.
+        Dr.Read()
+        If Dr.HasRows Then
+            MsgBox("Cannot Delete That Speciality " & vbCrLf & "The Specilty is related to Doctor")
+            Exit Sub
+        End If
+        SCurr.Text = ""
+        Panel2.Visible = False
+        If MsgBox(msgDeleteCo, vbOKCancel, Clinic) = vbOK Then
+            If Not Dr.IsClosed Then Dr.Close()
+            If GetItemData(cmbSpeciality) = 62 Then 'Since SpecialityID of Pharmacy is 62
+                MsgBox("Cannot delete the Pharmacy")
+                Exit Sub
+            End If
+            If Not Dr.IsClosed Then Dr.Close()
+            Sql = "Delete * from DEPARTMENTS where deptId = " & GetItemData(cmbSpeciality)
+            cmd.CommandText = Sql
+            cmd.ExecuteNonQuery()
+            cmbSpeciality.Items.Clear()
+            LoadCombo(cmbSpeciality, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS where SType=" & SType & " order by dept_name", "-Select-", 0)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' With a department chosen, only its specialities (DocDept_ID) are offered. With the
+    ''' placeholder chosen, every speciality of this SType is offered.
+    ''' </summary>
+    Private Sub cmbdepartment_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If cmbdepartment.SelectedIndex = 0 Then
+            LoadCombo(cmbSpeciality, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS where SType=" & SType & " order by dept_name", "-Select-", 0)
+        Else
+            LoadCombo(cmbSpeciality, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS Where DocDept_ID=" & GetItemData(cmbdepartment) & " And  SType=" & SType & "", "-Select-", 0)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Builds the floor &gt; ward &gt; room &gt; bed tree. Each node's Name holds the row id, and
+    ''' the next level's query filters on the parent's Name. The passes must run in this order
+    ''' because each one walks the nodes the previous pass added. One query runs per floor, ward and
+    ''' room, so load time grows with the node count.
+    ''' </summary>
+    Private Sub LoadTree()
+
+        TreeView1.Nodes.Clear()
+        TreeView1.CheckBoxes = True
+        TreeView1.ExpandAll()
+        State()
+
+        Dim Middle As Integer
+        Dim Bottom As Integer
+        Dim TopMost As Integer
+
+        If Not Dr.IsClosed Then Dr.Close()
+
+        cmd.CommandText = "Select * from Floors"
+        Dr = cmd.ExecuteReader()
+        While Dr.Read()
+            ' The first argument becomes the node's Name (the key) and the second its displayed
+            ' text.
+            TreeView1.Nodes.Add(Dr.Item("Floor_Id"), Dr.Item("Floor_Name"))
+        End While
+        ' Every reader is closed before the next ExecuteReader, because the connection allows only
+        ' one open reader at a time.
+        Dr.Close()
+
+        TopMost = 0
+        For TopMost = 0 To TreeView1.Nodes.Count - 1
+            cmd.CommandText = "Select * from Wards where Floor_id=" & TreeView1.Nodes(TopMost).Name
+            Dr = cmd.ExecuteReader()
+            While Dr.Read()
+                TreeView1.Nodes(TopMost).Nodes.Add(Dr.Item("Ward_Id"), Dr.Item("Ward_Name"))
+            End While
+            Dr.Close()
+        Next
+
+        Middle = 0
+        For TopMost = 0 To TreeView1.Nodes.Count - 1
+            For Middle = 0 To TreeView1.Nodes(TopMost).Nodes.Count - 1
+                cmd.CommandText = "Select * from Rooms where Ward_id=" & TreeView1.Nodes(TopMost).Nodes(Middle).Name
+                Dr = cmd.ExecuteReader()
+                While Dr.Read()
+                    TreeView1.Nodes(TopMost).Nodes(Middle).Nodes.Add(Dr.Item("Room_Id"), Dr.Item("Room_Name"))
+                End While
+                Dr.Close()
+            Next
+        Next
+
+        Bottom = 0
+        For TopMost = 0 To TreeView1.Nodes.Count - 1
+            For Middle = 0 To TreeView1.Nodes(TopMost).Nodes.Count - 1
+                For Bottom = 0 To TreeView1.Nodes(TopMost).Nodes(Middle).Nodes.Count - 1
+                    cmd.CommandText = "Select * from Beds where Room_id=" & TreeView1.Nodes(TopMost).Nodes(Middle).Nodes(Bottom).Name
+                    Dr = cmd.ExecuteReader()
+                    While Dr.Read()
+                        TreeView1.Nodes(TopMost).Nodes(Middle).Nodes(Bottom).Nodes.Add(Dr.Item("Bed_Id"), Dr.Item("Bed_Name"))
+                    End While
+                    Dr.Close()
+                Next
+            Next
+        Next
+        ' Expands the whole tree after all four levels exist, so every bed is visible on load.
+        TreeView1.ExpandAll()
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class frmPatMedical
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtTemp As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents txtBPDias As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents txtBPSys As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtRespiration As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtheight As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtWeight As System.Windows.Forms.TextBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbPatient As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbDoctor As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtCompla As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtTest As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtResults As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtPrescri As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cmbDiagnosis As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdClose As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdEdit As System.Windows.Forms.Button
+    Friend WithEvents cmdClear As System.Windows.Forms.Button
+    Friend WithEvents cmdSave As System.Windows.Forms.Button
+    Friend WithEvents gridPatMed As System.Windows.Forms.DataGridView
+    Friend WithEvents Err As System.Windows.Forms.ErrorProvider
+    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtDignosis As System.Windows.Forms.TextBox
+    Friend WithEvents GrpSearch As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdPrint As System.Windows.Forms.Button
+    Friend WithEvents cmdPrintPres As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbSeDoctor As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbSePat As System.Windows.Forms.ComboBox
+    Friend WithEvents rbF As System.Windows.Forms.RadioButton
+    Friend WithEvents rbC As System.Windows.Forms.RadioButton
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtPulse As System.Windows.Forms.TextBox
+    Friend WithEvents gridViewDiagnosis As System.Windows.Forms.DataGridView
+    Friend WithEvents rbP As System.Windows.Forms.RadioButton
+    Friend WithEvents rbK As System.Windows.Forms.RadioButton
+    Friend WithEvents gridViewVis As System.Windows.Forms.DataGridView
+    Friend WithEvents cmdCloseVis As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,462 @@
+Partial Public Class frmProducts
+    Inherits System.Windows.Forms.Form
+
+#Region "DECLARATION"
+
+#End Region
+
+#Region "GRID CLICK EVENT"
+    ''' <summary>
+    ''' Clicking a result row fills the search fields from that product's row and then hides the
+    ''' result grid.
+    ''' </summary>
+    Private Sub gridResult_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridResult.CellClick
+        Dim code
+        Dim i As Integer
+        Try
+            With Me.gridResult
+                Dim r As Int16 = .CurrentCell.RowIndex
+                code = .Rows(r).Cells(0).Value.ToString
+                ' Marks that a product was picked from the grid. cmdPrint_Click sets this back to
+                ' False after printing.
+                clickS = True
+                Me.txtseProduct.Text = .Rows(r).Cells(2).Value.ToString
+                Dim xx As String = ""
+                getAllSubcat(.Rows(r).Cells(9).Value.ToString)
+                ' Walks catIds from last to first, so the names are joined in the reverse of the
+                ' array's order. Each name gets a trailing "/".
+                For i = catIds.Length - 1 To 0 Step -1
+                    Sql = "Select Exp_Name from Pharmacy_CATEGORY where CatId = " & catIds(i)
+                    cmd.CommandText = Sql
+                    ' Dr is closed on every pass, so the shared cmd never opens a new reader while
+                    ' the last one is still open.
+                    Dr = cmd.ExecuteReader
+                    If Dr.HasRows Then
+                        While Dr.Read
+                            xx = xx & CStr(Dr.Item("Exp_Name")) & "/"
+
+                        End While
+                    End If
+                    Dr.Close()
+                Next
+                ' Strips the last "/". If no category name was found, xx is empty and Substring
+                ' gets a length of -1 and throws. The Catch below then ends the handler silently
+                ' and the grid stays shown.
+                secatN.Text = xx.Substring(0, xx.Length - 1)
+                SelectCombo(Me.cmbseform, IIf(IsDBNull(.Rows(r).Cells(8).Value.ToString), 0, .Rows(r).Cells(8).Value.ToString), "")
+                Me.dtpFrom.Value = CDate(.Rows(r).Cells(10).Value.ToString)
+                Me.dtpTo.Value = CDate(.Rows(r).Cells(10).Value.ToString)
+            End With
+            ' Reached only if every step above succeeded. Any exception skips this, and the grid
+            ' and panel stay visible.
+            Me.gridResult.Visible = False
+            Me.pPoss.Visible = False
+        Catch ex As Exception
+        End Try
+    End Sub
+#End Region
+
+#Region "REPORT"
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        ReportState()
+        Cursor = Cursors.WaitCursor
+        SubProduct()
+
+        ' groupType 0 to 7 picks the report layout. Any other value opens no report, but Cond and
+        ' clickS are still reset below.
+        If groupType = 0 Then
+            Gd_Report = ReportsType.Product
+            frmReport.Show()
+        ElseIf groupType = 1 Then
+            Gd_Report = ReportsType.ProdCat
+            frmReport.Show()
+        ElseIf groupType = 2 Then
+            Gd_Report = ReportsType.ProdForm
+            frmReport.Show()
+        ElseIf groupType = 3 Then
+            Gd_Report = ReportsType.ProdSize
+            frmReport.Show()
+        ElseIf groupType = 4 Then
+            Gd_Report = ReportsType.ProdStrength
+            frmReport.Show()
+        ElseIf groupType = 5 Then
+            Gd_Report = ReportsType.ProdPrice
+            frmReport.Show()
+        ElseIf groupType = 6 Then
+            Gd_Report = ReportsType.ProdRetailPrice
+            frmReport.Show()
+        ElseIf groupType = 7 Then
+            Gd_Report = ReportsType.Prodsupp
+            frmReport.Show()
+        End If
+        ' Clears the filter and the grid-pick flag after each print, so the next report does not
+        ' reuse them.
+        Cond = ""
+        clickS = False
+        Me.Cursor = Cursors.Default
+    End Sub
+#End Region
+
+#Region "ADD/DELETE FORM"
+
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Me.Panel1.Visible = True
+        Me.txtaddform.Text = ""
+    End Sub
+
+    Private Sub Label20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label20.Click
+        Me.Panel1.Visible = False
+    End Sub
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' A blank or all-space name is refused here and nothing is inserted.
+        If Trim(Me.txtaddform.Text).Equals("") Then
+            Me.errProviderCat.SetError(Me.txtaddform, "Cannot leave Currancy Blank !")
+        Else
+
+            Err.Clear()
+            State()
+            ' Single quotes are doubled so a name such as O'Neil stays inside the SQL string
+            ' literal.
+            Sql = "insert into Form (Form_Name) Values ('" & Replace(Me.txtaddform.Text, "'", "''") & "')"
+            cmd.CommandText = Sql
+            cmd.ExecuteNonQuery()
+            MsgBox(msgSuccess, MsgBoxStyle.OkOnly, msgTitle)
+            Me.CmbForm.Items.Clear()
+            ' Reloads from the Form table so the new entry shows in the list.
+            LoadCombo(CmbForm, "Form", "select Form_Id as code,Form_Name as name from Form", "-Select-", 0)
+            Me.Panel1.Visible = False
+        End If
+    End Sub
+
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        ' Index 0 is treated as no form chosen.
+        If Me.CmbForm.SelectedIndex = 0 Then
+            MsgBox("Select Form First", MsgBoxStyle.Information, Clinic)
+        Else
+            If MsgBox("Are You Sure ! You want to delete this Form ?", MsgBoxStyle.OkCancel, Clinic) = MsgBoxResult.Ok Then
+                State()
+                ' This checks for linked products first, so the user can confirm before those
+                ' products are deleted with the form.
+                Sql = "Select * from Products where Form_Id=" & GetItemData(Me.CmbForm, -1)
+                cmd.CommandText = Sql
+                Dr = cmd.ExecuteReader
+                If Dr.HasRows Then
+                    Dr.Close()
+                    If MsgBox("This Form linked with Product(s) do you want to proceed deleting ?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Clinic) = MsgBoxResult.Ok Then
+                        ' Products are removed before their form, so no product row is left
+                        ' pointing at a deleted Form_Id.
+                        Sql = "Delete * from Products where Form_Id = " & GetItemData(Me.CmbForm, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+
+                        Sql = "Delete * from Form where Form_Id = " & GetItemData(Me.CmbForm, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+                        MsgBox("Form Deleted Successfuly", MsgBoxStyle.Information, Clinic)
+                        Me.CmbForm.Items.Clear()
+                        LoadCombo(CmbForm, "Form", "select Form_Id as code,Form_Name as name from Form", "-Select-", 0)
+                        clearMe()
+                        SubProduct()
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+#End Region
+
+#Region "TEXT LEAVE"
+    Private Sub txtProduct_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProduct.Leave
+        Me.txtProduct.Text = upper(Me.txtProduct.Text)
+    End Sub
+
+    Private Sub txtaddform_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtaddform.Leave
+        Me.txtaddform.Text = upper(Me.txtaddform.Text)
+    End Sub
+#End Region
+
+    Private Sub TxtGeneric_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.TxtGeneric.Text = upper(Me.TxtGeneric.Text)
+
+    End Sub
+    ''' <summary>
+    ''' Rebuilds the suggestion lists from every product. They are cleared first, so repeated calls
+    ''' do not add the same names again.
+    ''' </summary>
+    Private Sub AutoCompleteGeneric() 'Fill allmed arrays for suggest.
+        Col.Clear()
+        ColPro.Clear()
+        State()
+        ' Dr is shared, so an open reader left by an earlier query is closed before cmd runs a new
+        ' one.
+        If Not Dr.IsClosed Then
+            Dr.Close()
+        End If
+        cmd.CommandText = "Select * from Products"
+        Dr = cmd.ExecuteReader
+        While Dr.Read
+            ' Both adds share one Try. If the Generic value cannot be added, that row's Item_Name
+            ' is skipped too.
+            Try
+                Col.Add(Dr.Item("Generic"))
+                ColPro.Add(Dr.Item("Item_Name"))
+            Catch ex As Exception
+
+            End Try
+
+        End While
+        Dr.Close()
+
+        Me.TxtSeGeneric.AutoCompleteMode = AutoCompleteMode.Suggest
+        Me.TxtSeGeneric.AutoCompleteSource = AutoCompleteSource.CustomSource
+        ' Both generic-name boxes suggest from the same collection, Col.
+        Me.TxtSeGeneric.AutoCompleteCustomSource = Col
+
+        Me.TxtGeneric.AutoCompleteMode = AutoCompleteMode.Suggest
+        Me.TxtGeneric.AutoCompleteSource = AutoCompleteSource.CustomSource
+        Me.TxtGeneric.AutoCompleteCustomSource = Col
+
+        Me.txtProduct.AutoCompleteMode = AutoCompleteMode.Suggest
+        Me.txtProduct.AutoCompleteSource = AutoCompleteSource.CustomSource
+        ' The product box suggests item names, not generic names.
+        Me.txtProduct.AutoCompleteCustomSource = ColPro
+
+
+    End Sub
+#Region "DELETE/ADD MANUFACTURER"
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        ' Indexes 0 and 1 are treated as no manufacturer chosen, so nothing is deleted for them.
+        If Me.CmbManufacturer.SelectedIndex = 0 Or Me.CmbManufacturer.SelectedIndex = 1 Then
+
+        Else
+            If MsgBox("are You Sure You Want To Delete This Manufacturer", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Clinic) = MsgBoxResult.Yes Then
+                State()
+                Sql = "Select * from Products where Manufacturer_Id=" & GetItemData(Me.CmbManufacturer, -1)
+                cmd.CommandText = Sql
+                Dr = cmd.ExecuteReader
+                If Dr.HasRows Then
+                    Dr.Close()
+                    If MsgBox("This Manufacturer linked with Product(s) do you want to proceed deleting ?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Clinic) = MsgBoxResult.Ok Then
+                        ' Linked products are deleted before the manufacturer row they refer to.
+                        Sql = "Delete * from Products where Manufacturer_Id = " & GetItemData(Me.CmbManufacturer, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+
+                        Sql = "Delete from Manufacturer where Manufacturer_Id=" & GetItemData(Me.CmbManufacturer, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+                        MsgBox("Manufacturer Deleted Successfuly", MsgBoxStyle.Information, Clinic)
+                        ' The edit combo is reloaded with LoadComboAdd and the search combo with
+                        ' LoadCombo, so only the edit list gets the "-Add New-" entry.
+                        LoadComboAdd(CmbManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", "-Add New-", 0)
+                        LoadCombo(CmbSeManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+                        clearMe()
+                        SubProduct()
+                    End If
+                End If
+            End If
+        End If
+
+    End Sub
+
+    Private Sub PicSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim Tval As Boolean = True
+        ' Form-wide validation runs first. If it fails, the blank check and the insert are
+        ' skipped.
+        Tval = TextValidation(Me)
+        If Not Tval Then
+            Exit Sub
+
+        End If
+        If Trim(Me.txtpnmanuf.Text).Equals("") Then
+            Me.errProviderCat.SetError(Me.txtpnmanuf, "Cannot leave Manufacturer Blank !")
+        Else
+            Err.Clear()
+            State()
+            ' Single quotes are doubled to keep the name inside the SQL literal.
+            Sql = "insert into Manufacturer (Manufacturer) Values ('" & Replace(Me.txtpnmanuf.Text, "'", "''") & "')"
+            cmd.CommandText = Sql
+            cmd.ExecuteNonQuery()
+            MsgBox(msgSuccess, MsgBoxStyle.OkOnly, msgTitle)
+            Me.CmbManufacturer.Items.Clear()
+            LoadComboAdd(CmbManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", "-Add New-", 0)
+            LoadCombo(CmbSeManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+            Me.Panel2.Visible = False
+            Me.txtpnmanuf.Text = ""
+        End If
+    End Sub
+
+    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Panel2.Visible = False
+    End Sub
+    Private Sub lbexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.pPoss.Visible = False
+        Me.gridResult.Visible = False
+        Me.lbexit.Visible = False
+    End Sub
+#End Region
+
+#Region "TEXT CHANGE"
+    Private Sub txtPrice_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPrice.TextChanged
+        ' Assigning Text here raises TextChanged again. It settles once checkDouble returns the
+        ' text unchanged.
+        Me.txtPrice.Text = checkDouble(Me.txtPrice.Text)
+    End Sub
+
+    Private Sub txtRetail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRetail.TextChanged
+        Me.txtRetail.Text = checkDouble(Me.txtRetail.Text)
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        IsNumber(Me.txtlimit)
+    End Sub
+#End Region
+
+#Region "OTHER"
+    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        ' Indexes 0 and 1 are treated as no manufacturer chosen.
+        If Me.CmbManufacturer.SelectedIndex = 0 Or Me.CmbManufacturer.SelectedIndex = 1 Then
+
+        Else
+            If MsgBox("are You Sure You Want To Delete This Manufacturer", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Clinic) = MsgBoxResult.Yes Then
+                State()
+                Sql = "Select * from Products where Manufacturer_Id=" & GetItemData(Me.CmbManufacturer, -1)
+                cmd.CommandText = Sql
+                Dr = cmd.ExecuteReader
+                If Dr.HasRows Then
+                    Dr.Close()
+                    If MsgBox("This Manufacturer linked with Product(s) do you want to proceed deleting ?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Clinic) = MsgBoxResult.Ok Then
+                        ' Linked products go first, then the manufacturer.
+                        Sql = "Delete * from Products where Manufacturer_Id = " & GetItemData(Me.CmbManufacturer, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+
+                        Sql = "Delete from Manufacturer where Manufacturer_Id=" & GetItemData(Me.CmbManufacturer, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+                        MsgBox("Manufacturer Deleted Successfuly", MsgBoxStyle.Information, Clinic)
+                        LoadComboAdd(CmbManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", "-Add New-", 0)
+                        LoadCombo(CmbSeManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+                        clearMe()
+                        SubProduct()
+                    End If
+                Else
+                    ' If no product uses this manufacturer, the reader is closed and the row is
+                    ' deleted without a second prompt.
+                    Dr.Close()
+                    Sql = "Delete from Manufacturer where Manufacturer_Id=" & GetItemData(Me.CmbManufacturer, -1)
+                    cmd.CommandText = Sql
+                    cmd.ExecuteNonQuery()
+                    MsgBox("Manufacturer Deleted Successfuly", MsgBoxStyle.Information, Clinic)
+                    ' Unlike the branch above, this reload uses LoadCombo for the edit list, so no
+                    ' "-Add New-" entry is added.
+                    LoadCombo(CmbManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+                    LoadCombo(CmbSeManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+                    clearMe()
+                    SubProduct()
+                End If
+            End If
+        End If
+    End Sub
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim Tval As Boolean = True
+        Tval = TextValidation(Me)
+        If Not Tval Then
+            Exit Sub
+
+        End If
+        If Trim(Me.txtpnmanuf.Text).Equals("") Then
+            Me.errProviderCat.SetError(Me.txtpnmanuf, "Cannot leave Manufacturer Blank !")
+        Else
+            Err.Clear()
+            State()
+            Sql = "insert into Manufacturer (Manufacturer) Values ('" & Replace(Me.txtpnmanuf.Text, "'", "''") & "')"
+            cmd.CommandText = Sql
+            cmd.ExecuteNonQuery()
+            MsgBox(msgSuccess, MsgBoxStyle.OkOnly, msgTitle)
+
+            Me.CmbManufacturer.Items.Clear()
+            ' The edit list is reloaded with LoadCombo here, so it has no "-Add New-" entry and
+            ' the positions of later entries move up by one.
+            LoadCombo(CmbManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+            LoadCombo(CmbSeManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+            Me.Panel2.Visible = False
+            Me.txtpnmanuf.Text = ""
+        End If
+    End Sub
+#End Region
+
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Panel1.Visible = True
+        Me.txtaddform.Text = ""
+    End Sub
+
+    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Index 0 is treated as no form chosen.
+        If Me.CmbForm.SelectedIndex = 0 Then
+            MsgBox("Select Form First", MsgBoxStyle.Information, Clinic)
+        Else
+            If MsgBox("Are You Sure ! You want to delete this Form ?", MsgBoxStyle.OkCancel, Clinic) = MsgBoxResult.Ok Then
+                State()
+                Sql = "Select * from Products where Form_Id=" & GetItemData(Me.CmbForm, -1)
+                cmd.CommandText = Sql
+                Dr = cmd.ExecuteReader
+                If Dr.HasRows Then
+                    Dr.Close()
+                    If MsgBox("This Form linked with Product(s) do you want to proceed deleting ?", MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Clinic) = MsgBoxResult.Ok Then
+
+                        ' Products that use the form are deleted before the form itself.
+                        Sql = "Delete * from Products where Form_Id = " & GetItemData(Me.CmbForm, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+
+                        Sql = "Delete * from Form where Form_Id = " & GetItemData(Me.CmbForm, -1)
+                        cmd.CommandText = Sql
+                        cmd.ExecuteNonQuery()
+                        MsgBox("Form Deleted Successfuly", MsgBoxStyle.Information, Clinic)
+                        Me.CmbForm.Items.Clear()
+                        LoadCombo(CmbForm, "Form", "select Form_Id as code,Form_Name as name from Form", "-Select-", 0)
+                        clearMe()
+                        SubProduct()
+                    End If
+                Else
+                    ' If no product uses the form, it is deleted without the second prompt.
+                    Dr.Close()
+                    Sql = "Delete * from Form where Form_Id = " & GetItemData(Me.CmbForm, -1)
+                    cmd.CommandText = Sql
+                    cmd.ExecuteNonQuery()
+                    MsgBox("Form Deleted Successfuly", MsgBoxStyle.Information, Clinic)
+                    Me.CmbForm.Items.Clear()
+                    LoadCombo(CmbForm, "Form", "select Form_Id as code,Form_Name as name from Form", "-Select-", 0)
+                    clearMe()
+                    SubProduct()
+                End If
+
+
+            End If
+        End If
+    End Sub
+
+    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Panel2.Visible = True
+        Me.txtpnmanuf.Text = ""
+    End Sub
+
+
+#Region "SUPPLIER"
+    Private Sub cmbSupplier_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSupplier.SelectedIndexChanged
+        ' Index 1 opens the supplier screen. Frm_Enum is set before closeallButNotThis runs so the
+        ' product screen is recorded as the caller.
+        If Me.cmbSupplier.SelectedIndex = 1 Then
+            Frm_Enum = FormName.Product
+            closeallButNotThis(Me, Frm_Enum, True)
+            frmSupplier.Show()
+        End If
+    End Sub
+#End Region
+
+    Private Sub tvExpenses_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvExpenses.AfterSelect
+
+    End Sub
+End Class
