@@ -30,7 +30,7 @@ Public Class DateSetting
         End Try
     End Sub
     Private Sub DateSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        appPath = System.AppDomain.CurrentDomain.BaseDirectory + "DataBase\Clinic08.mdb"
+        appPath = System.AppDomain.CurrentDomain.BaseDirectory + "DataBase\HOSPITAL08.mdb"
         Dim dateFromating As Integer
 
         State()

@@ -408,7 +408,7 @@ Partial Public Class Main
         frmAccessRights.Show()
     End Sub
 
-    Private Sub PatientFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientFileToolStripMenuItem.Click, PatientFileToolStripMenuItem1.Click, PicPat.Click
+    Private Sub PatientFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PatientFileToolStripMenuItem.Click, PatientFileToolStripMenuItem1.Click, PicPat.Click, ToolStripButton1.Click
         closeall()
         frmPatFile.MdiParent = Me
         frmPatFile.Show()
@@ -437,14 +437,14 @@ Partial Public Class Main
         Hidepanel()
     End Sub
 
-    Private Sub DailyAppointmentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailyAppointmentsToolStripMenuItem.Click, DailyAppointmentsToolStripMenuItem1.Click, PicApp.Click
+    Private Sub DailyAppointmentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DailyAppointmentsToolStripMenuItem.Click, DailyAppointmentsToolStripMenuItem1.Click, PicApp.Click, ToolStripButton2.Click
         closeall()
         frmApp.MdiParent = Me
         frmApp.Show()
         Hidepanel()
     End Sub
 
-    Private Sub InvoicesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvoicesToolStripMenuItem1.Click, InvoicesToolStripMenuItem2.Click, PicInvoice.Click
+    Private Sub InvoicesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InvoicesToolStripMenuItem1.Click, InvoicesToolStripMenuItem2.Click, PicInvoice.Click, ToolStripButton3.Click
         closeall()
         Hidepanel()
         frmInvoice.MdiParent = Me

@@ -16,7 +16,7 @@ Partial Public Class Main
     ''' One handler serves the menu items and the picture, so every entry point gets the same
     ''' edition check. In the Basic edition only the message shows and no form opens.
     ''' </summary>
-    Private Sub ExpensesToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpensesToolStripMenuItem1.Click, PicExpenses.Click, ExpensesToolStripMenuItem3.Click
+    Private Sub ExpensesToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpensesToolStripMenuItem1.Click, PicExpenses.Click, ExpensesToolStripMenuItem3.Click, ToolStripButton4.Click
         If MoSch.MyVersion = MoSch.Version_Type.Basic Then
             MsgBox("This module is not available in your registerd version !!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         Else
@@ -86,7 +86,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub BToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BToolStripMenuItem.Click, BackUpDataBaseToolStripMenuItem.Click
+    Private Sub BToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BToolStripMenuItem.Click, BackUpDataBaseToolStripMenuItem.Click, SaveToolStripButton.Click
         MainModule.closeall()
         frmBackup.MdiParent = Me
         frmBackup.Show()
@@ -179,7 +179,7 @@ Partial Public Class Main
     End Sub
 
 
-    Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click, HelpToolStripButton.Click
         Try
             ' The help file depends on MyNameIs. For any value other than Clinic or Hospital,
             ' nothing opens and no message appears.

@@ -601,6 +601,38 @@ Partial Public Class Main
         FrmAdmissionsSt.Show()
     End Sub
 
+    Private Sub ClaimToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClaimToolStripMenuItem.Click, CMS1500ToolStripMenuItem.Click
+        closeall()
+        frmInsuraceClaim.MdiParent = Me
+        frmInsuraceClaim.Show()
+        Hidepanel()
+    End Sub
+
+    Private Sub ImportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportToolStripMenuItem.Click
+        closeall()
+        ChargeTransfer.Show()
+    End Sub
+
+    Private Sub TransferDataFromExcelSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferDataFromExcelSheetToolStripMenuItem.Click, ImportPatientsFileToolStripMenuItem.Click
+        closeall()
+        ExcelData.Show()
+    End Sub
+
+    Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click, RefreshToolStripMenuItem1.Click
+        ClearStyle()
+        Timer()
+        Main_Activated(sender, e)
+    End Sub
+
+    Private Sub ActivateProductToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivateProductToolStripMenuItem.Click
+        FrmActivation.Show()
+        FrmActivation.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub MySerialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MySerialToolStripMenuItem.Click
+        MsgBox("My Serial: " & MoSch.ProductCode & "-" & erract.MacAddress, MsgBoxStyle.Information, Clinic)
+    End Sub
+
 #End Region
 
 End Class
