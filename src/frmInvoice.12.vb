@@ -10,6 +10,7 @@ Partial Public Class frmInvoice
     ''' </summary>
     Private Sub cmdPrintInvo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintInvo.Click
         Dim Item
+        Dim tab As CrystalDecisions.CrystalReports.Engine.Table
         Me.Cursor = Cursors.WaitCursor
         ReportState()
         ' This is set only while the report is being built and is reset to 0 at the end of the
