@@ -1,0 +1,14 @@
+''' <summary>
+''' Events: a part of the larger program that this source does not hold.
+''' Only the members its callers use are here.
+''' </summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Public Class FrmEvents
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Name = "FrmEvents"
+        Me.Text = "Events"
+    End Sub
+End Class

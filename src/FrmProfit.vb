@@ -1,0 +1,14 @@
+''' <summary>
+''' Profit and Loss: a part of the larger program that this source does not hold.
+''' Only the members its callers use are here.
+''' </summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Public Class FrmProfit
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Name = "FrmProfit"
+        Me.Text = "Profit & Loss"
+    End Sub
+End Class

@@ -1,0 +1,14 @@
+''' <summary>
+''' Expense Category: a part of the larger program that this source does not hold.
+''' Only the members its callers use are here.
+''' </summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Public Class frmExpensesCat
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Name = "frmExpensesCat"
+        Me.Text = "Expense Category"
+    End Sub
+End Class

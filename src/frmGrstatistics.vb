@@ -1,0 +1,14 @@
+''' <summary>
+''' Statistics: a part of the larger program that this source does not hold.
+''' Only the members its callers use are here.
+''' </summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Public Class frmGrstatistics
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Name = "frmGrstatistics"
+        Me.Text = "Statistics"
+    End Sub
+End Class

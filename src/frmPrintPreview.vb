@@ -1,0 +1,3 @@
+Public Class frmPrintPreview
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmSlide
+
+End Class
