@@ -20,7 +20,7 @@ Partial Public Class FrmAdmissionsSt
             ' click there has no cell to drill into.
             If MoveRow = 0 Or MoveCol = 0 Then Exit Sub
             Select Case WhereAmI
-                Case MyLocation.Department
+                Case MyLocation.Hospital
                     With grd_Apps
                         .Col = MoveCol
                         .Row = MoveRow
@@ -41,7 +41,7 @@ Partial Public Class FrmAdmissionsSt
                     WhereAmI = MyLocation.Department
 
 
-                Case MyLocation.Floor
+                Case MyLocation.Department
                     With grd_Apps
                         .Col = MoveCol
                         .Row = MoveRow
@@ -57,7 +57,7 @@ Partial Public Class FrmAdmissionsSt
                     Dim CellFloorSplit = Split(CellFloor, vbCr)
                     CmbFloor.Text = CellFloorSplit(0)
                     WhereAmI = MyLocation.Floor
-                Case MyLocation.Ward
+                Case MyLocation.Floor
                     With grd_Apps
                         .Col = MoveCol
                         .Row = MoveRow
@@ -78,7 +78,7 @@ Partial Public Class FrmAdmissionsSt
                         WhereAmI = MyLocation.Ward
                     End If
 
-                Case MyLocation.Room
+                Case MyLocation.Ward
                     With grd_Apps
                         .Col = MoveCol
                         .Row = MoveRow
@@ -100,8 +100,8 @@ Partial Public Class FrmAdmissionsSt
                     DontLoadTime = False
                     WhereAmI = MyLocation.Room
                     LoadTime()
-                Case MyLocation.Bed, MyLocation.Time
-                    ' At bed or time level a ward or room has to be chosen, or the location lookup
+                Case MyLocation.Room, MyLocation.Bed
+                    ' At room or bed level a ward or room has to be chosen, or the location lookup
                     ' below has nothing to work from.
                     If Ward = 0 And Adm = 0 Then
                         MsgBox("Please Select Ward Or Room", vbCritical, Clinic)

@@ -11,7 +11,7 @@ Partial Public Class FrmAdmissionsSt
 
     ''' <summary>
     ''' Sizes grd_Apps from a count query chosen by WhereAmI and colours it for that level. Only the
-    ''' Beds and Patients case writes any labels into the cells.
+    ''' Room and Bed case writes any labels into the cells.
     ''' </summary>
     Private Sub BuildGrid()
         Try
@@ -32,11 +32,11 @@ Partial Public Class FrmAdmissionsSt
             Dim Z As Integer = 0
             Dim te As Integer = 0
             ' MaxD is the number of days in the picked month, for example 29 for February 2024.
-            ' Every level before Beds and Patients resets it to 1, so only the bed or room listing
+            ' Every level before Room and Bed resets it to 1, so only the bed or room listing
             ' gets one line per day.
             Dim MaxD As Integer = System.DateTime.DaysInMonth(DtPicker.Value.Year, DtPicker.Value.Month)
             Select Case WhereAmI
-                Case MyLocation.Dep
+                Case MyLocation.Hospital
 
                     MaxD = 1
                     Dim ctr As Integer
@@ -95,7 +95,7 @@ Partial Public Class FrmAdmissionsSt
                     End If
                     grd_Apps.BackColor = System.Drawing.Color.Bisque
 
-                Case MyLocation.Floors
+                Case MyLocation.Department
                     MaxD = 1
 
                     cmd.CommandText = "SELECT Count(Wards.Ward_Id) AS CountOfWard_Id FROM (Wards INNER JOIN Floors ON Wards.Floor_Id = Floors.Floor_Id) INNER JOIN DoctorDepartments ON Wards.DepartmentId = DoctorDepartments.ID where DoctorDepartments.Department=?"
@@ -153,7 +153,7 @@ Partial Public Class FrmAdmissionsSt
                     grd_Apps.BackColor = Color.LightBlue
 
 
-                Case MyLocation.Wards
+                Case MyLocation.Floor
                     MaxD = 1
                     Dim ctr As Integer
                     cmd.CommandText = "SELECT Count(Wards.Ward_Id) AS CountOfWard_Id FROM (Wards INNER JOIN Floors ON Wards.Floor_Id = Floors.Floor_Id) INNER JOIN DoctorDepartments ON Wards.DepartmentId = DoctorDepartments.ID where Floors.Floor_Name=?"
@@ -205,7 +205,7 @@ Partial Public Class FrmAdmissionsSt
 
                     End If
                     grd_Apps.BackColor = Color.LightCoral
-                Case MyLocation.Rooms
+                Case MyLocation.Ward
                     MaxD = 1
                     Dim ctr As Integer
 
@@ -257,7 +257,7 @@ Partial Public Class FrmAdmissionsSt
                     End If
                     grd_Apps.BackColor = Color.LightGreen
 
-                Case MyLocation.Beds, MyLocation.Patients
+                Case MyLocation.Room, MyLocation.Bed
 
                     Dim ctr As Integer
 

@@ -4,8 +4,8 @@ Partial Public Class FrmAdmissionsSt
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills grd_Apps for the level held in WhereAmI. The summary, floor, ward and room levels
-    ''' write one text cell per item with its counts. The bed and item-type levels mark admissions
+    ''' Fills grd_Apps for the level held in WhereAmI. The hospital, department, floor and ward levels
+    ''' write one text cell per item with its counts. The room and bed levels mark admissions
     ''' on a grid with dates on one axis and room or bed names on the other. Any exception not
     ''' caught inside ends the load silently, leaving the grid as far as it got.
     ''' </summary>
@@ -36,7 +36,7 @@ Partial Public Class FrmAdmissionsSt
             ' the shared connection runs the next command.
             If Not Dr.IsClosed Then Dr.Close()
             Select Case WhereAmI
-                Case MyLocation.Summary
+                Case MyLocation.Hospital
                     RDHorizontall.Checked = True
                     RDVerticall.Enabled = False
                     Dim NoOfDepartments As Integer
@@ -133,7 +133,7 @@ Partial Public Class FrmAdmissionsSt
                             End Try
                         End If
                     Loop
-                Case MyLocation.Floor
+                Case MyLocation.Department
                     RDHorizontall.Checked = True
                     RDVerticall.Enabled = False
                     Dim NoOfWards As Integer
@@ -219,7 +219,7 @@ Partial Public Class FrmAdmissionsSt
                             End Try
                         End If
                     Loop
-                Case MyLocation.Ward
+                Case MyLocation.Floor
                     RDHorizontall.Checked = True
                     RDVerticall.Enabled = False
                     Dim NoOfWards As Integer
@@ -301,7 +301,7 @@ Partial Public Class FrmAdmissionsSt
                             End Try
                         End If
                     Loop
-                Case MyLocation.Room
+                Case MyLocation.Ward
                     RDHorizontall.Checked = True
                     RDVerticall.Enabled = False
                     Dim NoOfRooms As Integer
@@ -377,7 +377,7 @@ Partial Public Class FrmAdmissionsSt
 
                         End If
                     Loop
-                Case MyLocation.Bed, MyLocation.Item_Type
+                Case MyLocation.Room, MyLocation.Bed
                     ' Only the date grid offers rooms or beds as rows, so the vertical option is
                     ' enabled at this level alone.
                     RDVerticall.Enabled = True
