@@ -15,16 +15,16 @@ Partial Public Class FrmAPP_Info
     Friend WithEvents Label27 As System.Windows.Forms.Label
 
 #Region "Events"
-    Private Sub FrmAPP_Info_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmAPP_Info_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
     End Sub
     ''' <summary>
     ''' Once the window loses focus it is kept above the other windows.
     ''' </summary>
-    Private Sub FrmAPP_Info_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmAPP_Info_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         Me.TopMost = True
     End Sub
-    Private Sub APP_Info_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub APP_Info_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Icn As Icon
         LOADING = True
         rec = Nothing

@@ -85,7 +85,7 @@ Partial Public Class frmDoctorStuff
         End With
     End Sub
 
-    Private Sub picExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picExit.Click
         panse_Doc.Visible = False
         gridse_Doc.Visible = False
         picExit.Visible = False
@@ -96,7 +96,7 @@ Partial Public Class frmDoctorStuff
     ''' results panel. If anything throws, such as with no current cell, the panel stays open and
     ''' empID keeps its old value.
     ''' </summary>
-    Private Sub gridse_Doc_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub gridse_Doc_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridse_Doc.CellClick
         Try
             With gridse_Doc
                 .ReadOnly = True
@@ -111,12 +111,12 @@ Partial Public Class frmDoctorStuff
         End Try
     End Sub
 
-    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicAddNew.Click
         nCurr.Text = ""
         pAdd.Visible = True
     End Sub
 
-    Private Sub Label28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label28.Click
         pAdd.Visible = False
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class frmDoctorStuff
     ''' TextValidation runs over the whole form first. Only after it passes is the blank-name check
     ''' on nCurr made.
     ''' </summary>
-    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         Dim booResult As Boolean = True 'check all textboxes are filled
         booResult = TextValidation(Me) 'boxes and combo
 
@@ -162,7 +162,7 @@ Partial Public Class frmDoctorStuff
 
     End Sub
 
-    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicDelete.Click
         nCurr.Text = ""
         pAdd.Visible = False
 
@@ -189,25 +189,25 @@ Partial Public Class frmDoctorStuff
 
     End Sub
 
-    Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
         DCurr.Text = ""
         Panel3.Visible = True
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         SCurr.Text = ""
         Panel2.Visible = True
     End Sub
 
-    Private Sub Label41_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label41_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label41.Click
         Panel3.Visible = False
     End Sub
 
-    Private Sub Label39_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label39_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label39.Click
         Panel2.Visible = False
     End Sub
 
-    Private Sub btnDepartment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDepartment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDepartment.Click
         Dim booResult As Boolean = True 'check all textboxes are filled
         booResult = TextValidation(Me) 'boxes and combo
 
@@ -236,7 +236,7 @@ Partial Public Class frmDoctorStuff
         End If
     End Sub
 
-    Private Sub btnSpecialty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSpecialty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpecialty.Click
 
         Dim booResult As Boolean = True 'check all textboxes are filled
         booResult = TextValidation(Me) 'boxes and combo
@@ -262,7 +262,7 @@ Partial Public Class frmDoctorStuff
         End If
     End Sub
 
-    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         ' Index 0 is taken as the placeholder entry, so there is nothing to delete.
         If cmbdepartment.SelectedIndex = 0 Then
             Exit Sub
@@ -285,7 +285,7 @@ Partial Public Class frmDoctorStuff
         End If
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         If cmbSpeciality.SelectedIndex = 0 Then
             Exit Sub
         End If
@@ -323,7 +323,7 @@ Partial Public Class frmDoctorStuff
     ''' With a department chosen, only its specialities (DocDept_ID) are offered. With the
     ''' placeholder chosen, every speciality of this SType is offered.
     ''' </summary>
-    Private Sub cmbdepartment_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbdepartment_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbdepartment.SelectedIndexChanged
         If cmbdepartment.SelectedIndex = 0 Then
             LoadCombo(cmbSpeciality, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS where SType=" & SType & " order by dept_name", "-Select-", 0)
         Else

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class frmDoctorStuff
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Call State()
         ' The reader shares cmd, so it has to be closed before cmd runs another statement.
@@ -118,7 +118,7 @@ Partial Public Class frmDoctorStuff
         LoadTree()
     End Sub
 
-    Private Sub cmbDoctor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoctor_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDoctor.SelectedIndexChanged
         Err.Clear()
         Call State()
         LoadTree()
@@ -239,7 +239,7 @@ Partial Public Class frmDoctorStuff
     ''' whole subtree ends up ticked. Unticking a node unticks its parent, and so every ancestor up
     ''' to the floor, while its children keep their ticks.
     ''' </summary>
-    Private Sub TreeView1_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub TreeView1_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterCheck
         If e.Node.Checked = True Then
             For Each tn As TreeNode In e.Node.Nodes
                 tn.Checked = True

@@ -116,7 +116,7 @@ Partial Public Class frmInvoice
     Private Sub txtNotes_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNotes.Leave
         txtNotes.Text = upper(txtNotes.Text)
     End Sub
-    Private Sub txtStatus_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtStatus_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStatus.Leave
         txtStatus.Text = upper(txtStatus.Text)
     End Sub
     Private Sub TxtSpeciality_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtSpeciality.Leave

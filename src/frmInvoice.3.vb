@@ -225,7 +225,7 @@ Partial Public Class frmInvoice
     End If
   End Sub
 
-  Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
     Me.Close()
   End Sub
 

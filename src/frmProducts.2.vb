@@ -174,7 +174,7 @@ Partial Public Class frmProducts
     End Sub
 #End Region
 
-    Private Sub TxtGeneric_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtGeneric_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtGeneric.Leave
         Me.TxtGeneric.Text = upper(Me.TxtGeneric.Text)
 
     End Sub
@@ -223,7 +223,7 @@ Partial Public Class frmProducts
 
     End Sub
 #Region "DELETE/ADD MANUFACTURER"
-    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
 
         ' Indexes 0 and 1 are treated as no manufacturer chosen, so nothing is deleted for them.
         If Me.CmbManufacturer.SelectedIndex = 0 Or Me.CmbManufacturer.SelectedIndex = 1 Then
@@ -259,7 +259,7 @@ Partial Public Class frmProducts
 
     End Sub
 
-    Private Sub PicSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PicSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicSave.Click
         Dim Tval As Boolean = True
         ' Form-wide validation runs first. If it fails, the blank check and the insert are
         ' skipped.
@@ -286,10 +286,10 @@ Partial Public Class frmProducts
         End If
     End Sub
 
-    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label31.Click
         Me.Panel2.Visible = False
     End Sub
-    Private Sub lbexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lbexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbexit.Click
         Me.pPoss.Visible = False
         Me.gridResult.Visible = False
         Me.lbexit.Visible = False
@@ -307,13 +307,13 @@ Partial Public Class frmProducts
         Me.txtRetail.Text = checkDouble(Me.txtRetail.Text)
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtlimit.TextChanged
         IsNumber(Me.txtlimit)
     End Sub
 #End Region
 
 #Region "OTHER"
-    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PicDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicDelete.Click
 
         ' Indexes 0 and 1 are treated as no manufacturer chosen.
         If Me.CmbManufacturer.SelectedIndex = 0 Or Me.CmbManufacturer.SelectedIndex = 1 Then
@@ -359,7 +359,7 @@ Partial Public Class frmProducts
             End If
         End If
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim Tval As Boolean = True
         Tval = TextValidation(Me)
         If Not Tval Then
@@ -387,12 +387,12 @@ Partial Public Class frmProducts
     End Sub
 #End Region
 
-    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         Me.Panel1.Visible = True
         Me.txtaddform.Text = ""
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         ' Index 0 is treated as no form chosen.
         If Me.CmbForm.SelectedIndex = 0 Then
             MsgBox("Select Form First", MsgBoxStyle.Information, Clinic)
@@ -438,7 +438,7 @@ Partial Public Class frmProducts
         End If
     End Sub
 
-    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PicAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicAddNew.Click
         Me.Panel2.Visible = True
         Me.txtpnmanuf.Text = ""
     End Sub

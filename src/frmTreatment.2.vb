@@ -4,7 +4,7 @@ Partial Public Class frmTreatment
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "
-    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim UnTreatment As Boolean
         Dim i As Object
         Dim j, g As Integer

@@ -6,14 +6,14 @@ Partial Public Class frmTreatment
     ''' Writing Text back re-enters this handler, so it settles only when checkDouble returns its
     ''' input unchanged.
     ''' </summary>
-    Private Sub txtPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrice.TextChanged
         txtPrice.Text = checkDouble((txtPrice.Text))
     End Sub
 
-    Private Sub cbInsPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbInsPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbInsPrice.CheckedChanged
         cbInsPriceSub()
     End Sub
-    Private Sub cbGroups_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbGroups_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbGroups.CheckedChanged
         cbGroupsSub()
     End Sub
 
@@ -21,7 +21,7 @@ Partial Public Class frmTreatment
     ''' A fixed price and "apply to all" exclude each other: choosing a price zeroes the percentage
     ''' and clears and disables cbInsAll, which only the percentage option enables again.
     ''' </summary>
-    Private Sub rbInsPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbInsPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbInsPrice.CheckedChanged
         If rbInsPrice.Checked Then
             txtInsPrice.Visible = True
             txtInsPrice.Enabled = True
@@ -37,7 +37,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' Choosing a percentage blanks the fixed price so only one pricing form is kept.
     ''' </summary>
-    Private Sub rbInsPercent_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbInsPercent_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbInsPercent.CheckedChanged
         If rbInsPercent.Checked Then
             txtInsPercent.Visible = True
             txtInsPercent.Enabled = True
@@ -53,7 +53,7 @@ Partial Public Class frmTreatment
     ''' Same rule as the insurer price: a fixed group price zeroes the percentage and turns off
     ''' cbGroupsAll.
     ''' </summary>
-    Private Sub rbGroPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbGroPrice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbGroPrice.CheckedChanged
         If rbGroPrice.Checked Then
             txtGroPrice.Visible = True
             txtGroPrice.Enabled = True
@@ -66,7 +66,7 @@ Partial Public Class frmTreatment
         End If
     End Sub
 
-    Private Sub rbGroPercent_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbGroPercent_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbGroPercent.CheckedChanged
         If rbGroPercent.Checked Then
             txtGroPercent.Visible = True
             txtGroPercent.Enabled = True
@@ -88,7 +88,7 @@ Partial Public Class frmTreatment
     ''' The selection formula is emptied so no filter from an earlier report is applied, and the
     ''' grid is refreshed before the report opens.
     ''' </summary>
-    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         ReportState()
         Gs_SelectionFormula = ""
         Me.Cursor = Cursors.WaitCursor
@@ -123,7 +123,7 @@ Partial Public Class frmTreatment
     ''' equals Items.Count, otherwise cleared. An exception is swallowed and leaves item 0 as it
     ''' was.
     ''' </summary>
-    Private Sub clbSpiciality_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub clbSpiciality_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles clbSpiciality.SelectedIndexChanged
         Try
             Dim buff = 0
             For i = 1 To clbSpiciality.Items.Count
@@ -147,7 +147,7 @@ Partial Public Class frmTreatment
     ''' Label8 and Label7 form one toggle: the shown label decides whether every speciality is
     ''' checked or cleared, then the two swap visibility so only one is shown.
     ''' </summary>
-    Private Sub Label8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label8.Click
         If Label8.Text <> "Check All" Then
             For i = 0 To clbSpiciality.Items.Count - 1
                 clbSpiciality.SetItemChecked(i, False)
@@ -164,27 +164,27 @@ Partial Public Class frmTreatment
     End Sub
 
 
-    Private Sub cmbSeGroups_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSeGroups_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSeGroups.SelectedIndexChanged
         Call subGridView()
     End Sub
 
-    Private Sub cmbSeIns_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSeIns_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSeIns.SelectedIndexChanged
         Call subGridView()
     End Sub
 
-    Private Sub txtInsPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsPrice.TextChanged
         txtInsPrice.Text = checkDouble((txtInsPrice.Text))
     End Sub
 
-    Private Sub txtInsPercent_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsPercent_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsPercent.TextChanged
         txtInsPercent.Text = checkDouble((txtInsPercent.Text))
     End Sub
 
-    Private Sub txtGroPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtGroPrice_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGroPrice.TextChanged
         txtGroPrice.Text = checkDouble((txtGroPrice.Text))
     End Sub
 
-    Private Sub txtGroPercent_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtGroPercent_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtGroPercent.TextChanged
         txtGroPercent.Text = checkDouble((txtGroPercent.Text))
     End Sub
 
@@ -203,7 +203,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' Returns early while iPut is set, so text placed by code skips checkChars.
     ''' </summary>
-    Private Sub txtTreatment_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTreatment_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTreatment.TextChanged
         If iPut Then Exit Sub
         checkChars(txtTreatment, 1, txtTreatment.Text.Length)
     End Sub
@@ -211,7 +211,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' Upper-casing runs on leaving the box rather than on each keystroke.
     ''' </summary>
-    Private Sub txtTreatment_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTreatment_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTreatment.Leave
         txtTreatment.Text = upper((txtTreatment.Text))
     End Sub
 
@@ -220,7 +220,7 @@ Partial Public Class frmTreatment
     ''' the percentage is not 0; other rows that exist change nothing, and only a missing row resets
     ''' the insurer controls.
     ''' </summary>
-    Private Sub cmbIns_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbIns_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbIns.SelectedIndexChanged
         Dim insAll As Integer
         Dim insPercent As Double
 
@@ -254,7 +254,7 @@ Partial Public Class frmTreatment
     ''' Unlike the insurer handler, this reads every row for the group, so the last row with
     ''' groupAll = 1 and a non-zero percentage sets the fields.
     ''' </summary>
-    Private Sub cmbGroups_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbGroups_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGroups.SelectedIndexChanged
         Dim groupAll As Integer
         Dim groupPercent As Double
 
@@ -286,7 +286,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' Counterpart of Label8_Click for the same list; each label hides itself and shows the other.
     ''' </summary>
-    Private Sub Label7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label7.Click
         If Label7.Text <> "UnCheck All" Then
             For i = 0 To clbSpiciality.Items.Count - 1
                 clbSpiciality.SetItemChecked(i, True)
@@ -311,7 +311,7 @@ Partial Public Class frmTreatment
     ''' other index leaves visibility as it was. The price is cleared and unlocked on every change,
     ''' undoing a product's locked retail price.
     ''' </summary>
-    Private Sub cmbCharge_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbCharge_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCharge.SelectedIndexChanged
         Dim tur As Integer
         txtPrice.Enabled = True
         txtPrice.Text = ""
@@ -342,7 +342,7 @@ Partial Public Class frmTreatment
 
     End Sub
 
-    Private Sub cmbseTreatment_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbseTreatment_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbseTreatment.SelectedIndexChanged
         Call subGridView()
     End Sub
 
@@ -350,7 +350,7 @@ Partial Public Class frmTreatment
     ''' Search list index 0 means every charge type; any other index n filters on Charge_Id = n - 1,
     ''' one step behind cmbCharge. Example: search index 2 lists Charge_Id 1, the lab tests.
     ''' </summary>
-    Private Sub cmbSeCharge_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSeCharge_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSeCharge.SelectedIndexChanged
         ' The name column follows Charge_Id: 0 takes the treatment name, 1 the lab test, 2 the
         ' vaccination, and any other value the product name. LEFT JOINs keep a treatment row even
         ' when its linked row is absent.
@@ -377,11 +377,11 @@ Partial Public Class frmTreatment
         Call subGridView()
     End Sub
 
-    Private Sub cmbSeVaccination_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSeVaccination_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSeVaccination.SelectedIndexChanged
         Call subGridView()
     End Sub
 
-    Private Sub cmbSeLab_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSeLab_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSeLab.SelectedIndexChanged
         Call subGridView()
     End Sub
 
@@ -393,7 +393,7 @@ Partial Public Class frmTreatment
     ''' An item id of 0 leaves the price free to type; any other product fills in its retail price
     ''' and locks the price box.
     ''' </summary>
-    Private Sub CmbProduct_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbProduct_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbProduct.SelectedIndexChanged
         Dim itemid As Integer
 
         itemid = GetItemData(CmbProduct, -1)
@@ -415,7 +415,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' Label10 and Label11 form the same swapping toggle for ClbDepartment.
     ''' </summary>
-    Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
         If Label10.Text <> "Check All" Then
             For i = 0 To ClbDepartment.Items.Count - 1
                 ClbDepartment.SetItemChecked(i, False)
@@ -431,7 +431,7 @@ Partial Public Class frmTreatment
         End If
     End Sub
 
-    Private Sub Label11_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label11_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.Click
         If Label11.Text <> "UnCheck All" Then
             For i = 0 To ClbDepartment.Items.Count - 1
                 ClbDepartment.SetItemChecked(i, True)
@@ -505,7 +505,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' Label16 and Label20 form the swapping toggle for the insurer list.
     ''' </summary>
-    Private Sub Label16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label16.Click
         If Label16.Text <> "Check All" Then
             For i = 0 To ClbIns.Items.Count - 1
                 ClbIns.SetItemChecked(i, False)
@@ -523,7 +523,7 @@ Partial Public Class frmTreatment
     ''' <summary>
     ''' Label22 and Label23 form the swapping toggle for the group company list.
     ''' </summary>
-    Private Sub Label22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label22.Click
         If Label22.Text <> "Check All" Then
             For i = 0 To ClbCompany.Items.Count - 1
                 ClbCompany.SetItemChecked(i, False)
@@ -539,7 +539,7 @@ Partial Public Class frmTreatment
         End If
     End Sub
 
-    Private Sub Label23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label23.Click
         If Label23.Text <> "UnCheck All" Then
             For i = 0 To ClbCompany.Items.Count - 1
                 ClbCompany.SetItemChecked(i, True)
@@ -555,7 +555,7 @@ Partial Public Class frmTreatment
         End If
     End Sub
 
-    Private Sub Label20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label20.Click
         If Label20.Text <> "UnCheck All" Then
             For i = 0 To ClbIns.Items.Count - 1
                 ClbIns.SetItemChecked(i, True)
