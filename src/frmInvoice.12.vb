@@ -127,7 +127,7 @@ Partial Public Class frmInvoice
                             CurrentTable.ApplyLogOnInfo(myTableLogOnInfo)
                         Next
                         With crtINVOICE
-                            For Each tab As Table In .Database.Tables
+                            For Each tab In .Database.Tables
                                 tab.Location = appPath
                             Next
                             ' If the ctr_payment subreport is missing, the exception is swallowed
@@ -172,7 +172,7 @@ Partial Public Class frmInvoice
                             CurrentTable.ApplyLogOnInfo(myTableLogOnInfo)
                         Next
                         With crtINVOICE
-                            For Each tab As Table In .Database.Tables
+                            For Each tab In .Database.Tables
                                 tab.Location = appPath
                             Next
                             Try
@@ -212,7 +212,7 @@ Partial Public Class frmInvoice
                             CurrentTable.ApplyLogOnInfo(myTableLogOnInfo)
                         Next
                         With crtINVOICE
-                            For Each tab As Table In .Database.Tables
+                            For Each tab In .Database.Tables
                                 tab.Location = appPath
                             Next
                             Try
