@@ -402,4 +402,42 @@ Partial Public Class frmDoctorStuff
 
 #End Region
 
+    ''' <summary>
+    ''' Empties the Data tab for a new entry: Save on, Edit and Delete off.
+    ''' </summary>
+    Private Sub clearMe()
+        Clear(GroupBox1)
+        For Each cb As ComboBox In New ComboBox() {cmbTitle, cmbDesignation, cmbSpeciality, cmbAppontment, CmbWSDay}
+            If cb.Items.Count > 0 Then cb.SelectedIndex = 0
+        Next
+        For i As Integer = 0 To clbWeekdayOff.Items.Count - 1
+            clbWeekdayOff.SetItemChecked(i, False)
+        Next
+        Err.Clear()
+        cmdSave.Enabled = True
+        cmdEdit.Enabled = False
+        cmdDelete.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Lists the employees in gridDoctorStuff, filtered by the designation and specialty search
+    ''' combos when one is chosen.
+    ''' </summary>
+    Private Sub subGridView()
+        State()
+        cmd.Parameters.Clear()
+        Dim Cond As String = ""
+        If GetItemData(cmbDesiSearch) <> 0 Then Cond &= " and EMPLOYEES.emp_designation=?" : cmd.Parameters.AddWithValue("@desig", GetItemData(cmbDesiSearch))
+        If GetItemData(cmbSpeSearch) <> 0 Then Cond &= " and EMPLOYEES.emp_dept=?" : cmd.Parameters.AddWithValue("@dept", GetItemData(cmbSpeSearch))
+        ds.Tables.Clear()
+        cmd.CommandText = "select EMPLOYEES.empId, EMPLOYEES.emp_firstname+' '+EMPLOYEES.emp_lastname as Name, DESIGNATIONS.desig_name as Designation, DEPARTMENTS.dept_name as Specialty, EMPLOYEES.emp_mobileno as Mobile" & _
+            " from (EMPLOYEES left join DESIGNATIONS on EMPLOYEES.emp_designation = DESIGNATIONS.desigId) left join DEPARTMENTS on EMPLOYEES.emp_dept = DEPARTMENTS.deptId" & _
+            IIf(Cond = "", "", " where " & Mid(Cond, 6)) & " order by EMPLOYEES.emp_firstname"
+        ad.SelectCommand = cmd
+        ad.Fill(ds, "EMPLOYEES")
+        cmd.Parameters.Clear()
+        gridDoctorStuff.DataSource = ds.Tables("EMPLOYEES")
+        gridDoctorStuff.Columns(0).Visible = False
+    End Sub
+
 End Class

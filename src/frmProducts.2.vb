@@ -459,4 +459,77 @@ Partial Public Class frmProducts
     Private Sub tvExpenses_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvExpenses.AfterSelect
 
     End Sub
+
+    ''' <summary>
+    ''' Empties the product fields for a new entry: no product or category chosen, Save on, Edit and
+    ''' Delete off.
+    ''' </summary>
+    Private Sub clearMe()
+        Clear(GroupBox1)
+        For Each cb As ComboBox In New ComboBox() {CmbManufacturer, CmbForm, cmbSupplier}
+            If cb.Items.Count > 0 Then cb.SelectedIndex = 0
+        Next
+        CheckBox1.Checked = False
+        catId = 0
+        catName.Text = ""
+        Product_Id = 0
+        OLDPRICE = 0
+        errProviderCat.Clear()
+        cmdSave.Enabled = True
+        cmdEdit.Enabled = False
+        cmdDelete.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Lists the products that match the search fields in ProductGridView. Cond keeps the filter,
+    ''' Gs_SelectionFormula the same filter for the report, and groupType the Group By choice.
+    ''' </summary>
+    Private Sub SubProduct()
+        State()
+        cmd.Parameters.Clear()
+        Cond = ""
+        Gs_SelectionFormula = ""
+        Dim add = Sub(field As String, op As String, value As Object, formula As String)
+                      Cond &= " and " & field & " " & op & " ?"
+                      cmd.Parameters.AddWithValue("@p", value)
+                      Gs_SelectionFormula &= IIf(Gs_SelectionFormula = "", "", " and ") & "{" & field & "} " & IIf(op = "like", "like", "=") & " " & formula
+                  End Sub
+        If Trim(txtseProduct.Text) <> "" Then add("Products.Item_Name", "like", Trim(txtseProduct.Text) & "%", """" & Trim(txtseProduct.Text) & "*""")
+        If Trim(TxtSeGeneric.Text) <> "" Then add("Products.Generic", "like", Trim(TxtSeGeneric.Text) & "%", """" & Trim(TxtSeGeneric.Text) & "*""")
+        If GetItemData(CmbSeManufacturer) <> 0 Then add("Products.Manufacturer_Id", "=", GetItemData(CmbSeManufacturer), GetItemData(CmbSeManufacturer))
+        If GetItemData(cmbseform) <> 0 Then add("Products.Form_Id", "=", GetItemData(cmbseform), GetItemData(cmbseform))
+        If GetItemData(seCmbSupplier) <> 0 Then add("Products.Sup_Id", "=", GetItemData(seCmbSupplier), GetItemData(seCmbSupplier))
+        If Val(txtseretail.Text) <> 0 Then add("Products.Retail_Price", "=", Val(txtseretail.Text), Val(txtseretail.Text))
+        If seCat <> 0 Then add("Products.Cat_Id", "=", seCat, seCat)
+        groupType = IIf(cmbGroupBy.SelectedIndex > 0, cmbGroupBy.SelectedIndex, 0)
+        ds.Tables.Clear()
+        cmd.CommandText = "select Products.Product_Id, Products.Item_Name as Product, Products.Generic, Form.Form_Name as Form, Manufacturer.Manufacturer, Products.Item_stregnth as Strength, Products.Item_size as [Size], Products.Retail_Price as [Retail Price], Pharmacy_CATEGORY.Exp_Name as Category" & _
+            " from ((Products left join Form on Products.Form_Id = Form.Form_Id) left join Manufacturer on Products.Manufacturer_Id = Manufacturer.Manufacturer_Id) left join Pharmacy_CATEGORY on Products.Cat_Id = Pharmacy_CATEGORY.CatId" & _
+            IIf(Cond = "", "", " where " & Mid(Cond, 6)) & " order by Products.Item_Name"
+        ad.SelectCommand = cmd
+        ad.Fill(ds, "Products")
+        cmd.Parameters.Clear()
+        ProductGridView.DataSource = ds.Tables("Products")
+        ProductGridView.Columns(0).Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Fills catIds with the category chain of catId: the category itself first, then each parent
+    ''' up to the root (Pharmacy_CATEGORY.ParentID 0 or empty).
+    ''' </summary>
+    Private Sub getAllSubcat(ByVal catId As String)
+        Dim ids As New List(Of Integer)
+        Dim id As Integer = Val(catId)
+        State()
+        cmd.CommandText = "select ParentID from Pharmacy_CATEGORY where CatId = ?"
+        While id <> 0 AndAlso Not ids.Contains(id)
+            ids.Add(id)
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("@id", id)
+            id = Val(cmd.ExecuteScalar & "")
+        End While
+        cmd.Parameters.Clear()
+        catIds = ids.ToArray
+    End Sub
+
 End Class

@@ -4,6 +4,7 @@ Partial Public Class frmTreatment
     Dim treatmentID As Integer
     Dim iPut As Boolean
     Dim OnLoadMe As Boolean
+    Dim grtype As Integer
 
     Friend WithEvents txtTreatment As System.Windows.Forms.TextBox
     Friend WithEvents txtPrice As System.Windows.Forms.TextBox
@@ -449,6 +450,40 @@ Partial Public Class frmTreatment
             Case Else
                 LoadCombo(cmbseTreatment, "Treatments", Sql & " where Treatments.Charge_Id = " & (cmbSeCharge.SelectedIndex - 1) & " " & strsql, "-Select-", 0)
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Fills gridTreatment with the charges that match the search combos. The columns stand at the
+    ''' positions gridTreatment_CellClick reads; the places it does not read hold 0.
+    ''' </summary>
+    Private Sub subGridView()
+        Dim cols() As String = {"Treatments.treatId", "Treatments.Code", "IIf(Treatments.Charge_Id=0,Treatments.treat_name,IIf(Treatments.Charge_Id=1,LabTest.LabTest,IIf(Treatments.Charge_Id=2,Vaccination.Vaccination_name,Products.Item_name))) AS Charge", "Treatments.treat_price", "Treatments.Ins", "Treatments.Grp", _
+            "Treatments.inscompany", "Treatments.insPrice", "Treatments.insPercent", "Treatments.insAll", "Treatments.gropCo", "Treatments.gropPrice", "Treatments.groupPercent", "Treatments.groupAll", "0", "Treatments.T_S_Id", _
+            "0", "0", "0", "0", "0", "0", "0", "0", "Treatments.Charge_Id", "Treatments.Lab_Id", "Treatments.Vaccination_Id", "0", "0", "Treatments.Product_Id", "Treatments.companies", "Treatments.Insurances"}
+        For i As Integer = 0 To cols.Length - 1
+            If cols(i) = "0" Then cols(i) = "0 AS c" & i
+        Next
+        State()
+        cmd.Parameters.Clear()
+        Dim Cond As String = ""
+        If cmbSeCharge.SelectedIndex > 0 Then Cond &= " and Treatments.Charge_Id=?" : cmd.Parameters.AddWithValue("@charge", cmbSeCharge.SelectedIndex - 1)
+        If GetItemData(cmbseTreatment) <> 0 Then Cond &= " and Treatments.treatId=?" : cmd.Parameters.AddWithValue("@treat", GetItemData(cmbseTreatment))
+        If GetItemData(cmbSeLab) <> 0 Then Cond &= " and Treatments.Lab_Id=?" : cmd.Parameters.AddWithValue("@lab", GetItemData(cmbSeLab))
+        If GetItemData(cmbSeVaccination) <> 0 Then Cond &= " and Treatments.Vaccination_Id=?" : cmd.Parameters.AddWithValue("@vac", GetItemData(cmbSeVaccination))
+        If GetItemData(cmbSeIns) <> 0 Then Cond &= " and Treatments.treatId in (select Treate_Id from Treate_Insurance where Ins_Id=?)" : cmd.Parameters.AddWithValue("@ins", GetItemData(cmbSeIns))
+        If GetItemData(cmbSeGroups) <> 0 Then Cond &= " and Treatments.treatId in (select Treate_Id from Treate_Company where Company_Id=?)" : cmd.Parameters.AddWithValue("@grp", GetItemData(cmbSeGroups))
+        If GetItemData(cmbSeSpeciality) <> 0 Then Cond &= " and Treatments.treatId in (select Treate_Id from Treate_Spec where Spec_Id=?)" : cmd.Parameters.AddWithValue("@spec", GetItemData(cmbSeSpeciality))
+        ds.Tables.Clear()
+        cmd.CommandText = "SELECT " & Join(cols, ",") & " FROM ((Treatments LEFT JOIN LabTest ON Treatments.Lab_Id = LabTest.Id) LEFT JOIN Vaccination ON Treatments.Vaccination_Id = Vaccination.VaccinationId) LEFT JOIN Products ON Treatments.Product_Id = Products.Product_Id" & _
+            IIf(Cond = "", "", " WHERE " & Mid(Cond, 6)) & " ORDER BY Treatments.treat_name"
+        ad.SelectCommand = cmd
+        ad.Fill(ds, "Treatments")
+        cmd.Parameters.Clear()
+        gridTreatment.DataSource = ds.Tables("Treatments")
+        For i As Integer = 0 To gridTreatment.Columns.Count - 1
+            gridTreatment.Columns(i).Visible = (i >= 1 And i <= 3)
+        Next
+        gridTreatment.Columns(3).HeaderCell.Value = "Price"
     End Sub
 
 End Class
