@@ -825,6 +825,12 @@ CREATE VIEW r_Inv_View AS
   SELECT inv_id, inv_number, inv_patientid, inv_doctorid, inv_date, Inv_NetTotal, Inv_Balance
   FROM invoices WHERE Inv_Balance > 0;
 
+-- Views the code drops without a check and then creates again with its own body before reading them
+-- (frmInvoice.5.vb, frmInvoice.13.vb, frmPatMedical.6.vb): they exist so that the first drop finds them.
+CREATE VIEW Cl_Inv_View AS SELECT inv_id FROM invoices;
+CREATE VIEW inv_treat_graph_view AS SELECT inv_id FROM invoices;
+CREATE VIEW Doctor_Pat_Visit AS SELECT rxId FROM RX;
+
 -- ---------------------------------------------------------------- rows the code reads without a check
 -- 5: date order (0 month first, 1 day first); 6: first start done; 8: date order chosen.
 INSERT INTO settings (settingId, setting_value) VALUES (5, 0);
