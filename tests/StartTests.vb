@@ -1,0 +1,27 @@
+Imports WelraNor
+
+''' <summary>The first screen: DateSetting asks once for the date order and stores it.</summary>
+Public Class StartTests
+    <Fact>
+    Public Sub DateSettingSavesDayMonthYearOnce()
+        FreshDatabase()
+        Dim f = Forms.DateSetting
+        f.Show()
+        Pump()
+        f.RBDay.Checked = True
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Contains(RMadule.msgSuccess, Messages)
+        Assert.Equal(1L, Scalar("select setting_value from settings where settingId=5"))
+        Assert.Equal(1L, Scalar("select setting_value from settings where settingId=8"))
+        Assert.True(Forms.FrmActivation.Visible)
+        ' The next start skips the choice and goes on to the licence screen.
+        Forms.FrmActivation.Close()
+        Dim again = New DateSetting()
+        again.Show()
+        Pump()
+        Assert.False(again.Visible)
+        Assert.True(Forms.FrmActivation.Visible)
+        Forms.FrmActivation.Close()
+    End Sub
+End Class

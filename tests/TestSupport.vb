@@ -1,0 +1,84 @@
+Imports System.Reflection
+Imports WelraNor
+
+''' <summary>
+''' What every test needs: a fresh database built from the schema, and an answer to each message box
+''' the code shows (a WinForms timer on the test thread records the box's text and clicks a button).
+''' </summary>
+Public Module TestSupport
+    Public Messages As New List(Of String)
+    Public Answers As New Queue(Of String)
+    Private WithEvents Answerer As Timer
+
+    Private ReadOnly BoxType As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
+
+    ''' <summary>The program's default form instances (My.Forms of the program).</summary>
+    Friend ReadOnly Property Forms As WelraNor.My.MyProject.MyForms
+        Get
+            Return WelraNor.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Gives the program a new database from DataBase/schema.sql and clears the recorded messages.</summary>
+    Public Sub FreshDatabase()
+        ' The program joins its file names straight onto BaseDirectory, which ends with a separator
+        ' when the program runs; the test domain's base has none.
+        If Not AppDomain.CurrentDomain.BaseDirectory.EndsWith("/") Then
+            Dim setup = CType(GetType(AppDomain).GetMethod("getSetup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(AppDomain.CurrentDomain, Nothing), AppDomainSetup)
+            setup.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory & "/"
+        End If
+        If MainModule.cn IsNot Nothing AndAlso MainModule.cn.State <> ConnectionState.Closed Then MainModule.cn.Close()
+        ' The program's own local database path (DateSetting and frmDataSelect set it).
+        Dim file = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "HOSPITAL08.mdb")
+        If IO.File.Exists(file) Then IO.File.Delete(file)
+        Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & file & """ "".read '" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "schema.sql") & "'""") With {.UseShellExecute = False})
+        p.WaitForExit()
+        MainModule.appPath = AppDomain.CurrentDomain.BaseDirectory & "DataBase\HOSPITAL08.mdb"
+        Messages.Clear()
+        Answers.Clear()
+        ' A WinForms timer ticks on the thread that made it: make it anew on this test's thread.
+        If Answerer IsNot Nothing Then Answerer.Dispose()
+        Answerer = New Timer With {.Interval = 50}
+        Answerer.Start()
+    End Sub
+
+    ''' <summary>Runs SQL straight on the test database (with Mono's SQLite), for checks.</summary>
+    Public Function Query(sql As String) As DataTable
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & MainModule.appPath.Replace("\", "/"))
+            c.Open()
+            Dim t As New DataTable
+            Using r = New Mono.Data.Sqlite.SqliteCommand(sql, c).ExecuteReader()
+                t.Load(r)
+            End Using
+            Return t
+        End Using
+    End Function
+
+    Public Function Scalar(sql As String) As Object
+        Dim t = Query(sql)
+        If t.Rows.Count = 0 Then Return Nothing
+        Return t.Rows(0)(0)
+    End Function
+
+    ''' <summary>Lets queued window messages (Load, timers, message boxes) run.</summary>
+    Public Sub Pump(Optional ms As Integer = 200)
+        Dim until = Now.AddMilliseconds(ms)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While Now < until
+    End Sub
+
+    Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            If f.GetType() Is BoxType AndAlso f.Visible Then
+                Messages.Add(CStr(BoxType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                Dim answer = If(Answers.Count > 0, Answers.Dequeue(), "")
+                Dim buttons = f.Controls.OfType(Of Button)().ToList()
+                Dim pick = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
+                If pick Is Nothing Then pick = buttons.First()
+                pick.PerformClick()
+            End If
+        Next
+    End Sub
+End Module
