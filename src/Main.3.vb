@@ -103,7 +103,8 @@ Partial Public Class Main
         frmBackup.Show()
         BackUP()
         GC.Collect()
-        Application.Exit()
+        ' Mono's Application.Exit raises FormClosing again without a re-entry guard.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
    End Sub
 
 End Class

@@ -25,3 +25,16 @@ Public Class StartTests
         Forms.FrmActivation.Close()
     End Sub
 End Class
+
+Public Class LoginTests
+    <Fact>
+    Public Sub AdministratorReachesMainAsTrial()
+        Dim m = StartMain()
+        Assert.True(m.Visible)
+        Assert.Equal(Version_Type.Trial, MoSch.MyVersion)
+        Assert.True(MoSch.IsTrial)
+        Assert.Equal("Administrator", m.tsslLoginName.Text.Trim())
+        Assert.Empty(Errors)
+        Assert.Empty(Messages)
+    End Sub
+End Class

@@ -8,6 +8,9 @@ Imports WelraNor
 Public Module TestSupport
     Public Messages As New List(Of String)
     Public Answers As New Queue(Of String)
+    ''' <summary>Exceptions that escaped an event handler (WinForms would show its error dialog).</summary>
+    Public Errors As New List(Of Exception)
+    Private Hooked As Boolean
     Private WithEvents Answerer As Timer
 
     Private ReadOnly BoxType As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
@@ -27,6 +30,11 @@ Public Module TestSupport
             Dim setup = CType(GetType(AppDomain).GetMethod("getSetup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(AppDomain.CurrentDomain, Nothing), AppDomainSetup)
             setup.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory & "/"
         End If
+        ' Forms left open by the test before are disposed (Dispose raises no FormClosing, so Main's
+        ' exit backup does not run); their default instances are made anew on next use.
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            f.Dispose()
+        Next
         If MainModule.cn IsNot Nothing AndAlso MainModule.cn.State <> ConnectionState.Closed Then MainModule.cn.Close()
         ' The program's own local database path (DateSetting and frmDataSelect set it).
         Dim file = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "HOSPITAL08.mdb")
@@ -36,11 +44,33 @@ Public Module TestSupport
         MainModule.appPath = AppDomain.CurrentDomain.BaseDirectory & "DataBase\HOSPITAL08.mdb"
         Messages.Clear()
         Answers.Clear()
+        Errors.Clear()
+        If Not Hooked Then
+            AddHandler Application.ThreadException, Sub(sender, e) Errors.Add(e.Exception)
+            Hooked = True
+        End If
         ' A WinForms timer ticks on the thread that made it: make it anew on this test's thread.
         If Answerer IsNot Nothing Then Answerer.Dispose()
         Answerer = New Timer With {.Interval = 50}
         Answerer.Start()
     End Sub
+
+    ''' <summary>
+    ''' Starts the program behind DateSetting on a fresh database: the licence screen (trial), Continue,
+    ''' the local database, and a login as the seeded administrator. Returns Main, shown.
+    ''' </summary>
+    Public Function StartMain() As WelraNor.Main
+        FreshDatabase()
+        Forms.FrmActivation.Show()
+        Pump()
+        Forms.FrmActivation.cmdContinue.PerformClick()
+        Pump()
+        Forms.frmLogin.cmbUser.SelectedIndex = 1
+        Forms.frmLogin.txtPassword.Text = "admin"
+        Forms.frmLogin.cmdOK.PerformClick()
+        Pump(500)
+        Return Forms.Main
+    End Function
 
     ''' <summary>Runs SQL straight on the test database (with Mono's SQLite), for checks.</summary>
     Public Function Query(sql As String) As DataTable
