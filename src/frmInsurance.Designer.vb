@@ -470,6 +470,7 @@ Partial Class frmInsurance
         '
         'gridInsurance
         '
+        Me.gridInsurance.AllowUserToAddRows = False
         Me.gridInsurance.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridInsurance.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridInsurance.Location = New System.Drawing.Point(0, 2)

@@ -337,7 +337,7 @@ Public Class frmPatPhoto
         Me.pPoss.Visible = False
         Me.Label29.Visible = False
         Me.txtNotes.Text = ""
-        Me.cmbPatient.SelectedIndex = 0
+        Me.cmbPatient.SelectedIndex = -1
         Me.dtpDate.Value = [Now]
         Me.txtSePatient.Text = ""
         allPathPhot = ""

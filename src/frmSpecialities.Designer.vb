@@ -241,6 +241,7 @@ Partial Class frmSpecialities
         '
         'grdDisease
         '
+        Me.grdDisease.AllowUserToAddRows = False
         Me.grdDisease.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.grdDisease.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.grdDisease.Location = New System.Drawing.Point(5, 7)
