@@ -1760,6 +1760,7 @@ Partial Class frmPatFile
         '
         'gridPatient
         '
+        Me.gridPatient.AllowUserToAddRows = False
         Me.gridPatient.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridPatient.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridPatient.Location = New System.Drawing.Point(4, 498)
