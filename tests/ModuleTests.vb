@@ -121,4 +121,55 @@ Public Class ModuleTests
         Assert.Empty(Errors)
     End Sub
 
+    ''' <summary>Raises a grid's CellClick on a row, as a mouse click on it does.</summary>
+    Private Shared Sub ClickRow(g As DataGridView, row As Integer)
+        g.CurrentCell = g.Rows(row).Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, row)})
+        Pump()
+    End Sub
+
+    <Fact>
+    Public Sub PatientFinderPicksThePatientAndThePickEnablesEditAndDelete()
+        Dim m = StartMain()
+        Query("insert into PATIENT_DETAILS (patient_regno, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_title) values ('11', 'ANNA', '', 'SMITH', '0501', 1, 1)")
+        Query("insert into PATIENT_DETAILS (patient_regno, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_title) values ('12', 'BERT', 'J', 'JONES', '0777', 1, 1)")
+        Dim f = OpenPatientFile(m)
+        ' Digits search file numbers and mobiles; the grid shows name, mobile and file number.
+        f.txtSePatient.Text = "077"
+        Pump()
+        Assert.True(f.gridResult.Visible)
+        Assert.Equal(1, f.gridResult.Rows.Count)
+        Assert.Equal("BERT J JONES", f.gridResult.Rows(0).Cells(1).Value)
+        Assert.Equal("0777", f.gridResult.Rows(0).Cells(2).Value)
+        Assert.Equal("12", f.gridResult.Rows(0).Cells(3).Value)
+        ClickRow(f.gridResult, 0)
+        Assert.False(f.gridResult.Visible)
+        f.cmdSearch.PerformClick()
+        Pump()
+        Assert.Equal(1, f.gridPatient.Rows.Count)
+        Assert.Equal("12", f.gridPatient.Rows(0).Cells(1).Value)
+        ' Picking the patient fills the form; Edit and Delete come on, Save goes off.
+        ClickRow(f.gridPatient, 0)
+        Assert.Equal("BERT", f.txtFirstname.Text)
+        Assert.Equal("12", f.txtFile.Text)
+        Assert.True(f.cmdEdit.Enabled)
+        Assert.True(f.cmdDelete.Enabled)
+        Assert.False(f.cmdSave.Enabled)
+        ' Letters search last names (the finder starts on "Last Name").
+        f.txtSePatient.Text = "SMI"
+        Pump()
+        Assert.Equal("ANNA  SMITH", f.gridResult.Rows(0).Cells(1).Value)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub MobileKeepsOnlyDigits()
+        Dim m = StartMain()
+        Dim f = OpenPatientFile(m)
+        f.txtMobile.Text = "05a5-12"
+        Pump()
+        Assert.Equal("05512", f.txtMobile.Text)
+        Assert.Empty(Errors)
+    End Sub
+
 End Class
