@@ -83,7 +83,7 @@ Public Class ModuleTests
     End Sub
 
     <Fact>
-    Public Sub AddNewOpensTheHelperScreenAndItsClosingRestoresTheCaller()
+    Public Sub AddNewOpensTheHelperScreenAndItsClosingRefreshesTheCaller()
         Dim m = StartMain()
         Dim f = OpenPatientFile(m)
         f.cmbDoctor.SelectedIndex = 1
