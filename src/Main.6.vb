@@ -615,6 +615,7 @@ Partial Public Class Main
 
     Private Sub TransferDataFromExcelSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferDataFromExcelSheetToolStripMenuItem.Click, ImportPatientsFileToolStripMenuItem.Click
         closeall()
+        ExcelData.MdiParent = Me
         ExcelData.Show()
     End Sub
 

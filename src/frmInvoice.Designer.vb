@@ -387,6 +387,7 @@ Partial Class frmInvoice
         '
         'gridViewInv
         '
+        Me.gridViewInv.AllowUserToAddRows = False
         Me.gridViewInv.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridViewInv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridViewInv.Location = New System.Drawing.Point(3, 570)
