@@ -1191,6 +1191,7 @@ Partial Class frmDoctorStuff
         '
         'gridDoctorStuff
         '
+        Me.gridDoctorStuff.AllowUserToAddRows = False
         Me.gridDoctorStuff.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridDoctorStuff.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridDoctorStuff.Location = New System.Drawing.Point(8, 522)

@@ -133,6 +133,7 @@ Partial Class frmReciepts
         '
         'gridViews
         '
+        Me.gridViews.AllowUserToAddRows = False
         Me.gridViews.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridViews.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridViews.Location = New System.Drawing.Point(3, 101)
