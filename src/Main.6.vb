@@ -615,6 +615,8 @@ Partial Public Class Main
 
     Private Sub TransferDataFromExcelSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferDataFromExcelSheetToolStripMenuItem.Click, ImportPatientsFileToolStripMenuItem.Click
         closeall()
+        ' Under Mono a tool window made an MDI child only in its own Load fails to show.
+        ExcelData.MdiParent = Me
         ExcelData.Show()
     End Sub
 
