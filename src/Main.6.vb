@@ -615,6 +615,8 @@ Partial Public Class Main
 
     Private Sub TransferDataFromExcelSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferDataFromExcelSheetToolStripMenuItem.Click, ImportPatientsFileToolStripMenuItem.Click
         closeall()
+        ' Set before Show: under Mono a tool window that takes its MDI parent in its own Load fails.
+        ExcelData.MdiParent = Me
         ExcelData.Show()
     End Sub
 
@@ -627,6 +629,12 @@ Partial Public Class Main
     Private Sub ActivateProductToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActivateProductToolStripMenuItem.Click
         FrmActivation.Show()
         FrmActivation.WindowState = FormWindowState.Normal
+    End Sub
+
+    Private Sub ImportProductDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportProductDataToolStripMenuItem.Click
+        closeall()
+        ProductData.MdiParent = Me
+        ProductData.Show()
     End Sub
 
     Private Sub MySerialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MySerialToolStripMenuItem.Click
