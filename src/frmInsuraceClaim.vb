@@ -136,11 +136,9 @@ Partial Public Class frmInsuraceClaim
     ''' </summary>
     Dim Chk1 As Byte, Chk2 As Byte, Chk3 As Byte, Chk4 As Byte, Chk5 As Byte, Chk6 As Byte, Chk7 As Byte
     ''' <summary>
-    ''' Charges is Nothing until an instance is created with New, so calling Add or reading Count
-    ''' before then throws a NullReferenceException. ArrayList stores every item as Object, so
-    ''' numbers placed in it come back boxed and need CDec, CDbl or a cast before arithmetic under
-    ''' Option Strict On.
+    ''' ArrayList stores every item as Object, so numbers placed in it come back boxed and need
+    ''' CDec, CDbl or a cast before arithmetic under Option Strict On.
     ''' </summary>
-    Dim Charges As ArrayList
+    Dim Charges As New ArrayList
 
 End Class
