@@ -199,6 +199,8 @@ Public Class MainTests
         m.RestoreDataBaseToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Child(Of frmRestore)(m)
+        ' Mono's dialog otherwise opens in the last folder it remembers for this user, which may be gone.
+        f.OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(backup)
         ChooseFile(f.OpenFileDialog1, backup)
         f.cmdRestore.PerformClick()
         Pump()
