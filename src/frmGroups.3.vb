@@ -296,7 +296,7 @@ Partial Public Class frmGroups
         groub_id = cmd.ExecuteScalar
         If Trim(TXTDeposit.Text) <> "" Then
             Sql = "Insert Into Companies_Deposit(Company_Id,Deposit_Amount,Deposit_Date,Deposit_PayMod) "
-            Sql &= "Values(" & groub_id & "," & Deposit & "," & Format(Me.dtpDate.Value, LocalFormat) & "," & GetItemData(cmbPayMode, -1) & ")"
+            Sql &= "Values(" & groub_id & "," & Deposit & ",'" & Format(Me.dtpDate.Value, LocalFormat) & "'," & GetItemData(cmbPayMode, -1) & ")"
             cmd.CommandText = Sql
             cmd.ExecuteNonQuery()
 
@@ -419,6 +419,30 @@ Partial Public Class frmGroups
         End If
         clearMe()
         GridView()
+    End Sub
+
+    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
+        If Trim(nCurr.Text) = "" Then
+            Err.SetError(nCurr, "Cannot leave this Field blank")
+            Exit Sub
+        Else
+            Err.Clear()
+        End If
+        State()
+        Sql = "insert into group_Type(cat_name)values(?)"
+        cmd.CommandText = Sql
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("?", Trim(nCurr.Text))
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        LoadCombo(cmbType, "group_Type", "select cat_id as code,cat_name as name from group_Type order by cat_name", "-- Select --", 0)
+        nCurr.Text = ""
+        pAdd.Visible = False
+        MsgBox(msgSuccess, , msgTitle)
+    End Sub
+
+    Private Sub Label47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label47.Click
+        pAdd.Visible = False
     End Sub
 
     Private Sub Label52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
