@@ -92,9 +92,9 @@ Partial Public Class frmDoctorStuff
     End Sub
 
     ''' <summary>
-    ''' Takes the id from column 0 and the name from column 1 of the current row, then hides the
-    ''' results panel. If anything throws, such as with no current cell, the panel stays open and
-    ''' empID keeps its old value.
+    ''' Takes the id from column 0 and the name from column 1 of the current row, hides the results
+    ''' panel and loads the doctor into the Data tab. If anything throws, such as with no current
+    ''' cell, the panel stays open and empID keeps its old value.
     ''' </summary>
     Private Sub gridse_Doc_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridse_Doc.CellClick
         Try
@@ -107,6 +107,7 @@ Partial Public Class frmDoctorStuff
             panse_Doc.Visible = False
             gridse_Doc.Visible = False
             picExit.Visible = False
+            ShowDoctor()
         Catch ex As Exception
         End Try
     End Sub
@@ -438,6 +439,176 @@ Partial Public Class frmDoctorStuff
         cmd.Parameters.Clear()
         gridDoctorStuff.DataSource = ds.Tables("EMPLOYEES")
         gridDoctorStuff.Columns(0).Visible = False
+    End Sub
+
+    Private Sub frmDoctorStuff_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        cmdClear.BackColor = colors.cmd_clear
+        cmdSave.BackColor = colors.cmd_save
+        cmdEdit.BackColor = colors.cmd_edit
+        cmdClose.BackColor = colors.cmd_close
+        cmdDelete.BackColor = colors.cmd_delete
+        cmdPrint.BackColor = colors.cmd_print
+        LoadCombo(cmbDesignation, "DESIGNATIONS", "select desigId as code,desig_name as name from DESIGNATIONS order by desig_name", "-- Select --", 0)
+        LoadCombo(cmbDesiSearch, "DESIGNATIONS", "select desigId as code,desig_name as name from DESIGNATIONS order by desig_name", "-- Select --", 0)
+        LoadCombo(cmbdepartment, "DoctorDepartments", "select ID as code,Department as name from DoctorDepartments where SType=" & SType & " order by Department", "-Select-", 0)
+        LoadCombo(cmbSeDepartment, "DoctorDepartments", "select ID as code,Department as name from DoctorDepartments where SType=" & SType & " order by Department", "-Select-", 0)
+        LoadCombo(cmbSpeciality, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS where SType=" & SType & " order by dept_name", "-Select-", 0)
+        LoadCombo(cmbSpeSearch, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS where SType=" & SType & " order by dept_name", "-Select-", 0)
+        LoadCombo(cmbTitle, "TITLES", "select TitleId as code,Title as name from TITLES order by Title", "Select", 0)
+        LoadDoctors()
+        LoadTree()
+        HolidaysGrid()
+        ' clearMe picks the first interval, which LoadTime needs.
+        clearMe()
+        LoadTime()
+        subGridView()
+        ApplyFormat(DTPJoin)
+        ApplyFormat(Dtpickerfrom)
+        ApplyFormat(Dtpickerto)
+    End Sub
+
+    ''' <summary>
+    ''' The doctors of the Holidays tab (item 0 "All") and of the Location tab.
+    ''' </summary>
+    Private Sub LoadDoctors()
+        LoadCombo(clbDoctors, "EMPLOYEES", "select empId as code,emp_firstname+' '+emp_lastname as name from EMPLOYEES where emp_designation<>2 order by emp_firstname", "All", 0)
+        LoadCombo(cmbDoctor, "EMPLOYEES", "select empId as code,emp_firstname+' '+emp_lastname as name from EMPLOYEES where emp_designation<>2 order by emp_firstname", "-Select-", 0)
+    End Sub
+
+    ''' <summary>
+    ''' Required fields of the Data tab (those marked *) that Save and Edit write.
+    ''' </summary>
+    Private Function DoctorValid() As Boolean
+        Err.Clear()
+        If TextValidation(Me) = False Then Return False
+        If Trim(txtFirstname.Text) = "" Then Err.SetError(txtFirstname, "Cannot leave this Field blank") : Return False
+        If Trim(txtLastName.Text) = "" Then Err.SetError(txtLastName, "Cannot leave this Field blank") : Return False
+        If cmbDesignation.SelectedIndex <= 0 Then Err.SetError(cmbDesignation, "Cannot leave this Field blank") : Return False
+        If cmbSpeciality.SelectedIndex <= 0 Then Err.SetError(cmbSpeciality, "Cannot leave this Field blank") : Return False
+        If CmbFrom.SelectedIndex <= 0 Then Err.SetError(CmbFrom, "Cannot leave this Field blank") : Return False
+        If CmbTo.SelectedIndex <= 0 Then Err.SetError(CmbTo, "Cannot leave this Field blank") : Return False
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Values of the EMPLOYEES columns, in the order Save and Edit name them. emp_appointment is the
+    ''' interval's index (0-4) and emp_dayoff the "|"-joined indexes of the days off (0 = Saturday), as
+    ''' FrmAPP_Info reads them.
+    ''' </summary>
+    Private Sub DoctorParams()
+        Dim DayOff As String = ""
+        For Each i As Integer In clbWeekdayOff.CheckedIndices
+            DayOff &= IIf(DayOff = "", "", "|") & i
+        Next
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@first", Trim(txtFirstname.Text))
+        cmd.Parameters.AddWithValue("@last", Trim(txtLastName.Text))
+        cmd.Parameters.AddWithValue("@desig", GetItemData(cmbDesignation))
+        cmd.Parameters.AddWithValue("@dept", GetItemData(cmbSpeciality))
+        cmd.Parameters.AddWithValue("@start", Format(dtpStartTime.Value, "HH:mm"))
+        cmd.Parameters.AddWithValue("@close", Format(dtpClosingTime.Value, "HH:mm"))
+        cmd.Parameters.AddWithValue("@app", cmbAppontment.SelectedIndex)
+        cmd.Parameters.AddWithValue("@from", CmbFrom.Text)
+        cmd.Parameters.AddWithValue("@to", CmbTo.Text)
+        cmd.Parameters.AddWithValue("@dayoff", DayOff)
+        cmd.Parameters.AddWithValue("@npi", Trim(txtNPI.Text))
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        If DoctorValid() = False Then Exit Sub
+        State()
+        DoctorParams()
+        cmd.CommandText = "Insert into EMPLOYEES(emp_firstname,emp_lastname,emp_designation,emp_dept,emp_starttime,emp_closetime,emp_appointment,emp_Break_from,emp_Break_to,emp_dayoff,Emp_NPI) values(?,?,?,?,?,?,?,?,?,?,?)"
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        MsgBox(msgSuccess, , msgTitle)
+        clearMe()
+        LoadDoctors()
+        subGridView()
+    End Sub
+
+    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
+        If DoctorValid() = False Then Exit Sub
+        State()
+        DoctorParams()
+        cmd.Parameters.AddWithValue("@empId", empID)
+        cmd.CommandText = "Update EMPLOYEES set emp_firstname=?,emp_lastname=?,emp_designation=?,emp_dept=?,emp_starttime=?,emp_closetime=?,emp_appointment=?,emp_Break_from=?,emp_Break_to=?,emp_dayoff=?,Emp_NPI=? where empId=?"
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        MsgBox(msgEdited, , msgTitle)
+        clearMe()
+        LoadDoctors()
+        subGridView()
+    End Sub
+
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
+        If empID = 0 Then Exit Sub
+        If MsgBox(msgDeleteCo, MsgBoxStyle.YesNo, msgTitle) = MsgBoxResult.Yes Then
+            State()
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("@empId", empID)
+            cmd.CommandText = "Delete from EMPLOYEES where empId=?"
+            cmd.ExecuteNonQuery()
+            cmd.Parameters.Clear()
+            MsgBox(msgDeleted, , msgTitle)
+            clearMe()
+            LoadDoctors()
+            subGridView()
+        End If
+    End Sub
+
+    Private Sub gridDoctorStuff_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridDoctorStuff.CellClick
+        Try
+            empID = CInt(gridDoctorStuff.Rows(gridDoctorStuff.CurrentCell.RowIndex).Cells(0).Value)
+            ShowDoctor()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads employee empID into the Data tab for Edit or Delete. The interval is set before the
+    ''' times, whose change rebuilds the break slots with it.
+    ''' </summary>
+    Private Sub ShowDoctor()
+        Try
+            clearMe()
+            State()
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("@empId", empID)
+            cmd.CommandText = "select * from EMPLOYEES where empId=?"
+            Dr = cmd.ExecuteReader
+            cmd.Parameters.Clear()
+            Dr.Read()
+            txtFirstname.Text = Dr("emp_firstname").ToString
+            txtLastName.Text = Dr("emp_lastname").ToString
+            SelectCombo(cmbDesignation, Dr("emp_designation"))
+            SelectCombo(cmbSpeciality, Dr("emp_dept"))
+            txtNPI.Text = Dr("Emp_NPI").ToString
+            For Each d As String In Split(Dr("emp_dayoff").ToString, "|")
+                If IsNumeric(d) Then clbWeekdayOff.SetItemChecked(d, True)
+            Next
+            cmbAppontment.SelectedIndex = Dr("emp_appointment")
+            If Not IsDBNull(Dr("emp_starttime")) Then dtpStartTime.Value = Dr("emp_starttime")
+            If Not IsDBNull(Dr("emp_closetime")) Then dtpClosingTime.Value = Dr("emp_closetime")
+            If Not IsDBNull(Dr("emp_Break_from")) Then CmbFrom.SelectedIndex = CmbFrom.FindStringExact(Format(Dr("emp_Break_from"), "HH:mm"))
+            If Not IsDBNull(Dr("emp_Break_to")) Then CmbTo.SelectedIndex = CmbTo.FindStringExact(Format(Dr("emp_Break_to"), "HH:mm"))
+            Dr.Close()
+        Catch ex As Exception
+        End Try
+        cmdSave.Enabled = False
+        cmdEdit.Enabled = True
+        cmdDelete.Enabled = True
+    End Sub
+
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
+        subGridView()
+    End Sub
+
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
+        ReportState()
+        Gs_SelectionFormula = ""
+        Gd_Report = ReportsType.DoctorList
+        frmReport.Show()
     End Sub
 
 End Class

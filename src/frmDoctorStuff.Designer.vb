@@ -1303,6 +1303,7 @@ Partial Class frmDoctorStuff
         '
         'GrdHolidays
         '
+        Me.GrdHolidays.AllowUserToAddRows = False
         Me.GrdHolidays.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.GrdHolidays.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.GrdHolidays.Location = New System.Drawing.Point(-1, 2)
