@@ -457,7 +457,9 @@ Partial Public Class frmProducts
 #End Region
 
     Private Sub tvExpenses_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvExpenses.AfterSelect
-
+        catId = Val(e.Node.Name)
+        catName.Text = e.Node.FullPath
+        tvExpenses.Visible = False
     End Sub
 
     ''' <summary>
@@ -530,6 +532,255 @@ Partial Public Class frmProducts
         End While
         cmd.Parameters.Clear()
         catIds = ids.ToArray
+    End Sub
+
+    Private Sub frmProducts_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FormValidate(Me)
+        cmdClear.BackColor = colors.cmd_clear
+        cmdSave.BackColor = colors.cmd_save
+        cmdEdit.BackColor = colors.cmd_edit
+        cmdclose.BackColor = colors.cmd_close
+        cmdDelete.BackColor = colors.cmd_delete
+        cmdPrint.BackColor = colors.cmd_print
+        cmdSearch.BackColor = colors.cmd_search
+        LoadCombo(CmbForm, "Form", "select Form_Id as code,Form_Name as name from Form", "-Select-", 0)
+        LoadCombo(cmbseform, "Form", "select Form_Id as code,Form_Name as name from Form", "-Select-", 0)
+        LoadComboAdd(CmbManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", "-Add New-", 0)
+        LoadCombo(CmbSeManufacturer, "Manufacturer", "select Manufacturer_Id as code,Manufacturer as name from Manufacturer Order by Manufacturer", "-Select-", 0)
+        LoadComboAdd(cmbSupplier, "Suppliers", "select SupId as code,Sup_name as name from Suppliers order by Sup_name", "-Select-", "-Add New-", 0)
+        LoadCombo(seCmbSupplier, "Suppliers", "select SupId as code,Sup_name as name from Suppliers order by Sup_name", "-Select-", 0)
+        cmbGroupBy.SelectedIndex = 0
+        LoadTree(tvExpenses)
+        LoadTree(setvExp)
+        pPoss.Visible = False
+        gridResult.Visible = False
+        lbexit.Visible = False
+        AutoCompleteGeneric()
+        clearMe()
+        SubProduct()
+    End Sub
+
+    Private Sub frmProducts_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    End Sub
+
+    ''' <summary>
+    ''' Fills a category tree from Pharmacy_CATEGORY: each category under its ParentID (0: a root).
+    ''' A node's Name is its CatId and its FullPath the category path "root/.../leaf".
+    ''' </summary>
+    Private Sub LoadTree(ByVal tv As TreeView)
+        tv.Nodes.Clear()
+        tv.PathSeparator = "/"
+        State()
+        cmd.CommandText = "select CatId, ParentID, Exp_Name from Pharmacy_CATEGORY order by Exp_Name"
+        Dr = cmd.ExecuteReader
+        nodesCount = -1
+        While Dr.Read
+            nodesCount += 1
+            ReDim Preserve nodesID(nodesCount), nodesParentID(nodesCount), nodesText(nodesCount)
+            nodesID(nodesCount) = Dr!CatId
+            nodesParentID(nodesCount) = Val(Dr!ParentID & "")
+            nodesText(nodesCount) = Dr!Exp_Name & ""
+        End While
+        Dr.Close()
+        AddNodes(tv.Nodes, 0)
+    End Sub
+
+    Private Sub AddNodes(ByVal nodes As TreeNodeCollection, ByVal pId As Integer)
+        For i As Integer = 0 To nodesCount
+            If nodesParentID(i) = pId Then AddNodes(nodes.Add(nodesID(i), nodesText(i)).Nodes, nodesID(i))
+        Next
+    End Sub
+
+    Private Sub cmdCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCat.Click
+        tvExpenses.Visible = Not tvExpenses.Visible
+    End Sub
+
+    Private Sub secmdCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles secmdCat.Click
+        setvExp.Visible = Not setvExp.Visible
+    End Sub
+
+    Private Sub setvExp_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles setvExp.AfterSelect
+        seCat = Val(e.Node.Name)
+        secatN.Text = e.Node.FullPath
+        setvExp.Visible = False
+    End Sub
+
+    Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
+        SubProduct()
+    End Sub
+
+    Private Sub cmdClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
+        clearMe()
+    End Sub
+
+    Private Sub cmdclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdclose.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Live lookup under the search box: gridResult lists the products whose name starts with the
+    ''' text, in the columns gridResult_CellClick reads (0 id, 2 name, 8 Form_Id, 9 Cat_Id, 10 date).
+    ''' The name that a pick writes into the box (clickS) opens no new lookup.
+    ''' </summary>
+    Private Sub txtseProduct_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtseProduct.TextChanged
+        If clickS Then
+            clickS = False
+            Exit Sub
+        End If
+        pPoss.Visible = True
+        gridResult.Visible = True
+        lbexit.Visible = True
+        State()
+        ds.Tables.Clear()
+        cmd.Parameters.Clear()
+        cmd.CommandText = "select Product_Id, Generic, Item_Name as Product, Item_stregnth, Item_size, Manufacturer_Id, Sup_Id, Retail_Price, Form_Id, Cat_Id, Item_Date from Products where Item_Name like ? order by Item_Name"
+        cmd.Parameters.AddWithValue("@name", Trim(txtseProduct.Text) & "%")
+        ad.SelectCommand = cmd
+        ad.Fill(ds, "Result")
+        cmd.Parameters.Clear()
+        gridResult.DataSource = ds.Tables("Result")
+        For Each c As DataGridViewColumn In gridResult.Columns
+            c.Visible = (c.Index = 2)
+        Next
+    End Sub
+
+    ''' <summary>The product fields in the order of the insert and update below.</summary>
+    Private Sub ProductParams()
+        cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("@name", Trim(txtProduct.Text))
+        cmd.Parameters.AddWithValue("@generic", Trim(TxtGeneric.Text))
+        cmd.Parameters.AddWithValue("@form", GetItemData(CmbForm, -1))
+        cmd.Parameters.AddWithValue("@cat", catId)
+        cmd.Parameters.AddWithValue("@sup", GetItemData(cmbSupplier, -1))
+        cmd.Parameters.AddWithValue("@manu", GetItemData(CmbManufacturer, -1))
+        cmd.Parameters.AddWithValue("@strength", Trim(txtStrength.Text))
+        cmd.Parameters.AddWithValue("@size", Trim(txtSize.Text))
+        cmd.Parameters.AddWithValue("@price", Val(txtPrice.Text))
+        cmd.Parameters.AddWithValue("@retail", Val(txtRetail.Text))
+        cmd.Parameters.AddWithValue("@dosage", txtdosage.Text)
+        cmd.Parameters.AddWithValue("@limit", Val(txtlimit.Text))
+        cmd.Parameters.AddWithValue("@date", DtpManu.Value.Date)
+    End Sub
+
+    ''' <summary>Category, product name and form are required.</summary>
+    Private Function ProductValid() As Boolean
+        errProviderCat.Clear()
+        If catId = 0 Then
+            errProviderCat.SetError(catName, "Select a Category")
+        ElseIf Trim(txtProduct.Text) = "" Then
+            errProviderCat.SetError(txtProduct, "Cannot leave this Field blank")
+        ElseIf CmbForm.SelectedIndex < 1 Then
+            errProviderCat.SetError(CmbForm, "Select a Form")
+        Else
+            Return TextValidation(Me)
+        End If
+        Return False
+    End Function
+
+    ''' <summary>A product made a charge gets a Treatments row of charge type 3 at its retail price.</summary>
+    Private Sub AddCharge(ByVal id As Integer)
+        cmd.Parameters.Clear()
+        cmd.CommandText = "insert into Treatments(treat_name,treat_price,Charge_Id,Product_Id,Companies,Insurances) values (?,?,3,?,'','')"
+        cmd.Parameters.AddWithValue("@name", Trim(txtProduct.Text))
+        cmd.Parameters.AddWithValue("@price", Val(txtRetail.Text))
+        cmd.Parameters.AddWithValue("@id", id)
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+    End Sub
+
+    Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
+        If Not ProductValid() Then Exit Sub
+        State()
+        ProductParams()
+        cmd.CommandText = "insert into Products (Item_Name,Generic,Form_Id,Cat_Id,Sup_Id,Manufacturer_Id,Item_stregnth,Item_size,Price,Retail_Price,Dosage,[Limit],Item_Date) values (?,?,?,?,?,?,?,?,?,?,?,?,?)"
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        cmd.CommandText = "select max(Product_Id) from Products"
+        If CheckBox1.Checked Then AddCharge(cmd.ExecuteScalar)
+        MsgBox(msgSuccess, MsgBoxStyle.OkOnly, msgTitle)
+        clearMe()
+        SubProduct()
+        AutoCompleteGeneric()
+    End Sub
+
+    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
+        If Product_Id = 0 Or Not ProductValid() Then Exit Sub
+        State()
+        ProductParams()
+        cmd.Parameters.AddWithValue("@id", Product_Id)
+        cmd.CommandText = "update Products set Item_Name=?,Generic=?,Form_Id=?,Cat_Id=?,Sup_Id=?,Manufacturer_Id=?,Item_stregnth=?,Item_size=?,Price=?,Retail_Price=?,Dosage=?,[Limit]=?,Item_Date=? where Product_Id=?"
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        If IsChargeP Then
+            cmd.CommandText = "update Treatments set treat_price=? where Charge_Id=3 and Product_Id=?"
+            cmd.Parameters.AddWithValue("@price", Val(txtRetail.Text))
+            cmd.Parameters.AddWithValue("@id", Product_Id)
+            cmd.ExecuteNonQuery()
+            cmd.Parameters.Clear()
+        ElseIf CheckBox1.Checked Then
+            AddCharge(Product_Id)
+        End If
+        MsgBox(msgEdited, MsgBoxStyle.OkOnly, msgTitle)
+        clearMe()
+        SubProduct()
+        AutoCompleteGeneric()
+    End Sub
+
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
+        If Product_Id = 0 Then Exit Sub
+        If MsgBox(msgDeleteCo, MsgBoxStyle.YesNo + MsgBoxStyle.Question, msgTitle) = MsgBoxResult.Yes Then
+            State()
+            cmd.Parameters.Clear()
+            cmd.Parameters.AddWithValue("@id", Product_Id)
+            cmd.CommandText = "delete from Treatments where Charge_Id=3 and Product_Id=?"
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "delete from Products where Product_Id=?"
+            cmd.ExecuteNonQuery()
+            cmd.Parameters.Clear()
+            MsgBox(msgDeleted, MsgBoxStyle.OkOnly, msgTitle)
+            clearMe()
+            SubProduct()
+            AutoCompleteGeneric()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A listed product is read back into the fields for Edit or Delete; its category shows as
+    ''' its path in the tree.
+    ''' </summary>
+    Private Sub ProductGridView_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ProductGridView.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        clearMe()
+        Product_Id = ProductGridView.Rows(e.RowIndex).Cells(0).Value
+        State()
+        cmd.Parameters.Clear()
+        cmd.CommandText = "select * from Products where Product_Id=?"
+        cmd.Parameters.AddWithValue("@id", Product_Id)
+        Dr = cmd.ExecuteReader
+        Dr.Read()
+        txtProduct.Text = Dr!Item_Name & ""
+        TxtGeneric.Text = Dr!Generic & ""
+        SelectCombo(CmbForm, Dr!Form_Id, "")
+        SelectCombo(CmbManufacturer, Dr!Manufacturer_Id, "")
+        SelectCombo(cmbSupplier, Dr!Sup_Id, "")
+        txtStrength.Text = Dr!Item_stregnth & ""
+        txtSize.Text = Dr!Item_size & ""
+        OLDPRICE = Val(Dr!Price & "")
+        txtPrice.Text = Dr!Price & ""
+        txtRetail.Text = Dr!Retail_Price & ""
+        txtdosage.Text = Dr!Dosage & ""
+        txtlimit.Text = Dr!Limit & ""
+        catId = Val(Dr!Cat_Id & "")
+        Dr.Close()
+        Dim node() As TreeNode = tvExpenses.Nodes.Find(catId, True)
+        catName.Text = If(node.Length > 0, node(0).FullPath, "")
+        cmd.CommandText = "select count(*) from Treatments where Charge_Id=3 and Product_Id=?"
+        IsChargeP = cmd.ExecuteScalar > 0
+        cmd.Parameters.Clear()
+        CheckBox1.Checked = IsChargeP
+        cmdSave.Enabled = False
+        cmdEdit.Enabled = True
+        cmdDelete.Enabled = True
     End Sub
 
 End Class

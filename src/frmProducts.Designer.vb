@@ -631,6 +631,7 @@ Partial Class frmProducts
         '
         'gridResult
         '
+        Me.gridResult.AllowUserToAddRows = False
         Me.gridResult.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.gridResult.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.gridResult.Location = New System.Drawing.Point(3, 3)

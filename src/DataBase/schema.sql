@@ -539,7 +539,8 @@ CREATE TABLE Manufacturer (
 
 CREATE TABLE Pharmacy_CATEGORY (
   CatId INTEGER PRIMARY KEY AUTOINCREMENT,
-  Exp_Name TEXT
+  Exp_Name TEXT,
+  ParentID INTEGER DEFAULT 0
 );
 
 CREATE TABLE Suppliers (
@@ -564,7 +565,10 @@ CREATE TABLE Products (
   Manufacturer_Id INTEGER DEFAULT 0,
   Quantity INTEGER DEFAULT 0,
   [Limit] INTEGER DEFAULT 0,
-  Retail_Price DOUBLE DEFAULT 0
+  Retail_Price DOUBLE DEFAULT 0,
+  Price DOUBLE DEFAULT 0,
+  Dosage TEXT,
+  Item_Date DATETIME
 );
 
 CREATE TABLE Stock (
