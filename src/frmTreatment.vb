@@ -486,4 +486,120 @@ Partial Public Class frmTreatment
         gridTreatment.Columns(3).HeaderCell.Value = "Price"
     End Sub
 
+    Private Sub frmTreatment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        cmdClear.BackColor = colors.cmd_clear
+        cmdSave.BackColor = colors.cmd_save
+        cmdEdit.BackColor = colors.cmd_edit
+        cmdClose.BackColor = colors.cmd_close
+        cmdDelete.BackColor = colors.cmd_delete
+        cmdPrint.BackColor = colors.cmd_print
+        ' Item 0 of the specialty list is "All" (code 0): a T_S_Id that starts with 0 checks them all.
+        LoadCombo(clbSpiciality, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS where SType=" & SType & " order by dept_name", "All", 0)
+        LoadCombo(cmbSeSpeciality, "DEPARTMENTS", "select deptId as code,dept_name as name from DEPARTMENTS where SType=" & SType & " order by dept_name", "-Select-", 0)
+        LoadCombo(cmbLab, "LabTest", "select Id as code,LabTest as name from LabTest order by LabTest", "-Select-", 0)
+        LoadCombo(cmbSeLab, "LabTest", "select Id as code,LabTest as name from LabTest order by LabTest", "-Select-", 0)
+        LoadCombo(cmbVaccination, "Vaccination", "select VaccinationId as code,Vaccination_name as name from Vaccination order by Vaccination_name", "-Select-", 0)
+        LoadCombo(cmbSeVaccination, "Vaccination", "select VaccinationId as code,Vaccination_name as name from Vaccination order by Vaccination_name", "-Select-", 0)
+        LoadCombo(CmbProduct, "Products", "select Product_Id as code,Item_name as name from Products order by Item_name", "-Select-", 0)
+        LoadCombo(cmbIns, "Patient_Insurances", "select InsId as code,Ins_name as name from Patient_Insurances order by Ins_name", "-Select-", 0)
+        LoadCombo(cmbSeIns, "Patient_Insurances", "select InsId as code,Ins_name as name from Patient_Insurances order by Ins_name", "-Select-", 0)
+        LoadCombo(ClbIns, "Patient_Insurances", "select InsId as code,Ins_name as name from Patient_Insurances order by Ins_name", "", 0)
+        LoadCombo(cmbGroups, "groubs", "select groub_id as code,groub_name as name from groubs order by groub_name", "-Select-", 0)
+        LoadCombo(cmbSeGroups, "groubs", "select groub_id as code,groub_name as name from groubs order by groub_name", "-Select-", 0)
+        LoadCombo(ClbCompany, "groubs", "select groub_id as code,groub_name as name from groubs order by groub_name", "", 0)
+        cmbCharge.SelectedIndex = 0
+        ' Fills cmbseTreatment (cmbSeCharge_SelectedIndexChanged).
+        cmbSeCharge.SelectedIndex = 0
+        clearMe()
+    End Sub
+
+    Private Sub cmdClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
+        clearMe()
+        For i As Object = 0 To clbSpiciality.Items.Count - 1
+            clbSpiciality.SetItemChecked(i, False)
+        Next i
+    End Sub
+
+    ''' <summary>Codes of the checked items, comma-separated ("" when none is checked).</summary>
+    Private Function CheckedCodes(ByVal clb As CheckedListBox) As String
+        Dim s As String = ""
+        For i As Integer = 0 To clb.CheckedIndices.Count - 1
+            s = s & GetItemData(clb, clb.CheckedIndices(i)) & ","
+        Next
+        If s <> "" Then s = s.Substring(0, s.Length - 1)
+        Return s
+    End Function
+
+    ''' <summary>
+    ''' Writes the form back into the chosen charge (treatmentID) with the prices worked out as Save
+    ''' does, and rewrites its specialty, insurance and company link rows.
+    ''' </summary>
+    Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
+        If treatmentID = 0 Then Exit Sub
+        If Not TextValidation(Me) Then Exit Sub
+        Dim st As String = ""
+        Dim j, Comp, g As Integer
+        Select Case cmbCharge.SelectedIndex
+            Case 0
+                If Trim(txtTreatment.Text) = "" Then
+                    Err.SetError(txtTreatment, "Cannot leave this Field blank")
+                    Exit Sub
+                End If
+                st = txtTreatment.Text
+            Case 1
+                j = GetItemData(cmbLab, -1)
+            Case 2
+                Comp = GetItemData(cmbVaccination, -1)
+            Case 3
+                g = GetItemData(CmbProduct, -1)
+        End Select
+        If Trim(txtPrice.Text) = "" Then
+            Err.SetError(txtPrice, "Cannot leave this Field blank")
+            Exit Sub
+        End If
+        Dim spec As String = CheckedCodes(clbSpiciality)
+        If spec = "" Then
+            Err.SetError(clbSpiciality, "Select an Item")
+            Exit Sub
+        End If
+        Err.Clear()
+        Dim cid As String = IIf(cbInsPrice.Checked, CheckedCodes(ClbIns), "")
+        Dim cdb As String = IIf(cbGroups.Checked, CheckedCodes(ClbCompany), "")
+        Dim Price, InsPrice, InsPercent, GroPrice, GroPercent As Double
+        Price = Val(txtPrice.Text)
+        If cbInsPrice.Checked Then InsPrice = Val(txtInsPrice.Text) : InsPercent = Val(txtInsPercent.Text)
+        If cbGroups.Checked Then GroPrice = Val(txtGroPrice.Text) : GroPercent = Val(txtGroPercent.Text)
+        State()
+        cmd.Parameters.Clear()
+        cmd.CommandText = "update Treatments set treat_name=?,treat_price=?,inscompany=?,insPrice=?,insPercent=?,insAll=?,gropCo=?,gropPrice=?,groupPercent=?,groupAll=?,T_S_Id=?,Ins=?,Grp=?,Charge_Id=?,Lab_Id=?,Vaccination_Id=?,Product_Id=?,Code=?,companies=?,Insurances=? where treatId=?"
+        For Each v As Object In New Object() {Trim(st), Price, GetItemData(cmbIns, -1), InsPrice, InsPercent, IIf(cbInsAll.Checked, 1, 0), GetItemData(cmbGroups, -1), GroPrice, GroPercent, IIf(cbGroupsAll.Checked, 1, 0), spec, _
+                IIf(InsPercent <> 0, Price * ((100 - InsPercent) / 100), InsPrice), IIf(GroPercent <> 0, Price * ((100 - GroPercent) / 100), GroPrice), cmbCharge.SelectedIndex, j, Comp, g, Trim(Txtcode.Text), cdb, cid, treatmentID}
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        cmd.ExecuteNonQuery()
+        cmd.Parameters.Clear()
+        For Each t As String In New String() {"Treate_Spec", "Treate_Insurance", "Treate_Company"}
+            cmd.CommandText = "delete from " & t & " where Treate_Id=" & treatmentID
+            cmd.ExecuteNonQuery()
+        Next
+        For Each id As String In Split(spec, ",")
+            cmd.CommandText = "Insert into Treate_Spec(Treate_Id,Spec_Id) values(" & treatmentID & "," & id & ")"
+            cmd.ExecuteNonQuery()
+        Next
+        If cid <> "" Then
+            For Each id As String In Split(cid, ",")
+                cmd.CommandText = "Insert into Treate_Insurance(Treate_Id,Ins_Id) values(" & treatmentID & "," & id & ")"
+                cmd.ExecuteNonQuery()
+            Next
+        End If
+        If cdb <> "" Then
+            For Each id As String In Split(cdb, ",")
+                cmd.CommandText = "Insert into Treate_Company(Treate_Id,Company_Id) values(" & treatmentID & "," & id & ")"
+                cmd.ExecuteNonQuery()
+            Next
+        End If
+        MsgBox(msgEdited, MsgBoxStyle.OkOnly, msgTitle)
+        clearMe()
+    End Sub
+
 End Class
