@@ -141,7 +141,7 @@ Public Class frmnewPatPhoto
 
 
         ' When the database is not in the default location, pathpat becomes appPath minus its last
-        ' two segments. "D:\App\DataBase\Clinic08.mdb" gives "D:\App\". Empty segments add a "\",
+        ' two segments. "D:\App\DataBase\HOSPITAL08.mdb" gives "D:\App\". Empty segments add a "\",
         ' so "\\srv\share\DB\x.mdb" gives "\\srv\share\".
         If appPath <> System.AppDomain.CurrentDomain.BaseDirectory + "DataBase\HOSPITAL08.mdb" Then
             Dim ajz = Split(appPath, "\")
@@ -155,9 +155,9 @@ Public Class frmnewPatPhoto
             pathpat = ff
         End If
 
-        ' String.Replace is case-sensitive. Only an exact "Clinic08.mdb" in the path becomes
-        ' "Image", so "D:\App\DataBase\Clinic08.mdb" gives "D:\App\DataBase\Image".
-        PICPath = appPath.Replace("Clinic08.mdb", "Image")
+        ' String.Replace is case-sensitive. Only an exact "HOSPITAL08.mdb" in the path becomes
+        ' "Image", so "D:\App\DataBase\HOSPITAL08.mdb" gives "D:\App\DataBase\Image".
+        PICPath = appPath.Replace("HOSPITAL08.mdb", "Image")
         ' The two leading entries set the rules used elsewhere: index 0 ("-Select-") means no
         ' doctor, and index 1 ("-Add New-") opens frmDoctorStuff.
         LoadComboAdd(cmbdoctor, "EMPLOYEES", "select empId as code,emp_firstname+' '+emp_lastname as name from EMPLOYEES where emp_designation<>2  order by emp_firstname", "-Select-", "-Add New-", 0)
