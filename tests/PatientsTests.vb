@@ -1,0 +1,111 @@
+Imports System.Reflection
+Imports WelraNor
+
+''' <summary>
+''' Patients: the trial cap of the Patient File, a visit in the Patient Medical Record and a record
+''' in Photo Record &amp; X-ray, through the screens Main opens.
+''' </summary>
+Public Class PatientsTests
+
+    Private Shared Function IndexOf(list As Object, text As String) As Integer
+        Dim items As IList = list.Items
+        For i As Integer = 0 To items.Count - 1
+            If items(i).ToString() = text Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Raises a grid's CellClick on a row, as a mouse click on it does.</summary>
+    Private Shared Sub ClickRow(g As DataGridView, row As Integer)
+        g.CurrentCell = g.Rows(row).Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, row)})
+        Pump()
+    End Sub
+
+    Private Shared Sub AddPatient(regno As String, first As String)
+        Query("insert into PATIENT_DETAILS (patient_regno, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_title) values ('" & regno & "', '" & first & "', '', 'SMITH', '0501', 1, 1)")
+    End Sub
+
+    <Fact>
+    Public Sub TrialRefusesTheEleventhPatient()
+        Dim m = StartMain()
+        ' The walk-in "Public" patient and nine more make ten rows.
+        For i = 1 To 9
+            AddPatient(CStr(i), "P" & i)
+        Next
+        m.PatientFileToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPatFile
+        f.cmbTitle.SelectedIndex = IndexOf(f.cmbTitle, "Mr.")
+        f.txtFirstname.Text = "ANNA"
+        f.txtLastName.Text = "Smith"
+        f.cmbSex.SelectedIndex = IndexOf(f.cmbSex, "Male")
+        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, "Administrator ")
+        f.txtMobile.Text = "0551234"
+        f.clbDisease.SetItemChecked(IndexOf(f.clbDisease, "None"), True)
+        Answers.Enqueue("No")
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Contains(Messages, Function(s) s.StartsWith("Only 10 Records"))
+        Assert.Equal(10L, Scalar("select count(*) from PATIENT_DETAILS"))
+        Assert.Equal(0L, Scalar("select count(*) from PATIENT_DETAILS where patient_firstname='ANNA'"))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub MedicalRecordSavesAVisitForThePickedPatient()
+        Dim m = StartMain()
+        AddPatient("11", "ANNA")
+        Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
+        m.PatientMedicalRecordToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPatMedical
+        f.txtPatient.Text = "SMI"
+        Pump()
+        ClickRow(f.gridResult, 0)
+        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, "Administrator ")
+        f.txtWeight.Text = "70"
+        f.txtCompla.Text = "COUGH"
+        f.txtPrescri.Text = "SYRUP"
+        f.txtblood.Text = "A+"
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Contains(RMadule.msgSuccess, Messages)
+        Dim row = Query("select rx_patient, rx_doctor, rx_weight, rx_complaints, rx_pres from rx").Rows(0)
+        Assert.Equal(id, CLng(row("rx_patient")))
+        Assert.Equal(1L, CLng(row("rx_doctor")))
+        Assert.Equal(70.0, CDbl(row("rx_weight")))
+        Assert.Equal("COUGH", row("rx_complaints"))
+        Assert.Equal("SYRUP", row("rx_pres"))
+        Assert.Equal("A+", Scalar("select patient_Blood from PATIENT_DETAILS where patientId=" & id))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub PhotoRecordSavesTheRowAndMakesThePatientsFolderUnderImage()
+        Dim m = StartMain()
+        AddPatient("11", "ANNA")
+        Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
+        Dim image = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "Image")
+        If IO.Directory.Exists(image) Then IO.Directory.Delete(image, True)
+        m.PatientsToolStripMenuItem1.PerformClick()
+        Pump()
+        Dim f = Forms.frmnewPatPhoto
+        f.txtPatient.Text = "SMI"
+        Pump()
+        ClickRow(f.gridResult, 0)
+        Dim name = Trim(f.txtPatient.Text)
+        f.cmbdoctor.SelectedIndex = IndexOf(f.cmbdoctor, "Administrator ")
+        f.txtNotes.Text = "CHEST X-RAY"
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Contains(RMadule.msgSuccess, Messages)
+        Dim row = Query("select patientId, doctorid, Notes from Rxphotos").Rows(0)
+        Assert.Equal(id, CLng(row("patientId")))
+        Assert.Equal(1L, CLng(row("doctorid")))
+        Assert.Equal("CHEST X-RAY", row("Notes"))
+        Assert.True(IO.Directory.Exists(IO.Path.Combine(image, "'1'", name)))
+        Assert.Empty(Errors)
+    End Sub
+
+End Class
