@@ -52,6 +52,53 @@ Public Class PatientsTests
         Assert.Empty(Errors)
     End Sub
 
+    ''' <summary>Opens Patient File and clicks the grid row of the patient with this file number.</summary>
+    Private Shared Function OpenOnPatient(m As WelraNor.Main, regno As String) As frmPatFile
+        m.PatientFileToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPatFile
+        Dim row = f.gridPatient.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = regno).Index
+        ClickRow(f.gridPatient, row)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub EditUpdatesTheLoadedPatientAndItsDiseases()
+        Dim m = StartMain()
+        AddPatient("11", "ANNA")
+        Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
+        Query("insert into patient_diseases (patientId, diseaseId) values (" & id & ", 28)")
+        Dim f = OpenOnPatient(m, "11")
+        Assert.Equal("ANNA", f.txtFirstname.Text)
+        f.cmbSex.SelectedIndex = IndexOf(f.cmbSex, "Female")
+        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, "Administrator ")
+        f.clbDisease.SetItemChecked(IndexOf(f.clbDisease, "None"), True)
+        f.txtFirstname.Text = "ANNE"
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Contains(RMadule.msgSuccess, Messages)
+        Assert.Equal("ANNE", Scalar("select patient_firstname from PATIENT_DETAILS where patientId=" & id))
+        Assert.Equal(1L, Scalar("select count(*) from patient_diseases where patientId=" & id))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesThePatientWithVisitsAndPhotoRecords()
+        Dim m = StartMain()
+        AddPatient("11", "ANNA")
+        Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
+        Query("insert into rx (rx_patient, rx_doctor) values (" & id & ", 1)")
+        Query("insert into Rxphotos (patientId, doctorid) values (" & id & ", 1)")
+        Dim f = OpenOnPatient(m, "11")
+        Answers.Enqueue("Yes")
+        f.cmdDelete.PerformClick()
+        Pump()
+        Assert.Equal(0L, Scalar("select count(*) from PATIENT_DETAILS where patientId=" & id))
+        Assert.Equal(0L, Scalar("select count(*) from rx"))
+        Assert.Equal(0L, Scalar("select count(*) from Rxphotos"))
+        Assert.Empty(Errors)
+    End Sub
+
     <Fact>
     Public Sub MedicalRecordSavesAVisitForThePickedPatient()
         Dim m = StartMain()
