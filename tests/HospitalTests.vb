@@ -14,8 +14,19 @@ Public Class HospitalTests
     End Sub
 
     Private Shared Sub Pick(ByVal c As ComboBox, ByVal text As String)
-        c.SelectedIndex = c.FindStringExact(text)
+        c.SelectedIndex = c.FindString(text)
+        Assert.True(c.SelectedIndex > 0, text)
         Pump()
+    End Sub
+
+    ''' <summary>Moves the pointer onto a grid cell and clicks it (sizes are in twips, 15 to a pixel).</summary>
+    Private Shared Sub ClickCell(ByVal grid As AxMSFlexGridLib.AxMSFlexGrid, ByVal row As Integer, ByVal col As Integer)
+        Dim x = grid.AutoScrollPosition.X + grid.ColWidth(col) \ 30, y = grid.AutoScrollPosition.Y + grid.RowHeight(row) \ 30
+        For c = 0 To col - 1 : x += grid.ColWidth(c) \ 15 : Next
+        For r = 0 To row - 1 : y += grid.RowHeight(r) \ 15 : Next
+        Raise(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
+        Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
     <Fact>
@@ -56,6 +67,43 @@ Public Class HospitalTests
             "where b.Bed_Name = 'Bed 7A' and r.Room_Name = 'Room 7' and w.Ward_Name = 'Ward C' and f.Floor_Name = 'First Floor' and d.Department = 'Cardiology'"))
         Dim shown = h.GrdBed.Rows.Cast(Of DataGridViewRow).Any(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Skip(2).Take(5).Select(Function(c) Convert.ToString(c.Value))) = "Cardiology|First Floor|Ward C|Room 7|Bed 7A")
         Assert.True(shown, "bed listed in the grid")
+        Assert.Empty(Errors)
+    End Sub
+    <Fact>
+    Public Sub AdmissionSavedForABedAndDayShowsOnTheBoard()
+        Dim m = StartMain()
+        Query("insert into DoctorDepartments (ID, Department) values (60, 'Surgery')")
+        Query("insert into Floors (Floor_Id, Floor_Name) values (1, 'Ground Floor')")
+        Query("insert into Wards (Ward_Id, Ward_Name, Floor_Id, DepartmentId) values (1, 'Ward A', 1, 60)")
+        Query("insert into Rooms (Room_Id, Room_Name, Ward_Id) values (1, 'Room 101', 1)")
+        Query("insert into Beds (Bed_Id, Bed_Name, Room_Id) values (1, 'Bed 1', 1)")
+        Query("insert into PATIENT_DETAILS (patientId, patient_regno, patient_title, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_disease, patient_status) " &
+              "values (5, '100', 1, 'John', 'K', 'Smith', '5550101', 1, '', 1)")
+        m.AdmissionToolStripMenuItem.PerformClick()
+        Pump(500)
+        Dim board = Forms.FrmAdmissionsSt
+        Dim grid = board.grd_Apps
+        For i = 1 To 4 : ClickCell(grid, 1, 1) : Next
+        Dim d = board.DtPicker.Value
+        ClickCell(grid, 5, 1)
+        Dim ap = Forms.frmAdmissionAp
+        Assert.True(ap.Visible)
+
+        ap.Txtpatient.Text = "John"
+        Pump()
+        ap.grdpatient.CurrentCell = ap.grdpatient.Rows(0).Cells(1)
+        Raise(ap.grdpatient, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+        Pick(ap.cmbDoctor, "Administrator")
+        Pick(ap.cmbStatus, "Booked")
+        ap.cmdSave.PerformClick()
+        Pump(500)
+
+        Assert.Contains("Data Saved Successfully .", Messages)
+        Dim row = Query("select Ad_patientId, Ad_doctor, Ad_status, Bed_Id, Room_Id, Ad_DateIn from Admission").Rows.Cast(Of DataRow).Single()
+        Assert.Equal("5|1|1|1|0", String.Join("|", row.ItemArray.Take(5)))
+        Assert.Equal(New Date(d.Year, d.Month, 5), CDate(row("Ad_DateIn")).Date)
+        Assert.True(ap.IsDisposed OrElse Not ap.Visible, "editor closed")
+        Assert.StartsWith("John K Smith", grid.TextMatrix(5, 1))
         Assert.Empty(Errors)
     End Sub
 End Class
