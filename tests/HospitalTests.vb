@@ -106,4 +106,22 @@ Public Class HospitalTests
         Assert.StartsWith("John K Smith", grid.TextMatrix(5, 1))
         Assert.Empty(Errors)
     End Sub
+    <Fact>
+    Public Sub InsuranceCompanyIsAddedAndListed()
+        Dim m = StartMain()
+        m.InsurancesToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmInsurance
+        f.txtCompanyName.Text = "Blue Shield"
+        Pick(f.cmbCountry, "None")
+        f.txtPhone.Text = "5550199"
+        f.txtemail.Text = "claims@blueshield.example"
+        f.cmdSave.PerformClick()
+        Pump()
+
+        Assert.Equal(1L, Scalar("select count(*) from Patient_Insurances where Ins_name = 'Blue Shield' and Ins_country = 1 and Ins_phoneno = '5550199' and Ins_email = 'claims@blueshield.example'"))
+        Assert.Equal("Blue Shield", f.gridInsurance.Rows(0).Cells(1).Value)
+        Assert.Equal("", f.txtCompanyName.Text)
+        Assert.Empty(Errors)
+    End Sub
 End Class
