@@ -124,4 +124,36 @@ Public Class HospitalTests
         Assert.Equal("", f.txtCompanyName.Text)
         Assert.Empty(Errors)
     End Sub
+    <Fact>
+    Public Sub ClaimIsSavedForAPatientWithItsServiceLine()
+        Dim m = StartMain()
+        Query("insert into PATIENT_DETAILS (patientId, patient_regno, patient_title, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_disease, patient_status) " &
+              "values (5, '100', 1, 'John', 'K', 'Smith', '5550101', 1, '', 1)")
+        m.ClaimToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmInsuraceClaim
+        Assert.True(f.Visible)
+        f.txtPatient.Text = "Smith"
+        Pump()
+        Dim row = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToInt32(r.Cells(0).Value) = 5)
+        f.DataGridView2.CurrentCell = row.Cells(1)
+        Raise(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(1, row.Index))
+        Pick(f.CmbDoctor, "Administrator")
+        f.CmdNext.PerformClick()
+        Pump()
+        f.txtServices1.Text = "Consultation"
+        f.txtCpt1.Text = "99213"
+        f.txtcharges1A1.Text = "120"
+        f.txtcharges1A2.Text = "50"
+        Pump()
+        Assert.Equal("120", f.txtTotal1.Text)
+        f.cmdSave.PerformClick()
+        Pump()
+
+        Assert.Contains(msgSuccess, Messages)
+        Assert.Equal(1L, Scalar("select count(*) from ClamInsurance where Clam_Patient = 5 and Clam_DocId = 1"))
+        Assert.Equal(1L, Scalar("select count(*) from ChargeClaim c join ClamInsurance i on i.Clam_Id = c.Clam_Id where c.Service = 'Consultation' and c.HcpCs = '99213' and c.charges1 = 120 and c.charges2 = 50"))
+        Assert.Equal(1, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Empty(Errors)
+    End Sub
 End Class
