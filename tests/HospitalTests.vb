@@ -125,7 +125,7 @@ Public Class HospitalTests
         Assert.Empty(Errors)
     End Sub
     <Fact>
-    Public Sub ClaimIsSavedForAPatientWithItsServiceLine()
+    Public Sub ClaimIsSavedForAPatientWithItsServiceLineAndPrinted()
         Dim m = StartMain()
         Query("insert into PATIENT_DETAILS (patientId, patient_regno, patient_title, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_disease, patient_status) " &
               "values (5, '100', 1, 'John', 'K', 'Smith', '5550101', 1, '', 1)")
@@ -154,6 +154,13 @@ Public Class HospitalTests
         Assert.Equal(1L, Scalar("select count(*) from ClamInsurance where Clam_Patient = 5 and Clam_DocId = 1"))
         Assert.Equal(1L, Scalar("select count(*) from ChargeClaim c join ClamInsurance i on i.Clam_Id = c.Clam_Id where c.Service = 'Consultation' and c.HcpCs = '99213' and c.charges1 = 120 and c.charges2 = 50"))
         Assert.Equal(1, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+
+        ' Print shows the saved claims in the claim form report.
+        f.cmdPrint.PerformClick()
+        Pump()
+        Assert.True(Forms.frmReport.Visible)
+        Assert.Equal("Health Insurance Claim Form Report", Forms.frmReport.Text)
+        Assert.Contains("Report: CrptClaim", Forms.frmReport.rptViewer.Text)
         Assert.Empty(Errors)
     End Sub
 End Class
