@@ -1,0 +1,166 @@
+Imports System.Reflection
+Imports WelraNor
+
+''' <summary>
+''' The hospital's own jobs: building its structure, admitting a patient to a bed from the admissions board,
+''' insurance companies and the CMS 1500 claim.
+''' </summary>
+Public Class HospitalTests
+
+    ''' <summary>Calls a control's protected On... method, as a user's click would.</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        Pump()
+    End Sub
+
+    Private Shared Sub Pick(ByVal c As ComboBox, ByVal text As String)
+        c.SelectedIndex = c.FindString(text)
+        Assert.True(c.SelectedIndex > 0, text)
+        Pump()
+    End Sub
+
+    ''' <summary>Moves the pointer onto a grid cell and clicks it (sizes are in twips, 15 to a pixel).</summary>
+    Private Shared Sub ClickCell(ByVal grid As AxMSFlexGridLib.AxMSFlexGrid, ByVal row As Integer, ByVal col As Integer)
+        Dim x = grid.AutoScrollPosition.X + grid.ColWidth(col) \ 30, y = grid.AutoScrollPosition.Y + grid.RowHeight(row) \ 30
+        For c = 0 To col - 1 : x += grid.ColWidth(c) \ 15 : Next
+        For r = 0 To row - 1 : y += grid.RowHeight(r) \ 15 : Next
+        Raise(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
+        Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+    End Sub
+
+    <Fact>
+    Public Sub HospitalStructureAddsADepartmentFloorWardRoomAndBed()
+        Dim m = StartMain()
+        m.HospitalStractureToolStripMenuItem.PerformClick()
+        Pump()
+        Dim h = Forms.FrmHosptal
+        Raise(h.PicAdDep, "OnClick", EventArgs.Empty)
+        h.TxtDepartment.Text = "Cardiology"
+        h.CmdSaveDepartment.PerformClick()
+        Pump()
+        Pick(h.CmbDepartment, "Cardiology")
+        Raise(h.PicAdFloor, "OnClick", EventArgs.Empty)
+        h.TxtFloor.Text = "First Floor"
+        h.CmdSaveFloor.PerformClick()
+        Pump()
+        Pick(h.CmbFloor, "First Floor")
+        Raise(h.PicAdWard, "OnClick", EventArgs.Empty)
+        h.TxtWard.Text = "Ward C"
+        Answers.Enqueue("No")
+        h.CmdSaveWard.PerformClick()
+        Pump()
+        Pick(h.CmbWard, "Ward C")
+        Raise(h.PicAdRoom, "OnClick", EventArgs.Empty)
+        h.TxtRoom.Text = "Room 7"
+        Answers.Enqueue("No")
+        h.CmdSaveRoom.PerformClick()
+        Pump()
+        Pick(h.CmbRoom, "Room 7")
+        h.TxtBed.Text = "Bed 7A"
+        Answers.Enqueue("No")
+        h.CmdSave.PerformClick()
+        Pump()
+
+        Assert.Equal(1L, Scalar("select count(*) from Beds b join Rooms r on r.Room_Id = b.Room_Id join Wards w on w.Ward_Id = r.Ward_Id " &
+            "join Floors f on f.Floor_Id = w.Floor_Id join DoctorDepartments d on d.ID = w.DepartmentId " &
+            "where b.Bed_Name = 'Bed 7A' and r.Room_Name = 'Room 7' and w.Ward_Name = 'Ward C' and f.Floor_Name = 'First Floor' and d.Department = 'Cardiology'"))
+        Dim shown = h.GrdBed.Rows.Cast(Of DataGridViewRow).Any(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Skip(2).Take(5).Select(Function(c) Convert.ToString(c.Value))) = "Cardiology|First Floor|Ward C|Room 7|Bed 7A")
+        Assert.True(shown, "bed listed in the grid")
+        Assert.Empty(Errors)
+    End Sub
+    <Fact>
+    Public Sub AdmissionSavedForABedAndDayShowsOnTheBoard()
+        Dim m = StartMain()
+        Query("insert into DoctorDepartments (ID, Department) values (60, 'Surgery')")
+        Query("insert into Floors (Floor_Id, Floor_Name) values (1, 'Ground Floor')")
+        Query("insert into Wards (Ward_Id, Ward_Name, Floor_Id, DepartmentId) values (1, 'Ward A', 1, 60)")
+        Query("insert into Rooms (Room_Id, Room_Name, Ward_Id) values (1, 'Room 101', 1)")
+        Query("insert into Beds (Bed_Id, Bed_Name, Room_Id) values (1, 'Bed 1', 1)")
+        Query("insert into PATIENT_DETAILS (patientId, patient_regno, patient_title, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_disease, patient_status) " &
+              "values (5, '100', 1, 'John', 'K', 'Smith', '5550101', 1, '', 1)")
+        m.AdmissionToolStripMenuItem.PerformClick()
+        Pump(500)
+        Dim board = Forms.FrmAdmissionsSt
+        Dim grid = board.grd_Apps
+        For i = 1 To 4 : ClickCell(grid, 1, 1) : Next
+        Dim d = board.DtPicker.Value
+        ClickCell(grid, 5, 1)
+        Dim ap = Forms.frmAdmissionAp
+        Assert.True(ap.Visible)
+
+        ap.Txtpatient.Text = "John"
+        Pump()
+        ap.grdpatient.CurrentCell = ap.grdpatient.Rows(0).Cells(1)
+        Raise(ap.grdpatient, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+        Pick(ap.cmbDoctor, "Administrator")
+        Pick(ap.cmbStatus, "Booked")
+        ap.cmdSave.PerformClick()
+        Pump(500)
+
+        Assert.Contains("Data Saved Successfully .", Messages)
+        Dim row = Query("select Ad_patientId, Ad_doctor, Ad_status, Bed_Id, Room_Id, Ad_DateIn from Admission").Rows.Cast(Of DataRow).Single()
+        Assert.Equal("5|1|1|1|0", String.Join("|", row.ItemArray.Take(5)))
+        Assert.Equal(New Date(d.Year, d.Month, 5), CDate(row("Ad_DateIn")).Date)
+        Assert.True(ap.IsDisposed OrElse Not ap.Visible, "editor closed")
+        Assert.StartsWith("John K Smith", grid.TextMatrix(5, 1))
+        Assert.Empty(Errors)
+    End Sub
+    <Fact>
+    Public Sub InsuranceCompanyIsAddedAndListed()
+        Dim m = StartMain()
+        m.InsurancesToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmInsurance
+        f.txtCompanyName.Text = "Blue Shield"
+        Pick(f.cmbCountry, "None")
+        f.txtPhone.Text = "5550199"
+        f.txtemail.Text = "claims@blueshield.example"
+        f.cmdSave.PerformClick()
+        Pump()
+
+        Assert.Equal(1L, Scalar("select count(*) from Patient_Insurances where Ins_name = 'Blue Shield' and Ins_country = 1 and Ins_phoneno = '5550199' and Ins_email = 'claims@blueshield.example'"))
+        Assert.Equal("Blue Shield", f.gridInsurance.Rows(0).Cells(1).Value)
+        Assert.Equal("", f.txtCompanyName.Text)
+        Assert.Empty(Errors)
+    End Sub
+    <Fact>
+    Public Sub ClaimIsSavedForAPatientWithItsServiceLineAndPrinted()
+        Dim m = StartMain()
+        Query("insert into PATIENT_DETAILS (patientId, patient_regno, patient_title, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_disease, patient_status) " &
+              "values (5, '100', 1, 'John', 'K', 'Smith', '5550101', 1, '', 1)")
+        m.ClaimToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmInsuraceClaim
+        Assert.True(f.Visible)
+        f.txtPatient.Text = "Smith"
+        Pump()
+        Dim row = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToInt32(r.Cells(0).Value) = 5)
+        f.DataGridView2.CurrentCell = row.Cells(1)
+        Raise(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(1, row.Index))
+        Pick(f.CmbDoctor, "Administrator")
+        f.CmdNext.PerformClick()
+        Pump()
+        f.txtServices1.Text = "Consultation"
+        f.txtCpt1.Text = "99213"
+        f.txtcharges1A1.Text = "120"
+        f.txtcharges1A2.Text = "50"
+        Pump()
+        Assert.Equal("120", f.txtTotal1.Text)
+        f.cmdSave.PerformClick()
+        Pump()
+
+        Assert.Contains(msgSuccess, Messages)
+        Assert.Equal(1L, Scalar("select count(*) from ClamInsurance where Clam_Patient = 5 and Clam_DocId = 1"))
+        Assert.Equal(1L, Scalar("select count(*) from ChargeClaim c join ClamInsurance i on i.Clam_Id = c.Clam_Id where c.Service = 'Consultation' and c.HcpCs = '99213' and c.charges1 = 120 and c.charges2 = 50"))
+        Assert.Equal(1, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+
+        ' Print shows the saved claims in the claim form report.
+        f.cmdPrint.PerformClick()
+        Pump()
+        Assert.True(Forms.frmReport.Visible)
+        Assert.Equal("Health Insurance Claim Form Report", Forms.frmReport.Text)
+        Assert.Contains("Report: CrptClaim", Forms.frmReport.rptViewer.Text)
+        Assert.Empty(Errors)
+    End Sub
+End Class
