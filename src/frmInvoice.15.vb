@@ -156,6 +156,18 @@ Partial Class frmInvoice
         pPoss.Visible = False
     End Sub
 
+    Private Sub gridResult_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gridResult.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        PatientId = gridResult.Rows(e.RowIndex).Cells(0).Value
+        PatId = PatientId
+        NowView = True
+        txtPatient.Text = gridResult.Rows(e.RowIndex).Cells(1).Value.ToString
+        NowView = False
+        Label68.Visible = False
+        gridResult.Visible = False
+        pPoss.Visible = False
+    End Sub
+
     Private Sub TextBox2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
         PASESR1()
 

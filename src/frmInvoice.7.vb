@@ -234,11 +234,11 @@ Partial Public Class frmInvoice
         NowView = True
         LoadOthers = 1
         CmbCharges.SelectedIndex = 0
+        NowView = False
         LoadTreatment(False)
         DropTemp()
         LoadGredT()
         txtFees.Text = ""
-        NowView = False
     End Sub
 
     Private Sub txtFees_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPaid.TextChanged, txtDiscount.TextChanged, txtFees.TextChanged

@@ -1,0 +1,76 @@
+Imports System.Reflection
+Imports WelraNor
+
+''' <summary>
+''' Invoices (Invoices menu, frmInvoice): create an invoice for a patient with a doctor and a charge,
+''' load it and record a payment, print it, and the trial cap.
+''' </summary>
+Public Class InvoiceTests
+
+    Private Const Charge As String = "INSERT INTO Treatments (treatId, Code, treat_name, treat_price, T_S_Id, Charge_Id, companies, Insurances) VALUES (5, '1', 'XRAY', 100, '9', 0, '', '')"
+    Private Const Patient As String = "INSERT INTO PATIENT_DETAILS (patientId, patient_regno, patient_firstname, patient_mi, patient_lastname, patient_doctor, patient_status) VALUES (10, 'R10', 'Ann', '', 'Lee', 1, 1)"
+
+    ''' <summary>StartMain, the given rows put into the database, then the form opened as Main's menu does.</summary>
+    Private Shared Function OpenInvoices(ByVal ParamArray seed() As String) As frmInvoice
+        Dim m = StartMain()
+        For Each s In seed
+            Query(s)
+        Next
+        m.InvoicesToolStripMenuItem2.PerformClick()
+        Pump()
+        Return Forms.frmInvoice
+    End Function
+
+    Private Shared Sub Click(ByVal g As DataGridView, ByVal row As Integer, ByVal col As Integer)
+        g.CurrentCell = g.Rows(row).Cells(col)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(col, row)})
+        Pump()
+    End Sub
+
+    ''' <summary>Finds patient Ann Lee by last name (the form's default), picks doctor Administrator, adds qty × XRAY, pays paid.</summary>
+    Private Shared Sub FillInvoice(ByVal f As frmInvoice, ByVal qty As String, ByVal paid As String)
+        f.txtPatient.Text = "Lee"
+        Pump()
+        Click(f.gridResult, 0, 1)
+        f.cmbDoctor.SelectedIndex = f.cmbDoctor.FindString("Administrator")
+        Pump()
+        f.CmbTreat.SelectedIndex = f.CmbTreat.FindStringExact("XRAY")
+        f.TxtAmount.Text = qty
+        Pump()
+        GetType(Label).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.LBLAdd, {EventArgs.Empty})
+        Pump()
+        f.txtPaid.Text = paid
+        f.cmbPayMode.SelectedIndex = f.cmbPayMode.FindStringExact("Cash")
+        Pump()
+    End Sub
+
+    <Fact>
+    Public Sub SaveInvoiceForPatientWithDoctorAndCharge()
+        Dim f = OpenInvoices(Charge, Patient)
+        FillInvoice(f, "2", "150")
+        Assert.Equal("200", f.txtFees.Text)
+        Assert.Equal("50", f.txtBalance.Text)
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
+        Dim inv = Query("SELECT * FROM invoices")
+        Assert.Equal(1, inv.Rows.Count)
+        Dim r = inv.Rows(0)
+        Assert.Equal(10L, CLng(r("inv_patientid")))
+        Assert.Equal(1L, CLng(r("inv_doctorid")))
+        Assert.Equal(200.0, CDbl(r("Inv_NetTotal")))
+        Assert.Equal(150.0, CDbl(r("inv_paid")))
+        Assert.Equal(50.0, CDbl(r("Inv_Balance")))
+        Assert.Equal(2L, CLng(r("inv_status")))
+        Dim t = Query("SELECT inv_treatid, inv_qty, inv_price FROM inv_treatments WHERE inv_id=" & r("inv_id"))
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(5L, CLng(t.Rows(0)("inv_treatid")))
+        Assert.Equal(2L, CLng(t.Rows(0)("inv_qty")))
+        Assert.Equal(100.0, CDbl(t.Rows(0)("inv_price")))
+        Assert.Equal(150.0, CDbl(Scalar("SELECT inv_pay_pat FROM inv_payments WHERE inv_id=" & r("inv_id"))))
+        Assert.Equal(200.0, CDbl(Scalar("SELECT inv_amount FROM inv_amounts WHERE inv_id=" & r("inv_id"))))
+        Assert.Contains(RMadule.msgSuccess, Messages)
+        Assert.Equal(1, f.gridViewInv.Rows.Count)
+    End Sub
+
+End Class
