@@ -73,4 +73,65 @@ Public Class InvoiceTests
         Assert.Equal(1, f.gridViewInv.Rows.Count)
     End Sub
 
+    ''' <summary>Saves a 2 × XRAY invoice for Ann Lee with 150 paid, then loads it back from the invoice list.</summary>
+    Private Shared Function SavedAndLoaded() As frmInvoice
+        Dim f = OpenInvoices(Charge, Patient)
+        FillInvoice(f, "2", "150")
+        f.cmdSave.PerformClick()
+        Pump()
+        Click(f.gridViewInv, 0, 0)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub PayTheBalanceOfALoadedInvoice()
+        Dim f = SavedAndLoaded()
+        Assert.Equal("Ann  Lee", f.txtPatient.Text)
+        Assert.Equal("50", f.txtBalance.Text)
+        Assert.Equal(1, f.GRDT.Rows.Count)
+        Assert.True(f.txtPaid.Enabled)
+        f.txtPaid.Text = "200"
+        Pump()
+        Assert.Equal("0", f.txtBalance.Text)
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
+        Assert.Contains(RMadule.msgEdited, Messages)
+        Dim r = Query("SELECT * FROM invoices").Rows(0)
+        Assert.Equal(200.0, CDbl(r("inv_paid")))
+        Assert.Equal(0.0, CDbl(r("Inv_Balance")))
+        Assert.Equal(1L, CLng(r("inv_status")))
+        Assert.Equal(200.0, CDbl(Scalar("SELECT inv_pay_pat FROM inv_payments")))
+        Assert.Equal(1L, Scalar("SELECT count(*) FROM inv_payments"))
+        Assert.Equal(1L, Scalar("SELECT count(*) FROM inv_treatments"))
+    End Sub
+
+    <Fact>
+    Public Sub PrintALoadedInvoiceShowsItsReport()
+        Dim f = SavedAndLoaded()
+        Dim id = Scalar("SELECT inv_id FROM invoices")
+        f.cmdPrintInvo.PerformClick()
+        Pump()
+        Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
+        Assert.True(Forms.frmReport.Visible)
+        Assert.Contains("Pm-INVOICES.inv_id = " & id, Forms.frmReport.rptViewer.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TrialSavesNoEleventhInvoice()
+        Dim seed As New List(Of String) From {Charge, Patient}
+        For i = 1 To 10
+            seed.Add("INSERT INTO invoices (inv_number, inv_patientid, inv_doctorid, Inv_Inv) VALUES ('" & i & "', 10, 1, 0)")
+        Next
+        Dim f = OpenInvoices(seed.ToArray)
+        Assert.True(MoSch.IsTrial)
+        FillInvoice(f, "1", "100")
+        Answers.Enqueue("No")
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Contains(Messages, Function(m) m.StartsWith("Only 10 Records"))
+        Assert.Equal(10L, Scalar("SELECT count(*) FROM invoices"))
+        Assert.Equal(0L, Scalar("SELECT count(*) FROM inv_treatments"))
+    End Sub
+
 End Class
