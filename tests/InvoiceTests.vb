@@ -134,4 +134,29 @@ Public Class InvoiceTests
         Assert.Equal(0L, Scalar("SELECT count(*) FROM inv_treatments"))
     End Sub
 
+    <Fact>
+    Public Sub PaidInvoiceConvertedToReceiptIsListedInReciepts()
+        Dim f = OpenInvoices(Charge, Patient)
+        FillInvoice(f, "2", "200")
+        f.cmdSave.PerformClick()
+        Pump()
+        Click(f.gridViewInv, 0, 0)
+        f.cmbScrType.SelectedIndex = 2
+        Pump()
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
+        Assert.Equal(2L, Scalar("SELECT count(*) FROM invoices"))
+        Assert.Equal(1L, Scalar("SELECT count(*) FROM invoices WHERE Inv_Inv=2"))
+        Forms.Main.RecieptsToolStripMenuItem.PerformClick()
+        Pump()
+        Dim r = Forms.frmReciepts
+        r.CmdSearch.PerformClick()
+        Pump()
+        Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
+        Assert.Equal(1, r.gridViews.Rows.Count)
+        Assert.Equal("Ann  Lee", CStr(r.gridViews.Rows(0).Cells(4).Value))
+        Assert.Equal(200.0, CDbl(r.gridViews.Rows(0).Cells(10).Value))
+    End Sub
+
 End Class
