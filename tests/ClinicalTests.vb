@@ -8,26 +8,6 @@ Imports WelraNor
 ''' </summary>
 Public Class ClinicalTests
 
-    ''' <summary>A date as the schema stores it.</summary>
-    Private Shared Function D(ByVal x As Date) As String
-        Return x.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-    End Function
-
-    ''' <summary>StartMain, then the given rows put into the database.</summary>
-    Private Shared Function StartWith(ByVal ParamArray seed() As String) As WelraNor.Main
-        Dim m = StartMain()
-        For Each s In seed
-            Query(s)
-        Next
-        Return m
-    End Function
-
-    ''' <summary>Raises a grid's CellClick as a click on that cell does.</summary>
-    Private Shared Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(col)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
-    End Sub
-
     ''' <summary>Selects the combo item whose text is text.</summary>
     Private Shared Sub Pick(ByVal cb As ComboBox, ByVal text As String)
         cb.SelectedIndex = cb.FindStringExact(text)
@@ -45,7 +25,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub LabTestSaveAddsTheTestWithItsNormalValue()
-        Dim m = StartWith("INSERT INTO LabTest_Type (Type_Id, LabTest_Type) VALUES (1, 'Blood')")
+        Dim m = StartMainWith("INSERT INTO LabTest_Type (Type_Id, LabTest_Type) VALUES (1, 'Blood')")
         m.LabTestToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Forms.frmLabTest
@@ -62,7 +42,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub PatientLabTestSaveRecordsTheResult()
-        Dim m = StartWith(Ann,
+        Dim m = StartMainWith(Ann,
             "INSERT INTO LabTest_Type (Type_Id, LabTest_Type) VALUES (1, 'Blood')",
             "INSERT INTO LabTest (Id, LabTest, Type_Id) VALUES (4, 'Glucose', 1)",
             "INSERT INTO LabValues (Labid, Normal) VALUES (4, '70-100')")
@@ -85,7 +65,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub PatientVaccinationSaveRecordsTheVaccination()
-        Dim m = StartWith(Ann, "INSERT INTO Vaccination (VaccinationId, Vaccination_name) VALUES (2, 'Tetanus')")
+        Dim m = StartMainWith(Ann, "INSERT INTO Vaccination (VaccinationId, Vaccination_name) VALUES (2, 'Tetanus')")
         m.PatientToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Forms.frmPetVaccination
@@ -118,7 +98,7 @@ Public Class ClinicalTests
     ' Delete also takes the disease out of each patient's disease list and link rows.
     <Fact>
     Public Sub DiseaseDeleteRemovesItFromPatientsLists()
-        Dim m = StartWith(Ann,
+        Dim m = StartMainWith(Ann,
             "INSERT INTO DISEASES (diseaseId, disease_name) VALUES (5, 'Asthma')",
             "INSERT INTO patient_diseases (patientid, diseaseid) VALUES (10, 5)")
         m.DiseaseToolStripMenuItem.PerformClick()
@@ -137,7 +117,7 @@ Public Class ClinicalTests
 
     <Fact>
     Public Sub FollowUpCallSaveListsTheCall()
-        Dim m = StartWith(Ann)
+        Dim m = StartMainWith(Ann)
         m.FollowUpCallsToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Forms.frmfollowupcall
@@ -148,7 +128,7 @@ Public Class ClinicalTests
         f.cmdsave.PerformClick()
         Pump()
         Assert.Contains(RMadule.msgSuccess, Messages)
-        Assert.Equal({"10|1|" & D(Date.Today.AddDays(1)) & "|Check results"}, Query("select follow_patientid, follow_doctorid, '' || follow_date, follow_notes from followup_call").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+        Assert.Equal({"10|1|" & DbDate(Date.Today.AddDays(1)) & "|Check results"}, Query("select follow_patientid, follow_doctorid, '' || follow_date, follow_notes from followup_call").Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
         f.Dtdate.Value = Date.Today.AddDays(1)
         Pump()
         Assert.Equal(1, f.gridfollowup.Rows.Count)

@@ -8,34 +8,6 @@ Imports WelraNor
 ''' </summary>
 Public Class DatabaseTests
 
-    ''' <summary>A date as the schema stores it.</summary>
-    Private Shared Function D(ByVal x As Date) As String
-        Return x.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
-    End Function
-
-    ''' <summary>As StartMain, with rows put into the fresh database before the licence screen.</summary>
-    Private Shared Function StartMainWith(ByVal ParamArray seed() As String) As WelraNor.Main
-        FreshDatabase()
-        For Each s In seed
-            Query(s)
-        Next
-        Forms.FrmActivation.Show()
-        Pump()
-        Forms.FrmActivation.cmdContinue.PerformClick()
-        Pump()
-        Forms.frmLogin.cmbUser.SelectedIndex = 1
-        Forms.frmLogin.txtPassword.Text = "admin"
-        Forms.frmLogin.cmdOK.PerformClick()
-        Pump(500)
-        Return Forms.Main
-    End Function
-
-    ''' <summary>Raises a grid's CellClick as a click on that cell does.</summary>
-    Private Shared Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(col)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
-    End Sub
-
     ' Main_Load's pending-reminders popup: today's follow-up calls (#date#, +), products at their
     ' reorder limit, today's events, invoices due and unpaid expenses each add their heading.
     <Theory>
@@ -45,11 +17,11 @@ Public Class DatabaseTests
         Dim day = If(due, Date.Today, Date.Today.AddDays(1))
         Dim m = StartMainWith(
             "INSERT INTO PATIENT_DETAILS (patientId, patient_firstname, patient_mi, patient_lastname, patient_doctor) VALUES (10, 'Ann', '', 'Lee', 1)",
-            "INSERT INTO followup_call (follow_patientid, follow_doctorid, follow_date, follow_time) VALUES (10, 1, '" & D(day) & "', '1899-12-30 10:00:00')",
+            "INSERT INTO followup_call (follow_patientid, follow_doctorid, follow_date, follow_time) VALUES (10, 1, '" & DbDate(day) & "', '1899-12-30 10:00:00')",
             "INSERT INTO Form (Form_Id, Form_Name) VALUES (1, 'Tablet')",
             "INSERT INTO Pharmacy_CATEGORY (CatId, Exp_Name) VALUES (1, 'Pain')",
             "INSERT INTO Products (Item_Name, Item_stregnth, Item_size, Generic, Form_Id, Cat_Id, Quantity, [Limit]) VALUES ('Aspirin', '100mg', '10', 'ASA', 1, 1, " & If(due, 5, 6) & ", 5)",
-            "INSERT INTO events (ev_name, ev_alarm_date, empId) VALUES ('Meeting', '" & D(If(due, Date.Today, Date.Today.AddDays(-1))) & "', 1)",
+            "INSERT INTO events (ev_name, ev_alarm_date, empId) VALUES ('Meeting', '" & DbDate(If(due, Date.Today, Date.Today.AddDays(-1))) & "', 1)",
             "INSERT INTO invoices (inv_number, Inv_Balance) VALUES ('1', " & If(due, 50, 0) & ")",
             "INSERT INTO expenses (exp_status, exp_balance) VALUES (" & If(due, 3, 1) & ", 20)")
         Dim expected = "Pending Reminders :" & vbNewLine &
@@ -69,7 +41,7 @@ Public Class DatabaseTests
         Dim born = New Date(2000, Date.Today.Month, Date.Today.Day).AddDays(daysOff)
         Dim m = StartMainWith(
             "UPDATE reminder SET StartUp = 1",
-            "INSERT INTO PATIENT_DETAILS (patientId, patient_firstname, patient_mi, patient_lastname, patient_doctor, patient_dob) VALUES (10, 'Ann', '', 'Lee', 1, '" & D(born) & "')")
+            "INSERT INTO PATIENT_DETAILS (patientId, patient_firstname, patient_mi, patient_lastname, patient_doctor, patient_dob) VALUES (10, 'Ann', '', 'Lee', 1, '" & DbDate(born) & "')")
         Assert.Equal(shown, m.PN.TitleText = "Patient's Birthday")
         Assert.Empty(Errors)
     End Sub
@@ -123,7 +95,7 @@ Public Class DatabaseTests
     Public Sub FollowUpCallMovedToTomorrowIsListedOnTomorrow()
         Dim m = StartMainWith(
             "INSERT INTO PATIENT_DETAILS (patientId, patient_firstname, patient_mi, patient_lastname, patient_doctor) VALUES (10, 'Ann', '', 'Lee', 1)",
-            "INSERT INTO followup_call (follow_id, follow_patientid, follow_doctorid, follow_date, follow_time, follow_notes) VALUES (1, 10, 1, '" & D(Date.Today) & "', '1899-12-30 23:59:00', 'Call back')")
+            "INSERT INTO followup_call (follow_id, follow_patientid, follow_doctorid, follow_date, follow_time, follow_notes) VALUES (1, 10, 1, '" & DbDate(Date.Today) & "', '1899-12-30 23:59:00', 'Call back')")
         m.FollowUpCallsToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Forms.frmfollowupcall
@@ -133,7 +105,7 @@ Public Class DatabaseTests
         f.cmdedit.PerformClick()
         Pump()
         Assert.Contains(RMadule.msgEdited, Messages)
-        Assert.Equal(D(Date.Today.AddDays(1)), Scalar("select '' || follow_date from followup_call where follow_id = 1"))
+        Assert.Equal(DbDate(Date.Today.AddDays(1)), Scalar("select '' || follow_date from followup_call where follow_id = 1"))
         Assert.Equal(0, f.gridfollowup.Rows.Count)
         f.Dtdate.Value = Date.Today.AddDays(1)
         Pump()

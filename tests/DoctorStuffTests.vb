@@ -16,20 +16,9 @@ Public Class DoctorStuffTests
         Return Forms.frmDoctorStuff
     End Function
 
-    Private Shared Function Texts(list As IList) As List(Of String)
-        Return list.Cast(Of Object)().Select(Function(x) x.ToString()).ToList()
-    End Function
-
     Private Shared Function GridNames(f As frmDoctorStuff) As List(Of String)
         Return f.gridDoctorStuff.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value.ToString()).ToList()
     End Function
-
-    ''' <summary>Raises a grid's CellClick on a row, as a mouse click on it does.</summary>
-    Private Shared Sub ClickRow(g As DataGridView, row As Integer)
-        g.CurrentCell = g.Rows(row).Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, row)})
-        Pump()
-    End Sub
 
     ''' <summary>Fills the Data tab: names, designation Doctor, specialty General, 09:00-10:00 every 30 minutes, break 09:30-10:00.</summary>
     Private Shared Sub FillDoctor(f As frmDoctorStuff, first As String, last As String)
@@ -113,7 +102,7 @@ Public Class DoctorStuffTests
         f.clbWeekdayOff.SetItemChecked(2, True)
         f.cmdSave.PerformClick()
         Pump()
-        ClickRow(f.gridDoctorStuff, GridNames(f).IndexOf("GREGORY HOUSE"))
+        ClickCell(f.gridDoctorStuff, GridNames(f).IndexOf("GREGORY HOUSE"))
         Assert.Equal("HOUSE", f.txtLastName.Text)
         Assert.Equal("Doctor", f.cmbDesignation.Text)
         Assert.Equal("General", f.cmbSpeciality.Text)
@@ -140,7 +129,7 @@ Public Class DoctorStuffTests
     <Fact>
     Public Sub DeleteAsksThenRemovesTheClickedDoctor()
         Dim f = Open("insert into EMPLOYEES (empId, emp_firstname, emp_lastname, emp_designation, emp_dept) values (5, 'ZED', 'DOC', 1, 9)")
-        ClickRow(f.gridDoctorStuff, GridNames(f).IndexOf("ZED DOC"))
+        ClickCell(f.gridDoctorStuff, GridNames(f).IndexOf("ZED DOC"))
         Answers.Enqueue("No")
         f.cmdDelete.PerformClick()
         Pump()
@@ -196,7 +185,7 @@ Public Class DoctorStuffTests
         f.txtNameSearch.Text = "Admin"
         Pump()
         Assert.True(f.panse_Doc.Visible)
-        ClickRow(f.gridse_Doc, 0)
+        ClickCell(f.gridse_Doc, 0)
         Assert.False(f.panse_Doc.Visible)
         Assert.Equal("Administrator", f.txtFirstname.Text)
         Assert.Equal("Doctor", f.cmbDesignation.Text)

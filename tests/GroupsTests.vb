@@ -28,21 +28,10 @@ Public Class GroupsTests
         Pump()
     End Sub
 
-    ''' <summary>Clicks a cell of the companies grid as the user does.</summary>
-    Private Shared Sub ClickRow(f As frmGroups, row As Integer)
-        f.gridGroups.CurrentCell = f.gridGroups.Rows(row).Cells(2)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.gridGroups, New Object() {New DataGridViewCellEventArgs(2, row)})
-        Pump()
-    End Sub
-
     Private Shared Sub ClickLink(l As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
         Pump()
     End Sub
-
-    Private Shared Function Texts(list As ComboBox) As List(Of String)
-        Return list.Items.Cast(Of Object)().Select(Function(x) x.ToString()).ToList()
-    End Function
 
     <Fact>
     Public Sub SaveCompanyAddsRow()
@@ -84,7 +73,7 @@ Public Class GroupsTests
     Public Sub EditCompany()
         Dim f = OpenGroups()
         SaveCompany(f, "Acme Health")
-        ClickRow(f, 0)
+        ClickCell(f.gridGroups, 0, 2)
         Assert.Equal("Acme Health", f.txtname.Text)
         Assert.Equal("Insurers", f.cmbType.Text)
         Assert.True(f.cmdEdit.Enabled)
@@ -103,7 +92,7 @@ Public Class GroupsTests
         SaveCompany(f, "Acme Health")
         Dim id = Scalar("select groub_id from groubs")
         Query("insert into PATIENT_DETAILS(patient_group) values(" & id & ")")
-        ClickRow(f, 0)
+        ClickCell(f.gridGroups, 0, 2)
         Answers.Enqueue("Yes")
         f.cmdDelete.PerformClick()
         Pump()
@@ -123,7 +112,7 @@ Public Class GroupsTests
         Pump()
         Assert.Empty(Errors)
         Assert.Equal(1L, Scalar("select count(*) from group_Type where cat_name='Brokers'"))
-        Assert.Contains("Brokers", Texts(f.cmbType))
+        Assert.Contains("Brokers", Texts(f.cmbType.Items))
         Assert.False(f.pAdd.Visible)
     End Sub
 
@@ -137,7 +126,7 @@ Public Class GroupsTests
         Pump()
         Assert.Empty(Errors)
         Assert.Equal(2L, Scalar("select locationId from PATIENT_NATIONALITY where location='Kenya'"))
-        Assert.Contains("Kenya", Texts(f.cmbcountry))
+        Assert.Contains("Kenya", Texts(f.cmbcountry.Items))
         Assert.False(f.Panal1.Visible)
     End Sub
 
@@ -147,7 +136,7 @@ Public Class GroupsTests
         f.TXTDeposit.Text = "250"
         f.cmbPayMode.SelectedIndex = 1
         SaveCompany(f, "Acme Health")
-        ClickRow(f, 0)
+        ClickCell(f.gridGroups, 0, 2)
         f.CmdSearch.PerformClick()
         Pump()
         Assert.Equal(1, f.GrdPay.Rows.Count)

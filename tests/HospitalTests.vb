@@ -7,26 +7,10 @@ Imports WelraNor
 ''' </summary>
 Public Class HospitalTests
 
-    ''' <summary>Calls a control's protected On... method, as a user's click would.</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-        Pump()
-    End Sub
-
     Private Shared Sub Pick(ByVal c As ComboBox, ByVal text As String)
         c.SelectedIndex = c.FindString(text)
         Assert.True(c.SelectedIndex > 0, text)
         Pump()
-    End Sub
-
-    ''' <summary>Moves the pointer onto a grid cell and clicks it (sizes are in twips, 15 to a pixel).</summary>
-    Private Shared Sub ClickCell(ByVal grid As AxMSFlexGridLib.AxMSFlexGrid, ByVal row As Integer, ByVal col As Integer)
-        Dim x = grid.AutoScrollPosition.X + grid.ColWidth(col) \ 30, y = grid.AutoScrollPosition.Y + grid.RowHeight(row) \ 30
-        For c = 0 To col - 1 : x += grid.ColWidth(c) \ 15 : Next
-        For r = 0 To row - 1 : y += grid.RowHeight(r) \ 15 : Next
-        Raise(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
-        Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
     <Fact>
@@ -36,22 +20,26 @@ Public Class HospitalTests
         Pump()
         Dim h = Forms.FrmHosptal
         Raise(h.PicAdDep, "OnClick", EventArgs.Empty)
+        Pump()
         h.TxtDepartment.Text = "Cardiology"
         h.CmdSaveDepartment.PerformClick()
         Pump()
         Pick(h.CmbDepartment, "Cardiology")
         Raise(h.PicAdFloor, "OnClick", EventArgs.Empty)
+        Pump()
         h.TxtFloor.Text = "First Floor"
         h.CmdSaveFloor.PerformClick()
         Pump()
         Pick(h.CmbFloor, "First Floor")
         Raise(h.PicAdWard, "OnClick", EventArgs.Empty)
+        Pump()
         h.TxtWard.Text = "Ward C"
         Answers.Enqueue("No")
         h.CmdSaveWard.PerformClick()
         Pump()
         Pick(h.CmbWard, "Ward C")
         Raise(h.PicAdRoom, "OnClick", EventArgs.Empty)
+        Pump()
         h.TxtRoom.Text = "Room 7"
         Answers.Enqueue("No")
         h.CmdSaveRoom.PerformClick()
@@ -93,6 +81,7 @@ Public Class HospitalTests
         Pump()
         ap.grdpatient.CurrentCell = ap.grdpatient.Rows(0).Cells(1)
         Raise(ap.grdpatient, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+        Pump()
         Pick(ap.cmbDoctor, "Administrator")
         Pick(ap.cmbStatus, "Booked")
         ap.cmdSave.PerformClick()
@@ -138,6 +127,7 @@ Public Class HospitalTests
         Dim row = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToInt32(r.Cells(0).Value) = 5)
         f.DataGridView2.CurrentCell = row.Cells(1)
         Raise(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(1, row.Index))
+        Pump()
         Pick(f.CmbDoctor, "Administrator")
         f.CmdNext.PerformClick()
         Pump()

@@ -21,17 +21,11 @@ Public Class InvoiceTests
         Return Forms.frmInvoice
     End Function
 
-    Private Shared Sub Click(ByVal g As DataGridView, ByVal row As Integer, ByVal col As Integer)
-        g.CurrentCell = g.Rows(row).Cells(col)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(col, row)})
-        Pump()
-    End Sub
-
     ''' <summary>Finds patient Ann Lee by last name (the form's default), picks doctor Administrator, adds qty × XRAY, pays paid.</summary>
     Private Shared Sub FillInvoice(ByVal f As frmInvoice, ByVal qty As String, ByVal paid As String)
         f.txtPatient.Text = "Lee"
         Pump()
-        Click(f.gridResult, 0, 1)
+        ClickCell(f.gridResult, 0, 1)
         f.cmbDoctor.SelectedIndex = f.cmbDoctor.FindString("Administrator")
         Pump()
         f.CmbTreat.SelectedIndex = f.CmbTreat.FindStringExact("XRAY")
@@ -79,7 +73,7 @@ Public Class InvoiceTests
         FillInvoice(f, "2", "150")
         f.cmdSave.PerformClick()
         Pump()
-        Click(f.gridViewInv, 0, 0)
+        ClickCell(f.gridViewInv, 0, 0)
         Return f
     End Function
 
@@ -140,7 +134,7 @@ Public Class InvoiceTests
         FillInvoice(f, "2", "200")
         f.cmdSave.PerformClick()
         Pump()
-        Click(f.gridViewInv, 0, 0)
+        ClickCell(f.gridViewInv, 0, 0)
         f.cmbScrType.SelectedIndex = 2
         Pump()
         f.cmdEdit.PerformClick()

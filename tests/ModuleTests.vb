@@ -13,14 +13,6 @@ Public Class ModuleTests
         Return Forms.frmPatFile
     End Function
 
-    Private Shared Function IndexOf(list As Object, text As String) As Integer
-        Dim items As IList = list.Items
-        For i As Integer = 0 To items.Count - 1
-            If items(i).ToString() = text Then Return i
-        Next
-        Return -1
-    End Function
-
     ''' <summary>Fills the fields frmPatFile requires and saves.</summary>
     Private Sub SavePatient(f As frmPatFile, first As String, Optional doctor As String = "Administrator ")
         f.cmbTitle.SelectedIndex = IndexOf(f.cmbTitle, "Mr.")
@@ -121,13 +113,6 @@ Public Class ModuleTests
         Assert.Empty(Errors)
     End Sub
 
-    ''' <summary>Raises a grid's CellClick on a row, as a mouse click on it does.</summary>
-    Private Shared Sub ClickRow(g As DataGridView, row As Integer)
-        g.CurrentCell = g.Rows(row).Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, row)})
-        Pump()
-    End Sub
-
     <Fact>
     Public Sub PatientFinderPicksThePatientAndThePickEnablesEditAndDelete()
         Dim m = StartMain()
@@ -142,14 +127,14 @@ Public Class ModuleTests
         Assert.Equal("BERT J JONES", f.gridResult.Rows(0).Cells(1).Value)
         Assert.Equal("0777", f.gridResult.Rows(0).Cells(2).Value)
         Assert.Equal("12", f.gridResult.Rows(0).Cells(3).Value)
-        ClickRow(f.gridResult, 0)
+        ClickCell(f.gridResult, 0)
         Assert.False(f.gridResult.Visible)
         f.cmdSearch.PerformClick()
         Pump()
         Assert.Equal(1, f.gridPatient.Rows.Count)
         Assert.Equal("12", f.gridPatient.Rows(0).Cells(1).Value)
         ' Picking the patient fills the form; Edit and Delete come on, Save goes off.
-        ClickRow(f.gridPatient, 0)
+        ClickCell(f.gridPatient, 0)
         Assert.Equal("BERT", f.txtFirstname.Text)
         Assert.Equal("12", f.txtFile.Text)
         Assert.True(f.cmdEdit.Enabled)

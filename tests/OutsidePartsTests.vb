@@ -7,22 +7,6 @@ Imports WelraNor
 ''' </summary>
 Public Class OutsidePartsTests
 
-    ''' <summary>Calls a control's protected On... method, as a user's click or pointer would.</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>Moves the pointer onto a grid cell and clicks it (sizes are in twips, 15 to a pixel).</summary>
-    Private Shared Sub ClickCell(ByVal grid As AxMSFlexGridLib.AxMSFlexGrid, ByVal row As Integer, ByVal col As Integer)
-        Dim x = grid.AutoScrollPosition.X + grid.ColWidth(col) \ 30, y = grid.AutoScrollPosition.Y + grid.RowHeight(row) \ 30
-        For c = 0 To col - 1 : x += grid.ColWidth(c) \ 15 : Next
-        For r = 0 To row - 1 : y += grid.RowHeight(r) \ 15 : Next
-        Raise(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
-        Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Pump()
-    End Sub
-
     ''' <summary>One department with a floor, a ward, a room and two beds.</summary>
     Private Shared Sub SeedHospital()
         Query("insert into DoctorDepartments (ID, Department) values (60, 'Surgery')")

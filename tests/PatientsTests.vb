@@ -7,21 +7,6 @@ Imports WelraNor
 ''' </summary>
 Public Class PatientsTests
 
-    Private Shared Function IndexOf(list As Object, text As String) As Integer
-        Dim items As IList = list.Items
-        For i As Integer = 0 To items.Count - 1
-            If items(i).ToString() = text Then Return i
-        Next
-        Return -1
-    End Function
-
-    ''' <summary>Raises a grid's CellClick on a row, as a mouse click on it does.</summary>
-    Private Shared Sub ClickRow(g As DataGridView, row As Integer)
-        g.CurrentCell = g.Rows(row).Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(g.CurrentCell.ColumnIndex, row)})
-        Pump()
-    End Sub
-
     Private Shared Sub AddPatient(regno As String, first As String)
         Query("insert into PATIENT_DETAILS (patient_regno, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_title) values ('" & regno & "', '" & first & "', '', 'SMITH', '0501', 1, 1)")
     End Sub
@@ -58,7 +43,7 @@ Public Class PatientsTests
         Pump()
         Dim f = Forms.frmPatFile
         Dim row = f.gridPatient.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = regno).Index
-        ClickRow(f.gridPatient, row)
+        ClickCell(f.gridPatient, row)
         Return f
     End Function
 
@@ -109,7 +94,7 @@ Public Class PatientsTests
         Dim f = Forms.frmPatMedical
         f.txtPatient.Text = "SMI"
         Pump()
-        ClickRow(f.gridResult, 0)
+        ClickCell(f.gridResult, 0)
         f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, "Administrator ")
         f.txtWeight.Text = "70"
         f.txtCompla.Text = "COUGH"
@@ -140,7 +125,7 @@ Public Class PatientsTests
         Dim f = Forms.frmnewPatPhoto
         f.txtPatient.Text = "SMI"
         Pump()
-        ClickRow(f.gridResult, 0)
+        ClickCell(f.gridResult, 0)
         Dim name = Trim(f.txtPatient.Text)
         f.cmbdoctor.SelectedIndex = IndexOf(f.cmbdoctor, "Administrator ")
         f.txtNotes.Text = "CHEST X-RAY"

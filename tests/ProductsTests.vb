@@ -24,13 +24,6 @@ Public Class ProductsTests
 
     Private Const Aspirin As String = "INSERT INTO Products (Product_Id, Item_Name, Generic, Form_Id, Cat_Id, Sup_Id, Manufacturer_Id, Retail_Price, [Limit]) VALUES (9, 'ASPIRIN', 'ASA', 1, 2, 7, 4, 3.5, 20)"
 
-    ''' <summary>Raises a grid's CellClick as a click on that cell does.</summary>
-    Private Shared Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, ByVal col As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(col)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
-        Pump()
-    End Sub
-
     <Fact>
     Public Sub SaveAddsTheProductWithItsIdsAndListsIt()
         Dim f = OpenProducts()

@@ -60,7 +60,15 @@ Public Module TestSupport
     ''' the local database, and a login as the seeded administrator. Returns Main, shown.
     ''' </summary>
     Public Function StartMain() As WelraNor.Main
+        Return StartMainWith()
+    End Function
+
+    ''' <summary>As StartMain, with rows put into the fresh database before the licence screen.</summary>
+    Public Function StartMainWith(ByVal ParamArray seed() As String) As WelraNor.Main
         FreshDatabase()
+        For Each s In seed
+            Query(s)
+        Next
         Forms.FrmActivation.Show()
         Pump()
         Forms.FrmActivation.cmdContinue.PerformClick()
@@ -97,6 +105,45 @@ Public Module TestSupport
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop While Now < until
+    End Sub
+
+    ''' <summary>A date as the schema stores it.</summary>
+    Public Function DbDate(ByVal x As Date) As String
+        Return x.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>The texts of a list's items.</summary>
+    Public Function Texts(ByVal list As IList) As List(Of String)
+        Return list.Cast(Of Object)().Select(Function(x) x.ToString()).ToList()
+    End Function
+
+    ''' <summary>Index of the item whose text is text, or -1.</summary>
+    Public Function IndexOf(ByVal list As Object, ByVal text As String) As Integer
+        Return Texts(list.Items).IndexOf(text)
+    End Function
+
+    ''' <summary>Calls a control's protected On... method, as a user's click or pointer would.</summary>
+    Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Raises a grid's CellClick on a cell (col -1: the first visible column), as a click on it does.</summary>
+    Public Sub ClickCell(ByVal grid As DataGridView, ByVal row As Integer, Optional ByVal col As Integer = -1)
+        If col < 0 Then col = grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
+        grid.CurrentCell = grid.Rows(row).Cells(col)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
+        Pump()
+    End Sub
+
+    ''' <summary>Moves the pointer onto a flex grid cell and clicks it (sizes are in twips, 15 to a pixel).</summary>
+    Public Sub ClickCell(ByVal grid As AxMSFlexGridLib.AxMSFlexGrid, ByVal row As Integer, ByVal col As Integer)
+        Dim x = grid.AutoScrollPosition.X + grid.ColWidth(col) \ 30, y = grid.AutoScrollPosition.Y + grid.RowHeight(row) \ 30
+        For c = 0 To col - 1 : x += grid.ColWidth(c) \ 15 : Next
+        For r = 0 To row - 1 : y += grid.RowHeight(r) \ 15 : Next
+        Raise(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
+        Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        Pump()
     End Sub
 
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
