@@ -1,5 +1,3 @@
-Imports System.Globalization
-Imports System.Reflection
 Imports WelraNor
 
 ''' <summary>
