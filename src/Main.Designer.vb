@@ -1963,7 +1963,8 @@ Partial Class Main
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoSize = True
+        ' Not AutoSize: Mono then lays out no docked control and the MDI area stays 1x1.
+        Me.AutoSize = False
         Me.BackgroundImage = My.Resources.Resources.HG
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.ClientSize = New System.Drawing.Size(1026, 744)
