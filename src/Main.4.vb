@@ -277,7 +277,7 @@ Partial Public Class Main
                 ToolTip.SetToolTip(PicAppMain, "Admissions")
                 AppointmentsToolStripMenuItem.Text = "&Admissions"
                 AdmissionToolStripMenuItem.Visible = True
-                AdmissionToolStripMenuItem1.Enabled = True
+                AdmissionToolStripMenuItem1.Visible = True
         End Select
         If MyVersion = Version_Type.Advanced Then
             ActivateProductToolStripMenuItem.Visible = False

@@ -34,6 +34,9 @@ Public Class LoginTests
         Assert.Equal(Version_Type.Trial, MoSch.MyVersion)
         Assert.True(MoSch.IsTrial)
         Assert.Equal("Administrator", m.tsslLoginName.Text.Trim())
+        ' The hospital edition's menus: Hospital Data, and the Admissions board on the menu bar.
+        Assert.Equal("&Hospital Data", m.ClinicDataToolStripMenuItem.Text)
+        Assert.True(m.AdmissionToolStripMenuItem1.Available)
         Assert.Empty(Errors)
         Assert.Empty(Messages)
     End Sub
