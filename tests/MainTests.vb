@@ -45,17 +45,6 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub MainLoadsAsTrial()
-        Dim m = StartMain()
-        Assert.Equal(Version_Type.Trial, MoSch.MyVersion)
-        Assert.True(MoSch.IsTrial)
-        Assert.False(m.Timer2.Enabled)
-        Assert.False(m.CheckForUpdateToolStripMenuItem.Available)
-        Assert.True(m.ActivateProductToolStripMenuItem.Available)
-        Assert.Empty(Errors)
-    End Sub
-
-    <Fact>
     Public Sub ClaimMenusOpenTheClaimForm()
         Dim m = StartMain()
         m.ClaimToolStripMenuItem.PerformClick()
@@ -65,6 +54,7 @@ Public Class MainTests
         Pump()
         Assert.NotNull(Child(Of frmInsuraceClaim)(m))
         Assert.Empty(Errors)
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>
@@ -74,6 +64,7 @@ Public Class MainTests
         Pump()
         Assert.NotNull(Child(Of ChargeTransfer)(m))
         Assert.Empty(Errors)
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>
@@ -86,6 +77,7 @@ Public Class MainTests
         Pump()
         Assert.NotNull(Child(Of ExcelData)(m))
         Assert.Empty(Errors)
+        Assert.Empty(Messages)
     End Sub
 
     <Fact>

@@ -33,6 +33,10 @@ Public Class LoginTests
         Assert.True(m.Visible)
         Assert.Equal(Version_Type.Trial, MoSch.MyVersion)
         Assert.True(MoSch.IsTrial)
+        ' The trial edition checks for no update and offers registration.
+        Assert.False(m.Timer2.Enabled)
+        Assert.False(m.CheckForUpdateToolStripMenuItem.Available)
+        Assert.True(m.ActivateProductToolStripMenuItem.Available)
         Assert.Equal("Administrator", m.tsslLoginName.Text.Trim())
         ' The hospital edition's menus: Hospital Data, and the Admissions board on the menu bar.
         Assert.Equal("&Hospital Data", m.ClinicDataToolStripMenuItem.Text)
