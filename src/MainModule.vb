@@ -150,7 +150,11 @@ Module MainModule
 
     '----------------------------------------------------------------- forms
     Private Function OpenMdiChildren() As Form()
-        Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.IsMdiChild).ToArray()
+        Dim children As New List(Of Form)
+        For Each f As Form In Application.OpenForms
+            If f.IsMdiChild Then children.Add(f)
+        Next
+        Return children.ToArray()
     End Function
 
     ''' <summary>Closes every open window inside the main window.</summary>

@@ -25,7 +25,8 @@ Public Class ProductData
             cmd.Parameters.Clear()
             cmd.CommandText = "select Form_Id from Form where Form_Name=?"
             cmd.Parameters.AddWithValue("@form", row.Cells(2).Value.ToString)
-            Dim FormId As Object = If(cmd.ExecuteScalar, 0)
+            Dim FormId As Object = cmd.ExecuteScalar
+            If FormId Is Nothing Then FormId = 0
             cmd.Parameters.Clear()
             cmd.CommandText = "insert into Products(Item_Name,Generic,Form_Id,Item_stregnth,Item_size,Quantity,[Limit]) values (@name,@generic,@form,@strength,@size,@quantity,@limit)"
             cmd.Parameters.AddWithValue("@name", row.Cells(0).Value.ToString)

@@ -491,11 +491,6 @@ Partial Public Class frmProducts
         cmd.Parameters.Clear()
         Cond = ""
         Gs_SelectionFormula = ""
-        Dim add = Sub(field As String, op As String, value As Object, formula As String)
-                      Cond &= " and " & field & " " & op & " ?"
-                      cmd.Parameters.AddWithValue("@p", value)
-                      Gs_SelectionFormula &= IIf(Gs_SelectionFormula = "", "", " and ") & "{" & field & "} " & IIf(op = "like", "like", "=") & " " & formula
-                  End Sub
         If Trim(txtseProduct.Text) <> "" Then add("Products.Item_Name", "like", Trim(txtseProduct.Text) & "%", """" & Trim(txtseProduct.Text) & "*""")
         If Trim(TxtSeGeneric.Text) <> "" Then add("Products.Generic", "like", Trim(TxtSeGeneric.Text) & "%", """" & Trim(TxtSeGeneric.Text) & "*""")
         If GetItemData(CmbSeManufacturer) <> 0 Then add("Products.Manufacturer_Id", "=", GetItemData(CmbSeManufacturer), GetItemData(CmbSeManufacturer))
@@ -513,6 +508,13 @@ Partial Public Class frmProducts
         cmd.Parameters.Clear()
         ProductGridView.DataSource = ds.Tables("Products")
         ProductGridView.Columns(0).Visible = False
+    End Sub
+
+    ''' <summary>SubProduct's filter: one condition on field, its value as a parameter and the same condition for the report.</summary>
+    Private Sub add(ByVal field As String, ByVal op As String, ByVal value As Object, ByVal formula As String)
+        Cond &= " and " & field & " " & op & " ?"
+        cmd.Parameters.AddWithValue("@p", value)
+        Gs_SelectionFormula &= IIf(Gs_SelectionFormula = "", "", " and ") & "{" & field & "} " & IIf(op = "like", "like", "=") & " " & formula
     End Sub
 
     ''' <summary>

@@ -578,26 +578,33 @@ Partial Public Class frmTreatment
         Next
         cmd.ExecuteNonQuery()
         cmd.Parameters.Clear()
+        cmd.Parameters.AddWithValue("?", treatmentID)
         For Each t As String In New String() {"Treate_Spec", "Treate_Insurance", "Treate_Company"}
-            cmd.CommandText = "delete from " & t & " where Treate_Id=" & treatmentID
+            cmd.CommandText = "delete from " & t & " where Treate_Id=?"
             cmd.ExecuteNonQuery()
         Next
+        ' The second parameter takes each linked id in turn.
+        cmd.Parameters.AddWithValue("?", 0)
         For Each id As String In Split(spec, ",")
-            cmd.CommandText = "Insert into Treate_Spec(Treate_Id,Spec_Id) values(" & treatmentID & "," & id & ")"
+            cmd.Parameters(1).Value = CInt(id)
+            cmd.CommandText = "Insert into Treate_Spec(Treate_Id,Spec_Id) values(?,?)"
             cmd.ExecuteNonQuery()
         Next
         If cid <> "" Then
             For Each id As String In Split(cid, ",")
-                cmd.CommandText = "Insert into Treate_Insurance(Treate_Id,Ins_Id) values(" & treatmentID & "," & id & ")"
+                cmd.Parameters(1).Value = CInt(id)
+                cmd.CommandText = "Insert into Treate_Insurance(Treate_Id,Ins_Id) values(?,?)"
                 cmd.ExecuteNonQuery()
             Next
         End If
         If cdb <> "" Then
             For Each id As String In Split(cdb, ",")
-                cmd.CommandText = "Insert into Treate_Company(Treate_Id,Company_Id) values(" & treatmentID & "," & id & ")"
+                cmd.Parameters(1).Value = CInt(id)
+                cmd.CommandText = "Insert into Treate_Company(Treate_Id,Company_Id) values(?,?)"
                 cmd.ExecuteNonQuery()
             Next
         End If
+        cmd.Parameters.Clear()
         MsgBox(msgEdited, MsgBoxStyle.OkOnly, msgTitle)
         clearMe()
     End Sub
