@@ -107,9 +107,6 @@ Public Class ModuleTests
         Pump()
         Assert.Empty(m.MdiChildren)
         Assert.True(m.Visible)
-        For Each e In Errors
-            Console.WriteLine(e.ToString())
-        Next
         Assert.Empty(Errors)
     End Sub
 

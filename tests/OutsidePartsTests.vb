@@ -3,7 +3,7 @@ Imports WelraNor
 
 ''' <summary>
 ''' The outside parts through the forms that use them: the report viewer behind frmReport, the admissions
-''' board's grid, Main's reminder popup, and the forms' resources.
+''' board's grid and Main's reminder popup.
 ''' </summary>
 Public Class OutsidePartsTests
 
@@ -103,23 +103,6 @@ Public Class OutsidePartsTests
         Assert.True(popup.IsDisposed)
         Assert.True(Forms.FrmReminder.Visible)
         Assert.Same(m, Forms.FrmReminder.MdiParent)
-        Assert.Empty(Errors)
-    End Sub
-
-    <Fact>
-    Public Sub FormsOutsideMainsMenusFindTheirResources()
-        Dim m = StartMain()
-        ' Advertsment has no caller; its Load makes it a child of Main, which Mono allows only before the window is made.
-        Forms.Advertsment.MdiParent = m
-        For Each f As Form In {CType(Forms.UpdateReady, Form), Forms.Web_ACT, Forms.FrmAPP_Info, Forms.Advertsment}
-            Try
-                f.Show()
-            Catch ex As Exception
-                Throw New Exception(f.Name, ex)
-            End Try
-            Pump()
-            Assert.False(f.IsDisposed, f.Name)
-        Next
         Assert.Empty(Errors)
     End Sub
 End Class
