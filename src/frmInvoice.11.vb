@@ -39,7 +39,7 @@ Partial Public Class frmInvoice
             For i = 0 To AL.Count - 1
                 msg = msg & AL(i) & ","
             Next
-            msg &= ")"
+            msg = msg.TrimEnd(","c) & ")"
             ' When the patient has no invoices, "(0)" keeps the IN clause valid and matches
             ' nothing.
             If msg = "()" Then msg = "(0)"
@@ -51,7 +51,7 @@ Partial Public Class frmInvoice
         ad.SelectCommand = cmd
         ad.Fill(ds, "Paid")
         ' Clearing the source first makes the grid rebuild its columns for the new table.
-        GrdPay.DataSource = ""
+        GrdPay.DataSource = Nothing
         GrdPay.DataSource = ds.Tables("Paid")
         GrdPay.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
 

@@ -41,7 +41,7 @@ Partial Public Class frmInvoice
         For i As Object = 0 To mystr.Count - 1
             str = str & mystr(i) & ","
         Next
-        str = str & ")"
+        str = str.TrimEnd(","c) & ")"
         ' With no invoices, "(0)" is used so that the IN list is never empty.
         If str = "()" Then str = "(0)"
         Sql = "SELECT * from inv_payments where inv_id in " & str
@@ -316,15 +316,15 @@ Partial Public Class frmInvoice
     End Sub
 
     ''' <summary>
-    ''' Sets the invoice status from the amount against net fees, checked in order. With net fees
-    ''' 500, an amount of 500 gives Paid, 200 gives Partially Paid and 600 gives Advance Paid. Text
-    ''' that Val cannot read counts as 0.
+    ''' Sets the invoice status from the amount paid (net fees less the remaining balance) against
+    ''' net fees, checked in order. With net fees 500, a balance of 0 gives Paid, 300 gives
+    ''' Partially Paid and -100 gives Advance Paid. Text that Val cannot read counts as 0.
     ''' </summary>
     Private Sub TxtBalanceB_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtBalanceB.TextChanged
         Try
             txtBalance.Text = TxtBalanceB.Text
             Dim ss As Double
-            ss = Val(txtBalance.Text)
+            ss = Val(txtNetFees.Text) - Val(txtBalance.Text)
             ' Because 0 And anything is 0, this compares the amount with zero, so a zero amount
             ' always gives Unpaid.
             If ss = (0 And (Not txtNetFees.Text = "" Or Not txtNetFees.Text = "0")) Then

@@ -160,6 +160,13 @@ Partial Class frmInvoice
         If e.RowIndex < 0 Then Exit Sub
         PatientId = gridResult.Rows(e.RowIndex).Cells(0).Value
         PatId = PatientId
+        State()
+        cmd.CommandText = "select patient_insurance_no, CompanyNo from PATIENT_DETAILS where patientId=?"
+        cmd.Parameters.AddWithValue("?", PatientId)
+        Dr = cmd.ExecuteReader
+        If Dr.Read Then InsNum = Dr("patient_insurance_no").ToString : GRPNUM = Dr("CompanyNo").ToString
+        Dr.Close()
+        cmd.Parameters.Clear()
         NowView = True
         txtPatient.Text = gridResult.Rows(e.RowIndex).Cells(1).Value.ToString
         NowView = False

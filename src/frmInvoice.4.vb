@@ -466,7 +466,7 @@ Out:
              GropId & ",'" & Format(Date.Today, LocalFormat) & "'" & _
               "," & GetItemData(cmbPayMode) & "," & _
               GetItemData(cmbMadeBy) & ",?,?,?,'" & _
-              Val(txtStatus.Tag) & "','" & Format(Date.Today, LocalFormat) & "','" & _
+              (Array.IndexOf(New String() {"Paid", "Partially Paid", "Unpaid", "Advance Paid"}, txtStatus.Text) + 1) & "','" & Format(Date.Today, LocalFormat) & "','" & _
               Format(Date.Today, LocalFormat) & "'," & cmbScrType.SelectedIndex & "," & PaidApp & ",?,?," & Tax1Val & "," & Tax2Val & "," & MyDiscount & "," & InvRefund & "," & InvOut & ")"
 
             cmd.ExecuteNonQuery()

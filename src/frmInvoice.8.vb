@@ -114,10 +114,11 @@ Partial Public Class frmInvoice
                 ' 2), so Inv must stay within 0 to 2 for this to select a valid item.
                 cmbScrType.SelectedIndex = Inv
                 Try
-                    ' Paid is the sum of cells 6 and 7. If either cell cannot be added, the
-                    ' exception is swallowed and the box keeps its previous text.
+                    ' Paid is the sum of cells 6 and 7. If they cannot be added (no payment rows,
+                    ' so both sums are missing), paid is 0.
                     txtPaid.Text = (.Rows(Index).Cells(6).Value + .Rows(Index).Cells(7).Value).ToString()
                 Catch ex As Exception
+                    txtPaid.Text = 0
                 End Try
 
                 txtBalance.Text = .Rows(Index).Cells(21).Value.ToString

@@ -153,4 +153,70 @@ Public Class InvoiceTests
         Assert.Equal(200.0, CDbl(r.gridViews.Rows(0).Cells(10).Value))
     End Sub
 
+    <Fact>
+    Public Sub BalancePaymentOfTheRestIsStoredPaidAndListedInPaymentHistory()
+        Dim f = SavedAndLoaded()
+        f.cmbScrType.SelectedIndex = 3
+        Pump()
+        f.TxtPpaid.Text = "50"
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Equal(1L, CLng(Scalar("SELECT inv_status FROM invoices")))
+        ClickCell(f.gridViewInv, 0, 0)
+        Raise(f.Label5, "OnClick", EventArgs.Empty)
+        Pump()
+        Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
+        Assert.Equal(New Double() {150, 50}, f.GrdPay.Rows.Cast(Of DataGridViewRow).Select(Function(x) CDbl(x.Cells(4).Value)).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub QuotationLoadedAfterAnInvoiceShowsPaid0AndConvertsWithItsPayment()
+        Dim f = OpenInvoices(Charge, Patient)
+        FillInvoice(f, "2", "150")
+        f.cmdSave.PerformClick()
+        Pump()
+        f.cmdClear.PerformClick()
+        FillInvoice(f, "1", "0")
+        f.cmbScrType.SelectedIndex = 1
+        f.cmdSave.PerformClick()
+        Pump()
+        ClickCell(f.gridViewInv, 1, 0)
+        ClickCell(f.gridViewInv, 0, 0)
+        Assert.Equal("0", f.txtPaid.Text)
+        f.cmbScrType.SelectedIndex = 0
+        f.txtPaid.Text = "50"
+        f.cmdEdit.PerformClick()
+        Pump()
+        Dim r = Query("SELECT * FROM invoices ORDER BY inv_id DESC").Rows(0)
+        Assert.Equal(0L, CLng(r("Inv_Inv")))
+        Assert.Equal(2L, CLng(r("inv_status")))
+        Dim p = Query("SELECT inv_pay_pat FROM inv_payments WHERE inv_id=" & r("inv_id"))
+        Assert.Equal(1, p.Rows.Count)
+        Assert.Equal(50.0, CDbl(p.Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub PaidInvoiceConvertedToReceiptIsStoredPaid()
+        Dim f = OpenInvoices(Charge, Patient)
+        FillInvoice(f, "2", "200")
+        f.cmdSave.PerformClick()
+        Pump()
+        ClickCell(f.gridViewInv, 0, 0)
+        f.cmbScrType.SelectedIndex = 2
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Equal(1L, CLng(Scalar("SELECT inv_status FROM invoices WHERE Inv_Inv=2")))
+    End Sub
+
+    <Fact>
+    Public Sub PickingAPatientWithAnInsurerShowsTheInsuranceNumber()
+        Dim f = OpenInvoices(Charge, Patient, "INSERT INTO Patient_Insurances (InsId, Ins_name) VALUES (1, 'CARE')", "UPDATE PATIENT_DETAILS SET patient_insurance=1, patient_insurance_no='N-77'")
+        f.txtPatient.Text = "Lee"
+        Pump()
+        ClickCell(f.gridResult, 0, 1)
+        f.cmbInsurance.SelectedIndex = f.cmbInsurance.FindStringExact("CARE")
+        Pump()
+        Assert.Equal("N-77", f.txtInsurance.Text)
+    End Sub
+
 End Class
