@@ -12,7 +12,7 @@ Public Class DownloadUPdate
 
             MessageBox.Show("Download aborted", "Aborted", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            Process.Start(AppDomain.CurrentDomain.BaseDirectory + "UpdateFile.exe")
+            Process.Start(whereToSave)
             Application.Exit()
         End If
 
@@ -119,7 +119,7 @@ Public Class DownloadUPdate
     Private Sub DownloadUPdate_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Label4.Text = ""
 
-        whereToSave = "C:\Program Files\" + uppath.Split("/")(uppath.Split("/").Length - 1)
+        whereToSave = AppDomain.CurrentDomain.BaseDirectory + uppath.Split("/")(uppath.Split("/").Length - 1)
         btnCancel.Enabled = True
         BackgroundWorker1.RunWorkerAsync()
 

@@ -641,6 +641,68 @@ Partial Public Class Main
         MsgBox("My Serial: " & MoSch.ProductCode & "-" & erract.MacAddress, MsgBoxStyle.Information, Clinic)
     End Sub
 
+    Private Sub CheckForUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdateToolStripMenuItem.Click
+        CheckUpdate(AddressOf CheckForUpdate_Done)
+    End Sub
+
+    Private Sub CheckForUpdate_Done(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation, Clinic)
+        Else
+            UpdateReady.Show()
+        End If
+    End Sub
+
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        Counter = Counter + 1
+        If Not timerchecked Then
+            Try
+                If InternetGetConnectedStateEx(0, sConnType, Len(sConnType), 0) <> 0 Then
+                    timerchecked = True
+                    CheckUpdate(AddressOf Timer2_Done)
+                End If
+            Catch
+                ' wininet.dll does not exist under Mono: no connection is known, and the tick goes on.
+                timerchecked = True
+            End Try
+        End If
+        ' Every ten minutes the advertisement; its FormClosing re-arms Timer2.
+        If Counter >= 600 Then
+            Counter = 0
+            Timer2.Enabled = False
+            Advertsment.MdiParent = Me
+            Advertsment.Show()
+        End If
+    End Sub
+
+    Private Sub Timer2_Done(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        If e.Error Is Nothing AndAlso Not erract.same_Version Then UpdateReady.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the latest version and the update entitlement on a worker thread, so the window is not
+    ''' held; done runs on the window's thread afterwards.
+    ''' </summary>
+    Private Sub CheckUpdate(ByVal done As System.ComponentModel.RunWorkerCompletedEventHandler)
+        Dim worker As New System.ComponentModel.BackgroundWorker
+        AddHandler worker.DoWork, AddressOf CheckUpdate_DoWork
+        AddHandler worker.RunWorkerCompleted, done
+        worker.RunWorkerAsync()
+    End Sub
+
+    Private Sub CheckUpdate_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+        Dim reader As New IO.StreamReader(Net.WebRequest.Create(erract.VersionURL).GetResponse.GetResponseStream)
+        erract.same_Version = New Version(Trim(reader.ReadToEnd)) <= My.Application.Info.Version
+        reader.Dispose()
+        ' StateUP finds a row of the update database (it then closes the reader). Its server does not
+        ' answer here: the entitlement is refused and IsUpdateP keeps its value.
+        Try
+            erract.StateUP()
+            erract.IsUpdateP = erract.drUP.IsClosed
+        Catch
+        End Try
+    End Sub
+
 #End Region
 
 End Class

@@ -9,7 +9,7 @@ Public Class UpdateReady
 
         ElseIf erract.IsUpdateP = True Then
 
-            Dim WebAddress As String = "http://www.vendor.example/latestupdate/update.txt"
+            Dim WebAddress As String = erract.UpdateLink
             Dim Request As HttpWebRequest = Net.WebRequest.Create(WebAddress)
             Dim reader As New StreamReader(Request.GetResponse.GetResponseStream)
             Dim myString As String = reader.ReadToEnd

@@ -214,8 +214,8 @@ Module erract
         ' Closing first makes the Closed check below always true, so each call reopens with the
         ' current string.
         cnUP.Close()
-        ' Connection Timeout is given in seconds.
-        ConnectionString = "Server=203.0.113.10;Database=appdata;Uid=appuser;Pwd=YOUR_PASSWORD;Connection Timeout=5000000;"
+        ' Connection Timeout is given in seconds. The server is the UpdateServer setting (app.config).
+        ConnectionString = "Server=" & System.Configuration.ConfigurationManager.AppSettings("UpdateServer") & ";Database=appdata;Uid=appuser;Pwd=YOUR_PASSWORD;Connection Timeout=5000000;"
         If cnUP.State = ConnectionState.Closed Then
             cnUP.ConnectionString = ConnectionString
             ' Open throws if the server cannot be reached. Nothing here catches it, so the caller
