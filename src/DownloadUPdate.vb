@@ -134,8 +134,8 @@ Public Class DownloadUPdate
 
     End Sub
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        ' The window stays until the worker ends: DownloadComplete then reports "Download aborted" on it.
         BackgroundWorker1.CancelAsync()
-        Me.Dispose()
 
     End Sub
 End Class
