@@ -181,11 +181,6 @@ Partial Public Class FrmAPP_Info
                 time(1) = time2
                 time(2) = time4
 
-
-                If time(0) = time(1) And time(2) = time(3) Then
-                    Exit While
-                End If
-
                 If time(0) >= time(1) And time(0) <= time(2) And (time(3) >= time(1) And time(3) <= time(2)) Then
                     If ISEDIT = True Then
                         If time2 <> TXTFORM Then

@@ -62,4 +62,94 @@ Public Class AppointmentTests
         Assert.Equal(Booked.ToArgb, b.grd_Apps.Rows(1).DefaultCellStyle.BackColor.ToArgb)
     End Sub
 
+    <Fact>
+    Public Sub EditMovesAnAppointmentToAnotherSlot()
+        Dim b = OpenBoard()
+        Book(b, "Lee", "09:00")
+        Book(b, "Roy", "09:30")
+        Dim f = Open(b, 0)
+        Assert.Equal("Ann  Lee", f.txtPatient.Text)
+        Assert.Equal("09:00", f.CmbFrom.Text)
+        f.CmbFrom.SelectedIndex = IndexOf(f.CmbFrom, "10:30")
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Empty(Errors)
+        Assert.Contains("Data Edited Successfully .", Messages)
+        Assert.Equal("10:30", Format(Query("SELECT app_time_from FROM appointments WHERE app_patientId=10").Rows(0)(0), "HH:mm"))
+        Assert.Equal("09:30|10:00|Bob  Roy|Booked|", Cells(b, 0))
+        Assert.Equal("10:30|11:00|Ann  Lee|Booked|", Cells(b, 1))
+    End Sub
+
+    <Fact>
+    Public Sub ClashingSlotIsRefused()
+        Dim b = OpenBoard()
+        Book(b, "Lee", "09:00")
+        Book(b, "Roy", "09:00")
+        Assert.Contains("This Doctor Has An Appointment with Patient,please select another time", Messages)
+        Assert.Equal(1L, Scalar("SELECT count(*) FROM appointments"))
+        Book(b, "Roy", "09:30")
+        Messages.Clear()
+        Dim f = Open(b, 1)
+        f.CmbFrom.SelectedIndex = IndexOf(f.CmbFrom, "09:00")
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Empty(Errors)
+        Assert.Equal({"This Doctor Has An Appointment with Patient ,please select another time"}, Messages)
+        Assert.Equal("09:30", Format(Query("SELECT app_time_from FROM appointments WHERE app_patientId=11").Rows(0)(0), "HH:mm"))
+    End Sub
+
+    <Fact>
+    Public Sub FollowUpBooksTheSamePatientAgain()
+        Dim b = OpenBoard()
+        Book(b, "Lee", "09:00")
+        Book(b, "Roy", "09:30")
+        Dim f = Open(b, 1)
+        f.CmbFrom.SelectedIndex = IndexOf(f.CmbFrom, "11:00")
+        f.CmdFollow.PerformClick()
+        Pump()
+        Assert.Empty(Errors)
+        Assert.Equal(2L, Scalar("SELECT count(*) FROM appointments WHERE app_patientId=11 AND app_doctor=2 AND app_status=1"))
+        Assert.Equal("11:00|11:30|Bob  Roy|Booked|", Cells(b, 2))
+    End Sub
+
+    <Fact>
+    Public Sub InvoicedAppointmentShowsTheInvoiceColour()
+        Dim b = OpenBoard()
+        Book(b, "Lee", "09:00")
+        Dim f = Open(b, 0)
+        Assert.True(f.CmdInvoice.Enabled)
+        ' The hospital edition hides the button (FrmAPP_Info's Load); its click is raised as the other edition's user clicks it.
+        Raise(f.CmdInvoice, "OnClick", EventArgs.Empty)
+        Pump()
+        Dim inv = Forms.frmInvoice
+        Assert.True(inv.Visible)
+        Assert.Equal("Ann  Lee", inv.txtPatient.Text)
+        Assert.Equal("Gregory House", inv.cmbDoctor.Text)
+        inv.CmbTreat.SelectedIndex = inv.CmbTreat.FindStringExact("XRAY")
+        inv.TxtAmount.Text = "1"
+        Pump()
+        Raise(inv.LBLAdd, "OnClick", EventArgs.Empty)
+        Pump()
+        inv.txtPaid.Text = "100"
+        inv.cmbPayMode.SelectedIndex = inv.cmbPayMode.FindStringExact("Cash")
+        inv.cmdSave.PerformClick()
+        Pump()
+        Assert.Empty(Errors)
+        Assert.Equal(Scalar("SELECT appId FROM appointments"), Scalar("SELECT Inv_Paid_App FROM invoices WHERE inv_patientid=10 AND inv_doctorid=2"))
+        Assert.Equal(Drawing.Color.Khaki.ToArgb, b.grd_Apps.Rows(0).DefaultCellStyle.BackColor.ToArgb)
+    End Sub
+
+    <Fact>
+    Public Sub BookingWithNoPatientIsRefused()
+        Dim b = OpenBoard()
+        Dim f = Open(b, -1)
+        f.CmbFrom.SelectedIndex = IndexOf(f.CmbFrom, "09:00")
+        f.CmbStatus.SelectedIndex = IndexOf(f.CmbStatus, "Booked")
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Empty(Errors)
+        Assert.Equal("Please Enter Patient Name", f.ErrProvider.GetError(f.txtPatient))
+        Assert.Equal(0L, Scalar("SELECT count(*) FROM appointments"))
+    End Sub
+
 End Class
