@@ -4,9 +4,9 @@ Partial Public Class FrmAPP_Info
     Public AppID As Integer
     Public TXTFORM As String
     Public ISEDIT As Boolean
-    Dim StrFrom As String
+    Public StrFrom As String
     Dim StatusColor As Integer
-    Dim Dt As Date
+    Public Dt As Date
 
     Private Sub CmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
         Dim StrFrom As Object

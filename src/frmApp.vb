@@ -62,7 +62,7 @@ Public Class frmApp
         If e.RowIndex < 0 Then Exit Sub
         FrmAPP_Info.Close()
         FrmAPP_Info.Show()
-        FrmAPP_Info.DtPicker.Value = DtPicker.Value
+        FrmAPP_Info.DtPicker.Value = DtPicker.Value.Date
         SelectCombo(FrmAPP_Info.cmbDoctor, GetItemData(cmbdoc))
         If e.RowIndex >= Apps.Rows.Count Then Exit Sub
         Dim App As DataRow = Apps.Rows(e.RowIndex)
@@ -80,6 +80,9 @@ Public Class frmApp
         FrmAPP_Info.TxtNotes.Text = App("Notes") & ""
         FrmAPP_Info.ISEDIT = True
         FrmAPP_Info.TXTFORM = Format(App("app_time_from"), "t")
+        ' Follow-up refuses an earlier date, and the same time on the same date.
+        FrmAPP_Info.Dt = FrmAPP_Info.DtPicker.Value
+        FrmAPP_Info.StrFrom = FrmAPP_Info.CmbFrom.Text
         FrmAPP_Info.cmdSave.Enabled = False
         FrmAPP_Info.cmdEdit.Enabled = True
         FrmAPP_Info.CmdFollow.Enabled = True
