@@ -51,6 +51,8 @@ Public Class frmApp
             If App("Invoices") > 0 Then grd_Apps.Rows(i).DefaultCellStyle.BackColor = HasInvoice Else grd_Apps.Rows(i).DefaultCellStyle.BackColor = Color.FromArgb(App("Color"))
         Next
         grd_Apps.Rows.Add()
+        ' No row is highlighted, so each shows its colour.
+        grd_Apps.ClearSelection()
         Me.Cursor = Cursors.Default
     End Sub
 
