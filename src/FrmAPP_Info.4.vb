@@ -4,9 +4,9 @@ Partial Public Class FrmAPP_Info
     Public AppID As Integer
     Public TXTFORM As String
     Public ISEDIT As Boolean
-    Dim StrFrom As String
+    Public StrFrom As String
     Dim StatusColor As Integer
-    Dim Dt As Date
+    Public Dt As Date
 
     Private Sub CmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
         Dim StrFrom As Object
@@ -180,11 +180,6 @@ Partial Public Class FrmAPP_Info
 
                 time(1) = time2
                 time(2) = time4
-
-
-                If time(0) = time(1) And time(2) = time(3) Then
-                    Exit While
-                End If
 
                 If time(0) >= time(1) And time(0) <= time(2) And (time(3) >= time(1) And time(3) <= time(2)) Then
                     If ISEDIT = True Then
