@@ -49,10 +49,12 @@ Public Class Crptinvoices_patient : Inherits CrystalDecisions.CrystalReports.Eng
 Public Class Crptinvoices_pay : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class Crptinvoices_status : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class Crptinvoices_type : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
+Public Class Crptinv_List_Doctors : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptinvoice_doctor : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptinvoice_dtreatment : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptinvoice_insurance : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptinvoice_provider : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
+Public Class CrptMedical_Vatiels : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptPatFileStateName : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptPatientFile : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptPatientGroup : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
@@ -77,6 +79,7 @@ Public Class crptPurchase_info : Inherits CrystalDecisions.CrystalReports.Engine
 Public Class crptPurchase_info_logo : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class CrptPurchase_supplier : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptReferral : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
+Public Class CrptReciept : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptSpecialities : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class CrptStock : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class
 Public Class crptSuppliers : Inherits CrystalDecisions.CrystalReports.Engine.ReportDocument : End Class

@@ -98,7 +98,7 @@ Partial Public Class frmInvoice
                 ' The schema file is rewritten on every print, so the database folder must be
                 ' writable. If the write fails, control goes to the catch and the report prints
                 ' without a logo.
-                DoctorSig.WriteXmlSchema(System.AppDomain.CurrentDomain.BaseDirectory & "\database\DSphoto.xsd")
+                DoctorSig.WriteXmlSchema(System.AppDomain.CurrentDomain.BaseDirectory & "\DataBase\DSphoto.xsd")
 
                 Select Case cmdPrintInvo.Text
 

@@ -232,7 +232,7 @@ GP:                 st = 20
         Dim ds As New DataSet
         ds.Tables.Add(dtp)
         ' The schema file is rewritten on every print.
-        ds.WriteXmlSchema(AppDomain.CurrentDomain.BaseDirectory & "\database\DSphoto.xsd")
+        ds.WriteXmlSchema(AppDomain.CurrentDomain.BaseDirectory & "\DataBase\DSphoto.xsd")
 
         Dim Report As New CRT_INVOICE_BRITISH_Ad()
         Report.OpenSubreport("crpttest.rpt").SetDataSource(ds)

@@ -526,7 +526,7 @@ Partial Public Class frmPatFile
         dsPatient.Tables.Add(tblphoto)
         ' Writes the schema of the photo data set to database\DSphoto.xsd under the application
         ' folder.
-        dsPatient.WriteXmlSchema(System.AppDomain.CurrentDomain.BaseDirectory & "\database\DSphoto.xsd") 'write schema
+        dsPatient.WriteXmlSchema(System.AppDomain.CurrentDomain.BaseDirectory & "\DataBase\DSphoto.xsd") 'write schema
 
         Me.Cursor = Cursors.WaitCursor
         Dim photocrpt As New crptPatientInfo

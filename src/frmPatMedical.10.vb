@@ -302,7 +302,7 @@ Partial Public Class frmPatMedical
         ds.Tables.Add(dstblphoto)
         ' The schema file is rewritten on every click. The database folder must already exist, or
         ' WriteXmlSchema throws.
-        ds.WriteXmlSchema(AppDomain.CurrentDomain.BaseDirectory & "\database\DSphoto.xsd")
+        ds.WriteXmlSchema(AppDomain.CurrentDomain.BaseDirectory & "\DataBase\DSphoto.xsd")
 
         Dim rpt As New CRPT_DentalGraph
         ' Only the crpttest.rpt subreport takes its data from this in-memory DataSet. The main

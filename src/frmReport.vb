@@ -136,6 +136,9 @@ Public Class frmReport
             Case ReportsType.PatientMedReport
                 crpt = New DoctorPatientMedReport
                 myText = "Patient Medical Report"
+            Case ReportsType.Medical_Vatiels
+                crpt = New CrptMedical_Vatiels
+                myText = "Without Vitals"
             Case ReportsType.DoctorPatient_logo
                 crpt = New DocPresDiffPatnt
 
@@ -349,6 +352,9 @@ Public Class frmReport
             Case ReportsType.INVOICE_BRITISH_logo
                 crpt = New CRT_INVOICE_BRITISH_logo
                 myText = "Invoice"
+            Case ReportsType.Reciept
+                crpt = New CrptReciept
+                myText = "Reciept"
             Case ReportsType.Qoutation_BRITISH_logo
                 crpt = New CRT_Qoutation_BRITISH_logo
                 myText = "Qoutation"
@@ -446,6 +452,9 @@ Public Class frmReport
             Case ReportsType.Invoice_group
                 crpt = New Crptinvoices_Group
                 myText = "Invoices By Company"
+            Case ReportsType.inv_List_Doctors
+                crpt = New Crptinv_List_Doctors
+                myText = "Payment Breakdown"
             Case ReportsType.DocList
                 crpt = New CrptDocList
                 myText = "Report"
