@@ -215,9 +215,8 @@ Module MainModule
         Next
     End Sub
 
-    ''' <summary>Resets the report choice before a screen sets a new one; an open report window is closed so the next Show builds the new report.</summary>
+    ''' <summary>Closes an open report window so the next Show builds the new report. The selection formula is kept: some callers build it before this call, and the others clear it themselves.</summary>
     Public Sub ReportState()
-        Gs_SelectionFormula = ""
         Dim viewer As Form = Application.OpenForms("frmReport")
         If viewer IsNot Nothing Then viewer.Close()
     End Sub

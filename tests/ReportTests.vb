@@ -105,6 +105,9 @@ Public Class ReportTests
     <Fact>
     Public Sub PrintInPatientShowsTheInvoiceWithItsDates()
         Dim f = OpenInvoice()
+        f.TextBox2.Text = "LEE"
+        Pump()
+        ClickCell(f.DataGridView1, 0, 1)
         f.dtpFrom.Value = Date.Today.AddDays(-30)
         f.CmdPrintIn.PerformClick()
         Pump()
