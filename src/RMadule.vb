@@ -167,7 +167,7 @@ Module RMadule
         PatientMedReportVet
         Invoice_group
         DocList
-        ' Names that frmReport reads but builds no report for.
+        ' Names that frmReport reads; Expenses and GrInvoice get no report (no screen of this source reaches them).
         Reciept
         inv_List_Doctors
         Expenses

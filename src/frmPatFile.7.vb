@@ -524,7 +524,7 @@ Partial Public Class frmPatFile
         Dim dsPatient As New DataSet
 
         dsPatient.Tables.Add(tblphoto)
-        ' Writes the schema of the photo data set to database\DSphoto.xsd under the application
+        ' Writes the schema of the photo data set to DataBase\DSphoto.xsd under the application
         ' folder.
         dsPatient.WriteXmlSchema(System.AppDomain.CurrentDomain.BaseDirectory & "\DataBase\DSphoto.xsd") 'write schema
 

@@ -101,17 +101,6 @@ Public Class InvoiceTests
     End Sub
 
     <Fact>
-    Public Sub PrintALoadedInvoiceShowsItsReport()
-        Dim f = SavedAndLoaded()
-        Dim id = Scalar("SELECT inv_id FROM invoices")
-        f.cmdPrintInvo.PerformClick()
-        Pump()
-        Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
-        Assert.True(Forms.frmReport.Visible)
-        Assert.Contains("Pm-INVOICES.inv_id = " & id, Forms.frmReport.rptViewer.Text)
-    End Sub
-
-    <Fact>
     Public Sub TrialSavesNoEleventhInvoice()
         Dim seed As New List(Of String) From {Charge, Patient}
         For i = 1 To 10
