@@ -17,7 +17,8 @@ Public Class FrmActivation
     End Sub
 
     Private Sub cmdContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContinue.Click
-        frmDataSelect.Show()
+        ' Register Product shows this screen again while Main is open: then Continue only closes it.
+        If Application.OpenForms("Main") Is Nothing Then frmDataSelect.Show()
         Me.Close()
     End Sub
 End Class

@@ -142,6 +142,7 @@ Partial Public Class FrmAdmissionsSt
 
                     N = grd_Apps.Rows
 
+                    frmAdmissionAp.MdiParent = Main
                     frmAdmissionAp.Show()
                     Ralation = 0
 
@@ -187,6 +188,10 @@ Partial Public Class FrmAdmissionsSt
                             frmAdmissionAp.cmdSave.Enabled = False
 
 
+                        Else
+                            ' A free cell starts a new admission, whatever stay the editor showed before.
+                            frmAdmissionAp.AdmissionApID = 0 : frmAdmissionAp.Txtpatient.Text = "" : frmAdmissionAp.PatientId = 0 : frmAdmissionAp.TxtMobile.Text = "" : frmAdmissionAp.PnlPatient.Visible = False
+                            FormValidate(frmAdmissionAp) : frmAdmissionAp.cmdEdit.Enabled = False : frmAdmissionAp.CmdInvoice.Enabled = False
                         End If
                     End With
 
@@ -230,10 +235,11 @@ Partial Public Class FrmAdmissionsSt
                     frmAdmissionAp.DtpDateOut.Value = DateDischarge
                     frmAdmissionAp.Isroom = RdRoom.Checked
                     Dim condition As String
+                    ' The name is looked up within the board's ward (rooms) or room (beds): every room has a "Bed 1".
                     If RdRoom.Checked Then
-                        condition = " where Room_Name = ?"
+                        condition = " where Room_Name = ? and Wards.Ward_Id = ?"
                     Else
-                        condition = " where Bed_Name = ?"
+                        condition = " where Bed_Name = ? and Rooms.Room_Id = ?"
                     End If
 
 
@@ -244,6 +250,7 @@ Partial Public Class FrmAdmissionsSt
                     cmd.CommandText = Sql
                     cmd.Parameters.Clear()
                     cmd.Parameters.AddWithValue("@Name", Des)
+                    cmd.Parameters.AddWithValue("@Place", IIf(RdRoom.Checked, Ward, Adm))
                     Dr = cmd.ExecuteReader()
                     Dim strWard As Integer, StrRoom As Integer, StrBed As Integer
                     If Dr.Read Then
@@ -273,15 +280,15 @@ Partial Public Class FrmAdmissionsSt
                         If RdRoom.Checked Then condition = " where Room_Id = " & StrRoom Else condition = " where Bed_Id = " & StrBed
                         ' An admission matches when its in-date or its out-date falls in the
                         ' picker's month and year. For example, with March 2024 picked, a stay
-                        ' from 28 Feb to 2 Mar matches. If several rows match, the last one read
-                        ' fills the form.
+                        ' from 28 Feb to 2 Mar matches. Of those, the one that covers the clicked
+                        ' day fills the form.
                         cmd.CommandText = "Select * from Admission " & condition & " and (( month(Ad_DateIn)= " & Month & " and Year(Ad_DateIn)=" & Year & ") or ( month(Ad_DateOut)= " & Month & " and Year(Ad_DateOut)=" & Year & "))"
                         Dr = cmd.ExecuteReader()
 
                         Dim AppointDate As Date, ToDate1 As Date, FromDate As Date, DateOut As Date
                         Dim Status As Integer
                         While Dr.Read
-
+                            If CDate(Str) < Dr.Item("Ad_DateIn") Or CDate(Str) > Dr.Item("Ad_DateOut") Then Continue While
                             frmAdmissionAp.AdmissionApID = Dr.Item("Admission_Id")
                             Adm_ID = Dr.Item("Admission_Id")
                             Notes = IIf(IsDBNull(Dr.Item("Notes")), " ", Dr.Item("Notes"))

@@ -610,6 +610,7 @@ Partial Public Class Main
 
     Private Sub ImportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportToolStripMenuItem.Click
         closeall()
+        ChargeTransfer.MdiParent = Me
         ChargeTransfer.Show()
     End Sub
 

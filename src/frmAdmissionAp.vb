@@ -131,7 +131,9 @@ Public Class frmAdmissionAp
         ' STATUS.
         If StatusId = 1 Or StatusId = 2 Or StatusId = 3 Then MsgBox("Cannot Delete The Current Status!", MsgBoxStyle.Information, Clinic) : Exit Sub
         If MsgBox(msgDeleteCo, MsgBoxStyle.Question + MsgBoxStyle.YesNo, Clinic) = MsgBoxResult.Yes Then
-            Sql = "Delete From STATUS where StatusId=" & GetItemData(cmbStatus, -1) : MsgBox(msgDeleted, MsgBoxStyle.Information, Clinic)
+            Sql = "Delete From STATUS where StatusId=" & GetItemData(cmbStatus, -1)
+            State() : cmd.CommandText = Sql : cmd.ExecuteNonQuery() : MsgBox(msgDeleted, MsgBoxStyle.Information, Clinic)
+            LoadCombo(cmbStatus, "STATUS", "Select StatusId as code,Status as name from STATUS", "--Select-", 0)
         End If
     End Sub
 

@@ -45,6 +45,7 @@ Public Class frmLogin
         ' The reminder table's StartUp decides whether the reminder flashes.
         User_Reminder = 1
         Employer = cmbUser.Text
+        EmpId = GetItemData(cmbUser, -1)
         ' Main_Load runs Sql once more.
         Sql = "select empId from Rights"
         Main.tsslLoginName.Text = Employer

@@ -95,6 +95,108 @@ Public Class HospitalTests
         Assert.StartsWith("John K Smith", grid.TextMatrix(5, 1))
         Assert.Empty(Errors)
     End Sub
+    ''' <summary>A ward of two rooms that each have a "Bed 1", and two patients.</summary>
+    Private Shared ReadOnly TwoRooms As String() = {
+        "insert into DoctorDepartments (ID, Department) values (60, 'Surgery')",
+        "insert into Floors (Floor_Id, Floor_Name) values (1, 'Ground Floor')",
+        "insert into Wards (Ward_Id, Ward_Name, Floor_Id, DepartmentId) values (1, 'Ward A', 1, 60)",
+        "insert into Rooms (Room_Id, Room_Name, Ward_Id) values (1, 'Room 101', 1), (2, 'Room 102', 1)",
+        "insert into Beds (Bed_Id, Bed_Name, Room_Id) values (1, 'Bed 1', 1), (2, 'Bed 1', 2)",
+        "insert into PATIENT_DETAILS (patientId, patient_regno, patient_title, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_disease, patient_status) " &
+        "values (5, '100', 1, 'John', 'K', 'Smith', '5550101', 1, '', 1), (6, '101', 1, 'Mary', 'L', 'Jones', '5550102', 1, '', 1)"}
+
+    ''' <summary>Opens Admissions > Admissions on that ward (and the seed rows) and picks a room: its beds by day.</summary>
+    Private Shared Function Board(ByVal room As String, ByVal ParamArray seed() As String) As FrmAdmissionsSt
+        Dim m = StartMainWith(TwoRooms.Concat(seed).ToArray())
+        m.AdmissionToolStripMenuItem.PerformClick()
+        Pump(500)
+        Pick(Forms.FrmAdmissionsSt.CmbRoom, room)
+        Return Forms.FrmAdmissionsSt
+    End Function
+
+    ''' <summary>A stay of a patient in a bed, from one day to another of this month, made by nobody (0).</summary>
+    Private Shared Function Stay(ByVal patient As Integer, ByVal bed As Integer, ByVal fromDay As Integer, ByVal toDay As Integer) As String
+        Dim t = Date.Today
+        Return String.Format("insert into Admission (Ad_patientId, Ad_doctor, Ad_made_by, Ad_status, Ad_date_created, Ad_date_Modified, Ad_DateIn, Ad_DateOut, Notes, Bed_Id, Room_Id, TimeIn, TimeOut) " &
+            "values ({0}, 1, 0, 1, '{1}', '{1}', '{2}', '{3}', 'first', {4}, 0, '{1}', '{1}')", patient, DbDate(t), DbDate(New Date(t.Year, t.Month, fromDay)), DbDate(New Date(t.Year, t.Month, toDay)), bed)
+    End Function
+
+    <Fact>
+    Public Sub AdmissionEditorAndBoardCloseWithoutEndingTheProgram()
+        Dim b = Board("Room 101")
+        ClickCell(b.grd_Apps, 5, 1)
+        Assert.True(Forms.frmAdmissionAp.Visible)
+        Forms.frmAdmissionAp.Close()
+        Pump()
+        b.Close()
+        Pump()
+        Assert.True(Forms.Main.Visible)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub PatientsAdmittedToBed1OfTwoRoomsShowInTheirOwnRoom()
+        Dim b = Board("Room 101", Stay(5, 1, 5, 5))
+        Dim grid = b.grd_Apps
+        ClickCell(grid, 5, 1)
+        Dim ap = Forms.frmAdmissionAp
+        Assert.Equal("John K Smith", ap.Txtpatient.Text)
+        ' The editor stays open; a free cell of the other room's Bed 1 starts a new admission there.
+        Pick(b.CmbRoom, "Room 102")
+        ClickCell(grid, 5, 1)
+        Assert.Equal("", ap.Txtpatient.Text)
+        ap.Txtpatient.Text = "Mary"
+        Pump()
+        ap.grdpatient.CurrentCell = ap.grdpatient.Rows(0).Cells(1)
+        Raise(ap.grdpatient, "OnCellClick", New DataGridViewCellEventArgs(1, 0))
+        Pump()
+        Pick(ap.cmbDoctor, "Administrator")
+        Pick(ap.cmbStatus, "Booked")
+        ap.cmdSave.PerformClick()
+        Pump(500)
+
+        Assert.Equal(2L, Scalar("select Bed_Id from Admission where Ad_patientId = 6"))
+        Assert.StartsWith("Mary L Jones", grid.TextMatrix(5, 1))
+        Pick(b.CmbRoom, "Room 101")
+        Assert.StartsWith("John K Smith", grid.TextMatrix(5, 1))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub EachOfTwoStaysInABedOpensAndAnEditChangesOnlyIt()
+        Dim b = Board("Room 101", Stay(5, 1, 2, 4), Stay(6, 1, 10, 12))
+        Dim ap = Forms.frmAdmissionAp
+        ClickCell(b.grd_Apps, 11, 1)
+        Assert.Equal(2, ap.AdmissionApID)
+        ClickCell(b.grd_Apps, 3, 1)
+        Assert.Equal(1, ap.AdmissionApID)
+        Assert.Equal(2, ap.DtPicker.Value.Day)
+        ap.TxtNotes.Text = "Moved to day care"
+        ap.cmdEdit.PerformClick()
+        Pump(500)
+
+        Assert.Contains("Data Edit Successfully .", Messages)
+        Dim rows = Query("select Ad_patientId, Notes, Ad_made_by from Admission order by Admission_Id").Rows
+        Assert.Equal("5|Moved to day care|1", String.Join("|", rows(0).ItemArray))
+        Assert.Equal("6|first|0", String.Join("|", rows(1).ItemArray))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub DeletedStatusIsGoneFromTheList()
+        Dim b = Board("Room 101", "insert into STATUS (StatusId, Status, Color) values (4, 'Transferred', -256)")
+        ClickCell(b.grd_Apps, 5, 1)
+        Dim ap = Forms.frmAdmissionAp
+        Raise(ap.PictureBox4, "OnClick", EventArgs.Empty)
+        Pick(ap.cmbStatus, "Transferred")
+        Answers.Enqueue("Yes")
+        Raise(ap.PictureBox3, "OnClick", EventArgs.Empty)
+        Pump()
+        Assert.Contains(msgDeleted, Messages)
+        Assert.Equal(0L, Scalar("select count(*) from STATUS where StatusId = 4"))
+        Assert.Equal(-1, IndexOf(ap.cmbStatus, "Transferred"))
+        Assert.Empty(Errors)
+    End Sub
     <Fact>
     Public Sub InsuranceCompanyIsAddedAndListed()
         Dim m = StartMain()

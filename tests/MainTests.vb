@@ -63,6 +63,10 @@ Public Class MainTests
         m.ImportToolStripMenuItem.PerformClick()
         Pump()
         Assert.NotNull(Child(Of ChargeTransfer)(m))
+        ' Closing it leaves the program running.
+        Child(Of ChargeTransfer)(m).Close()
+        Pump()
+        Assert.True(m.Visible)
         Assert.Empty(Errors)
         Assert.Empty(Messages)
     End Sub
@@ -109,6 +113,41 @@ Public Class MainTests
         Pump()
         Assert.True(Forms.FrmActivation.Visible)
         Assert.Equal(FormWindowState.Normal, Forms.FrmActivation.WindowState)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub RegisterProductContinueThenLogOffLeadsToTheLogin()
+        Dim m = StartMain()
+        m.ActivateProductToolStripMenuItem.PerformClick()
+        Pump()
+        Forms.FrmActivation.cmdContinue.PerformClick()
+        Pump()
+        Assert.False(Forms.frmLogin.Visible)
+        Answers.Enqueue("Yes")
+        m.LogOffToolStripMenuItem.PerformClick()
+        Pump()
+        Assert.True(Forms.frmLogin.Visible)
+        Assert.False(m.Visible)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub DayMonthYearChosenAtTheFirstStartStandsInMain()
+        ' Settings 5 and 8 as DateSetting stores the Day-Month-Year choice.
+        Dim m = StartMainWith("update settings set setting_value=1 where settingId in (5, 8)")
+        Assert.StartsWith(Now.ToString("dd MMMMM-yyyy"), m.ToolStripStatusLabel2.Text)
+        Assert.Equal("dd MMM, yyyy", DateFormate)
+        Assert.Equal(1L, Scalar("select setting_value from settings where settingId=5"))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub AboutNamesTheProductAndVersion()
+        Dim m = StartMain()
+        m.AboutToolStripMenuItem.PerformClick()
+        Pump()
+        Assert.Equal("Clinic  Version 1.0.0.0", Forms.frmAbout.Label1.Text)
         Assert.Empty(Errors)
     End Sub
 

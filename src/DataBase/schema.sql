@@ -836,9 +836,10 @@ CREATE VIEW inv_treat_graph_view AS SELECT inv_id FROM invoices;
 CREATE VIEW Doctor_Pat_Visit AS SELECT rxId FROM RX;
 
 -- ---------------------------------------------------------------- rows the code reads without a check
--- 5: date order (0 month first, 1 day first); 6: first start done; 8: date order chosen.
+-- 5: date order (0 month first, 1 day first); 6: first start done (1: Main_Load leaves setting 5, DateSetting's
+-- choice, as it is); 8: date order chosen.
 INSERT INTO settings (settingId, setting_value) VALUES (5, 0);
-INSERT INTO settings (settingId, setting_value) VALUES (6, 0);
+INSERT INTO settings (settingId, setting_value) VALUES (6, 1);
 INSERT INTO settings (settingId, setting_value) VALUES (8, 0);
 
 INSERT INTO reminder (Intervals, Popup, Delay, StartUp, flash) VALUES (5, 1, 5, 0, 3);
