@@ -50,6 +50,8 @@ Public Class frmLogin
         Sql = "select empId from Rights"
         Main.tsslLoginName.Text = Employer
         Main.Show()
+        ' Main_Load closes frmDataSelect at the first login only; after a Log Off it is closed here.
+        If Application.OpenForms("frmDataSelect") IsNot Nothing Then frmDataSelect.Close()
         Me.Hide()
     End Sub
 

@@ -129,6 +129,14 @@ Public Class MainTests
         Pump()
         Assert.True(Forms.frmLogin.Visible)
         Assert.False(m.Visible)
+        ' A second login and Log Off lead to the login again.
+        Forms.frmLogin.txtPassword.Text = "admin"
+        Forms.frmLogin.cmdOK.PerformClick()
+        Pump()
+        Answers.Enqueue("Yes")
+        m.LogOffToolStripMenuItem.PerformClick()
+        Pump()
+        Assert.True(Forms.frmLogin.Visible)
         Assert.Empty(Errors)
     End Sub
 
