@@ -200,15 +200,14 @@ Partial Public Class frmPatFile
             If ImagePath = "" Then
                 Exit Sub
             End If
-            ' imgname keeps its leading backslash, so "C:\pics\a.jpg" gives "\a.jpg". The
-            ' concatenation in the Else branch relies on this for the separator.
-            imgname = ImagePath.Substring(ImagePath.LastIndexOf("\"))
+            ' imgname is the bare file name, without its folder.
+            imgname = System.IO.Path.GetFileName(ImagePath)
             pbPatient.ImageLocation = ofdPatientPhoto.FileName
             ' When appPath is not the bundled database under the base directory, the photo folder
             ' is built from appPath minus its last two segments. For example, "D:\data\db\x.mdb"
             ' gives "D:\data\Images\PatPhoto\a.jpg". An empty segment, as in a leading "\\", adds
             ' only a separator.
-            If appPath <> AppDomain.CurrentDomain.BaseDirectory + "database\BCG08.mdb" Then
+            If appPath <> AppDomain.CurrentDomain.BaseDirectory + "DataBase\HOSPITAL08.mdb" Then
                 ImageString = Split(appPath, "\")
                 For i = 0 To ImageString.Length - 3
                     If ImageString(i) = "" Then
@@ -227,7 +226,7 @@ Partial Public Class frmPatFile
                 ImagePath = Path & "\PatPhoto\" & TempV
 
             Else
-                ImagePath = patpath & "Images\PatPhoto" & imgname
+                ImagePath = System.IO.Path.Combine(patpath, "Images", "PatPhoto", imgname)
             End If
         Catch ex As Exception
         End Try

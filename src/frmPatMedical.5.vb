@@ -318,7 +318,7 @@ Partial Public Class frmPatMedical
         txtPatient.Enabled = True
         cmbDoctor.SelectedIndex = 0
         cmbDoctor.Enabled = True
-        dtpDate.Text = Today.ToShortDateString
+        dtpDate.Value = Today
         CL_DateFormat(dtpDate)
         ApplyFormat(dtpDate)
         dtpDate.Enabled = True

@@ -74,24 +74,11 @@ Partial Public Class frmPatMedical
     Private Sub cmdPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Call ReportState()
         gridView()
-        ' This local patientId hides the form field, so the id picked in the search grid is not
-        ' used here; the patient is looked up again by name.
-        Dim patientId As Integer
+        ' The patient is the one picked in the search grid (the form's patientId).
         Gs_SelectionFormula = ""
         If txtsearchname.Text <> "" Then
             cmbSePat.Text = txtsearchname.Text
             If Gs_SelectionFormula = "" Then
-                ' The text must equal first name, one space and last name exactly, without the
-                ' middle initial. Single quotes are doubled so a name containing an apostrophe
-                ' stays inside the SQL literal.
-                Sql = "select patientId from PATIENT_DETAILS where PATIENT_DETAILS.patient_firstname+' '+PATIENT_DETAILS.patient_lastname ='" & Replace(txtsearchname.Text, "'", "''") & "'"
-                cmd.CommandText = Sql
-                Dr = cmd.ExecuteReader
-                ' Only the first returned row is read, so two patients sharing first and last name
-                ' resolve to whichever row the server returns first.
-                Dr.Read()
-                patientId = Dr("patientId")
-                Dr.Close()
                 Gs_SelectionFormula = "{rx.rx_patient}=" & patientId
 
             Else

@@ -455,7 +455,7 @@ Public Class frmPetLabTes
         cmbDoctor.SelectedIndex = 0
 
         cmbDoctor.Enabled = True
-        dtpDate.Text = Today.ToShortDateString
+        dtpDate.Value = Today
         ApplyFormat(dtpDate)
         ApplyFormat(Dtfrom)
         ApplyFormat(Dtto)

@@ -447,7 +447,7 @@ Public Class frmPetVaccination
             cmbPatient.Enabled = True
             cmbDoctor.SelectedIndex = 0
             cmbDoctor.Enabled = True
-            dtpDate.Text = Today.ToShortDateString
+            dtpDate.Value = Today
             MainModule.ApplyFormat(dtpDate)
             dtpDate.Enabled = True
             searchtxt = ""

@@ -32,6 +32,7 @@ Public Class frmfollowupcall
         LoadCombo(cmbdoctor, "EMPLOYEES", "select empId as code,emp_firstname+' '+emp_lastname as name from EMPLOYEES where emp_designation<>2  order by emp_firstname", "-Select-", 0)
         gridfollowups()
         FormValidate(Me)
+        Dtdate.Value = Date.Today
         dttime.Value = Date.Now
         dttime.Format = DateTimePickerFormat.Time
         ApplyFormat(Dtdate)

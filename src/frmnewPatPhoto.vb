@@ -373,11 +373,11 @@ Public Class frmnewPatPhoto
             Dim items = Split(item, "\")
             Try
 
-                ' The substring keeps the leading backslash. "D:\scan\a.jpg" gives "\a.jpg", which
-                ' is appended to the target folder. File.Copy does not overwrite, so a file
-                ' already in the folder throws and is left out of o.
-                File.Copy(item, PICPath & "\'" & doctorid & "'\" & Trim(txtPatient.Text) & item.Substring(item.LastIndexOf("\")))
-                item = PICPath & "\'" & doctorid & "'\" & Trim(txtPatient.Text) & item.Substring(item.LastIndexOf("\"))
+                ' The file keeps its name in the target folder: "D:\scan\a.jpg" goes in as "a.jpg".
+                ' File.Copy does not overwrite, so a file already in the folder throws and is
+                ' left out of o.
+                File.Copy(item, System.IO.Path.Combine(PICPath, "'" & doctorid & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item)))
+                item = System.IO.Path.Combine(PICPath, "'" & doctorid & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item))
 
                 If o = "" Then
                     o = item
@@ -395,7 +395,7 @@ Public Class frmnewPatPhoto
 
 
         State()
-        Dim psath As String = PICPath & doctorid & "\" & cmbPatient.Text
+        Dim psath As String = System.IO.Path.Combine(PICPath, "'" & doctorid & "'", Trim(txtPatient.Text))
         ' Notes and photopath are the two '?' placeholders. OLE DB ignores parameter names, so the
         ' AddWithValue calls must stay in this order.
         cmd.CommandText = "insert into Rxphotos(patientId,Photo_dt,Notes,photopath,doctorid)values('" & _
@@ -463,8 +463,8 @@ Public Class frmnewPatPhoto
             Dim items = Split(item, "\")
             Try
 
-                File.Copy(item, PICPath & "\'" & GetItemData(cmbdoctor, -1) & "'\" & Trim(txtPatient.Text) & item.Substring(item.LastIndexOf("\")))
-                item = PICPath & "\'" & GetItemData(cmbdoctor, -1) & "'\" & Trim(txtPatient.Text) & item.Substring(item.LastIndexOf("\"))
+                File.Copy(item, System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item)))
+                item = System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item))
 
                 If o = "" Then
                     o = item
@@ -480,7 +480,7 @@ Public Class frmnewPatPhoto
 
         State()
 
-        Dim psath As String = PICPath & doctorid & "\" & cmbPatient.Text
+        Dim psath As String = System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text))
         ' The parameter order must match the '?' order: Notes first, then photopath.
         Sql = "update Rxphotos set patientId='" & _
               patientid & "',Photo_dt='" & _
@@ -532,9 +532,9 @@ Public Class frmnewPatPhoto
 
 
         Try
-            ' Starting a folder path opens it in Explorer. A missing folder throws and is
-            ' reported.
-            System.Diagnostics.Process.Start(PICPath & "\'" & GetItemData(cmbdoctor, -1) & "'\" & Trim(txtPatient.Text))
+            ' Opens the picked record's photo folder (its photopath) in the desktop's file
+            ' browser. A missing folder throws and is reported.
+            System.Diagnostics.Process.Start(tmpArrPhoto)
         Catch ex As Exception
             MsgBox("Cannot found Images Path.", MsgBoxStyle.Critical, Clinic)
         End Try
@@ -743,7 +743,7 @@ Public Class frmnewPatPhoto
             For Each rgpath As String In dlgOpen.FileNames
                 shortName = ""
 
-                shortName = rgpath.Substring(rgpath.LastIndexOf("\"))
+                shortName = System.IO.Path.GetFileName(rgpath)
 
                 If allPathPhot = "" Then
                     allPathPhot = rgpath
