@@ -79,6 +79,42 @@ Public Class ClinicalTests
     End Sub
 
     <Fact>
+    Public Sub PatientLabTestEditStoresTheNewResult()
+        Dim m = StartMainWith(Ann,
+            "INSERT INTO LabTest_Type (Type_Id, LabTest_Type) VALUES (1, 'Blood')",
+            "INSERT INTO LabTest (Id, LabTest, Type_Id) VALUES (4, 'Glucose', 1)",
+            "INSERT INTO Pet_LabTest_File (Pet_Id, EmployeeId, LabTesTypetId, LabTestId, LabTest_Result, LabTest_Normal, Test_Date) VALUES (10, 1, 1, 4, '85', '70-100', '" & DbDate(Date.Today) & "')")
+        m.ToolStripMenuItem26.PerformClick()
+        Pump()
+        Dim f = Forms.frmPetLabTes
+        ClickCell(f.gridPatMed, 0)
+        f.txtResult.Text = "90"
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Contains(RMadule.msgEdited, Messages)
+        Assert.Equal("90", Scalar("select LabTest_Result from Pet_LabTest_File"))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub PatientVaccinationEditStoresTheNewVaccine()
+        Dim m = StartMainWith(Ann,
+            "INSERT INTO Vaccination (VaccinationId, Vaccination_name) VALUES (2, 'Tetanus')",
+            "INSERT INTO Vaccination (VaccinationId, Vaccination_name) VALUES (3, 'Polio')",
+            "INSERT INTO Pet_Vaccination_File (Pet_Id, EmployeeId, VaccinationId, Vaccination_Date) VALUES (10, 1, 2, '" & DbDate(Date.Today) & "')")
+        m.PatientToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPetVaccination
+        ClickCell(f.gridPatMed, 0)
+        Pick(f.CmbVaccination, "Polio")
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Contains(RMadule.msgEdited, Messages)
+        Assert.Equal(3L, Scalar("select VaccinationId from Pet_Vaccination_File"))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
     Public Sub DiseaseSaveAddsItAndListsIt()
         Dim m = StartMain()
         m.DiseaseToolStripMenuItem.PerformClick()
@@ -130,6 +166,22 @@ Public Class ClinicalTests
         f.Dtdate.Value = Date.Today.AddDays(1)
         Pump()
         Assert.Equal(1, f.gridfollowup.Rows.Count)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub FollowUpCallBeforeNowIsRefusedOnTheFirstSave()
+        Dim m = StartMainWith(Ann)
+        m.FollowUpCallsToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmfollowupcall
+        PickPatient(f.txtPatient, f.gridResult, "Lee")
+        Pick(f.cmbdoctor, f.cmbdoctor.Items.Cast(Of Object)().Select(Function(x) f.cmbdoctor.GetItemText(x)).First(Function(t) t.StartsWith("Administrator")))
+        f.dttime.Value = Date.Now.AddMinutes(-5)
+        f.cmdsave.PerformClick()
+        Pump()
+        Assert.Contains("Cannot enter time befor now", Messages)
+        Assert.Equal(0L, Scalar("select count(*) from followup_call"))
         Assert.Empty(Errors)
     End Sub
 

@@ -11,6 +11,34 @@ Public Class PatientsTests
         Query("insert into PATIENT_DETAILS (patient_regno, patient_firstname, patient_mi, patient_lastname, patient_mobile, patient_doctor, patient_title) values ('" & regno & "', '" & first & "', '', 'SMITH', '0501', 1, 1)")
     End Sub
 
+    ''' <summary>Small PNG files with these names in a new temporary folder.</summary>
+    Private Shared Function Pictures(ParamArray names() As String) As String()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(dir)
+        Return names.Select(Function(n)
+                                Dim file = IO.Path.Combine(dir, n)
+                                Using b As New Drawing.Bitmap(8, 8)
+                                    b.Save(file, Drawing.Imaging.ImageFormat.Png)
+                                End Using
+                                Return file
+                            End Function).ToArray()
+    End Function
+
+    ''' <summary>Answers the next file dialog shown with these paths, as a user typing them and clicking Open.</summary>
+    Private Shared Sub ChooseFiles(ParamArray paths() As String)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso TypeOf f.GetType().GetField("owner", flags)?.GetValue(f) Is FileDialog)
+                               If box Is Nothing Then Return
+                               t.Dispose()
+                               Dim dialog = box.GetType().GetField("owner", flags).GetValue(box)
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = If(paths.Length = 1, paths(0), String.Join(" ", paths.Select(Function(p) """" & p & """")))
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     <Fact>
     Public Sub TrialRefusesTheEleventhPatient()
         Dim m = StartMain()
@@ -114,6 +142,74 @@ Public Class PatientsTests
     End Sub
 
     <Fact>
+    Public Sub PhotoIsCopiedUnderImagesShownAfterReloadAndTheOriginalOutlivesTheDelete()
+        Dim m = StartMain()
+        Dim png = Pictures("face.png")(0)
+        m.PatientFileToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPatFile
+        f.cmbTitle.SelectedIndex = IndexOf(f.cmbTitle, "Mr.")
+        f.txtFirstname.Text = "ANNA"
+        f.txtLastName.Text = "Smith"
+        f.cmbSex.SelectedIndex = IndexOf(f.cmbSex, "Male")
+        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, "Administrator ")
+        f.txtMobile.Text = "0551234"
+        f.clbDisease.SetItemChecked(IndexOf(f.clbDisease, "None"), True)
+        ChooseFiles(png)
+        f.cmdUpload.PerformClick()
+        f.cmdSave.PerformClick()
+        Pump()
+        Dim copy = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Images", "PatPhoto", "face.png")
+        Assert.Equal(copy, Scalar("select patient_image from PATIENT_DETAILS where patient_firstname='ANNA'"))
+        f = OpenOnPatient(m, CStr(Scalar("select patient_regno from PATIENT_DETAILS where patient_firstname='ANNA'")))
+        Assert.Equal(copy, f.pbPatient.ImageLocation)
+        Assert.NotNull(f.pbPatient.Image)
+        Answers.Enqueue("Yes")
+        f.cmdDelete.PerformClick()
+        Pump()
+        Assert.False(IO.File.Exists(copy))
+        Assert.True(IO.File.Exists(png))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub MedicalRecordEditStoresTheVisit()
+        Dim m = StartMain()
+        AddPatient("11", "ANNA")
+        Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
+        Query("insert into rx (rx_patient, rx_doctor, rx_visited_date, rx_weight, rx_height, rx_pulse, rx_respiration, rx_systolic, rx_diastolic, rx_temperator, rx_complaints) values (" & id & ", 1, '" & DbDate(Date.Today) & "', 70, 170, 80, 16, 120, 80, 37, 'COUGH')")
+        m.PatientMedicalRecordToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPatMedical
+        ClickCell(f.gridPatMed, 0)
+        ClickCell(f.gridViewVis, 0)
+        f.txtCompla.Text = "FEVER"
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Contains(RMadule.msgSuccess, Messages)
+        Assert.Equal("FEVER", Scalar("select rx_complaints from rx"))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub MedicalPrintReportsThePatientPickedInTheFinder()
+        Dim m = StartMain()
+        AddPatient("11", "ANNA")
+        Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
+        m.PatientMedicalRecordToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPatMedical
+        f.txtsearchname.Text = "SMI"
+        Pump()
+        ClickCell(f.Gridsepat, 0)
+        f.cmdPrint.PerformClick()
+        Pump()
+        Assert.True(Forms.frmReport.Visible)
+        Assert.Contains("{rx.rx_patient}=" & id, Forms.frmReport.rptViewer.Text)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
     Public Sub PhotoRecordSavesTheRowAndMakesThePatientsFolderUnderImage()
         Dim m = StartMain()
         AddPatient("11", "ANNA")
@@ -137,6 +233,34 @@ Public Class PatientsTests
         Assert.Equal(1L, CLng(row("doctorid")))
         Assert.Equal("CHEST X-RAY", row("Notes"))
         Assert.True(IO.Directory.Exists(IO.Path.Combine(image, "'1'", name)))
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub PhotoRecordImportsTwoPicturesIntoTheFolderViewPhotoOpens()
+        Dim m = StartMain()
+        AddPatient("11", "ANNA")
+        Dim pics = Pictures("a.png", "b.png")
+        Dim image = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "Image")
+        If IO.Directory.Exists(image) Then IO.Directory.Delete(image, True)
+        m.PatientsToolStripMenuItem1.PerformClick()
+        Pump()
+        Dim f = Forms.frmnewPatPhoto
+        f.txtPatient.Text = "SMI"
+        Pump()
+        ClickCell(f.gridResult, 0)
+        f.cmbdoctor.SelectedIndex = IndexOf(f.cmbdoctor, "Administrator ")
+        ChooseFiles(pics)
+        f.cmdimport.PerformClick()
+        Pump()
+        Assert.Equal(2, f.lvImgs.Items.Count)
+        Assert.Equal(2, f.lvImgs.LargeImageList.Images.Count)
+        f.cmdSave.PerformClick()
+        Pump()
+        ClickCell(f.gridPatPhoto, 0)
+        ' View Photo hands the picked record's photopath to the desktop's file browser.
+        Dim folder = CStr(f.gridPatPhoto.Rows(0).Cells(4).Value)
+        Assert.Equal({"a.png", "b.png"}, IO.Directory.GetFiles(folder).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x).ToArray())
         Assert.Empty(Errors)
     End Sub
 
