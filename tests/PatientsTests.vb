@@ -27,11 +27,15 @@ Public Class PatientsTests
     ''' <summary>Answers the next file dialog shown with these paths, as a user typing them and clicking Open.</summary>
     Private Shared Sub ChooseFiles(ParamArray paths() As String)
         Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Dim t As New Timer With {.Interval = 50}
+        Dim t As New Timer With {.Interval = 50}, seen = False
+        ' Clicks Open again while the dialog stays up (a first click can land on a folder of its list).
         AddHandler t.Tick, Sub()
                                Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso TypeOf f.GetType().GetField("owner", flags)?.GetValue(f) Is FileDialog)
-                               If box Is Nothing Then Return
-                               t.Dispose()
+                               If box Is Nothing Then
+                                   If seen Then t.Dispose()
+                                   Return
+                               End If
+                               seen = True
                                Dim dialog = box.GetType().GetField("owner", flags).GetValue(box)
                                CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = If(paths.Length = 1, paths(0), String.Join(" ", paths.Select(Function(p) """" & p & """")))
                                CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
