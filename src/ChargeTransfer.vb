@@ -82,7 +82,7 @@ Public Class ChargeTransfer
             DataGrid1.Columns(1).HeaderText = "Price"
             ' The first row read from the sheet holds the column titles, so it is dropped here and
             ' never saved as a treatment.
-            DataGrid1.Rows.Remove(DataGrid1.Rows(0))
+            ds1.Tables(0).Rows.RemoveAt(0)
 
             oledbconn.Close()
         Catch ex As Exception

@@ -481,12 +481,15 @@ Partial Public Class frmDoctorStuff
     Private Function DoctorValid() As Boolean
         Err.Clear()
         If TextValidation(Me) = False Then Return False
+        If cmbTitle.SelectedIndex <= 0 Then Err.SetError(cmbTitle, "Cannot leave this Field blank") : Return False
         If Trim(txtFirstname.Text) = "" Then Err.SetError(txtFirstname, "Cannot leave this Field blank") : Return False
         If Trim(txtLastName.Text) = "" Then Err.SetError(txtLastName, "Cannot leave this Field blank") : Return False
         If cmbDesignation.SelectedIndex <= 0 Then Err.SetError(cmbDesignation, "Cannot leave this Field blank") : Return False
         If cmbSpeciality.SelectedIndex <= 0 Then Err.SetError(cmbSpeciality, "Cannot leave this Field blank") : Return False
+        If Trim(TXTEmail.Text) = "" Then Err.SetError(TXTEmail, "Cannot leave this Field blank") : Return False
         If CmbFrom.SelectedIndex <= 0 Then Err.SetError(CmbFrom, "Cannot leave this Field blank") : Return False
         If CmbTo.SelectedIndex <= 0 Then Err.SetError(CmbTo, "Cannot leave this Field blank") : Return False
+        If CmbWSDay.SelectedIndex <= 0 Then Err.SetError(CmbWSDay, "Cannot leave this Field blank") : Return False
         Return True
     End Function
 
@@ -512,13 +515,19 @@ Partial Public Class frmDoctorStuff
         cmd.Parameters.AddWithValue("@to", CmbTo.Text)
         cmd.Parameters.AddWithValue("@dayoff", DayOff)
         cmd.Parameters.AddWithValue("@npi", Trim(txtNPI.Text))
+        cmd.Parameters.AddWithValue("@title", GetItemData(cmbTitle))
+        cmd.Parameters.AddWithValue("@email", Trim(TXTEmail.Text))
+        cmd.Parameters.AddWithValue("@ssn", Trim(TxtSSN.Text))
+        cmd.Parameters.AddWithValue("@degree", Trim(txtDegree.Text))
+        cmd.Parameters.AddWithValue("@join", DTPJoin.Value.Date)
+        cmd.Parameters.AddWithValue("@wsday", CmbWSDay.SelectedIndex)
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         If DoctorValid() = False Then Exit Sub
         State()
         DoctorParams()
-        cmd.CommandText = "Insert into EMPLOYEES(emp_firstname,emp_lastname,emp_designation,emp_dept,emp_starttime,emp_closetime,emp_appointment,emp_Break_from,emp_Break_to,emp_dayoff,Emp_NPI) values(?,?,?,?,?,?,?,?,?,?,?)"
+        cmd.CommandText = "Insert into EMPLOYEES(emp_firstname,emp_lastname,emp_designation,emp_dept,emp_starttime,emp_closetime,emp_appointment,emp_Break_from,emp_Break_to,emp_dayoff,Emp_NPI,emp_title,emp_email,emp_ssn,emp_degree,emp_joindate,emp_wsday) values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
         cmd.ExecuteNonQuery()
         cmd.Parameters.Clear()
         MsgBox(msgSuccess, , msgTitle)
@@ -532,7 +541,7 @@ Partial Public Class frmDoctorStuff
         State()
         DoctorParams()
         cmd.Parameters.AddWithValue("@empId", empID)
-        cmd.CommandText = "Update EMPLOYEES set emp_firstname=?,emp_lastname=?,emp_designation=?,emp_dept=?,emp_starttime=?,emp_closetime=?,emp_appointment=?,emp_Break_from=?,emp_Break_to=?,emp_dayoff=?,Emp_NPI=? where empId=?"
+        cmd.CommandText = "Update EMPLOYEES set emp_firstname=?,emp_lastname=?,emp_designation=?,emp_dept=?,emp_starttime=?,emp_closetime=?,emp_appointment=?,emp_Break_from=?,emp_Break_to=?,emp_dayoff=?,Emp_NPI=?,emp_title=?,emp_email=?,emp_ssn=?,emp_degree=?,emp_joindate=?,emp_wsday=? where empId=?"
         cmd.ExecuteNonQuery()
         cmd.Parameters.Clear()
         MsgBox(msgEdited, , msgTitle)
@@ -584,6 +593,12 @@ Partial Public Class frmDoctorStuff
             SelectCombo(cmbDesignation, Dr("emp_designation"))
             SelectCombo(cmbSpeciality, Dr("emp_dept"))
             txtNPI.Text = Dr("Emp_NPI").ToString
+            SelectCombo(cmbTitle, Dr("emp_title"))
+            TXTEmail.Text = Dr("emp_email").ToString
+            TxtSSN.Text = Dr("emp_ssn").ToString
+            txtDegree.Text = Dr("emp_degree").ToString
+            If Not IsDBNull(Dr("emp_joindate")) Then DTPJoin.Value = Dr("emp_joindate")
+            CmbWSDay.SelectedIndex = Dr("emp_wsday")
             For Each d As String In Split(Dr("emp_dayoff").ToString, "|")
                 If IsNumeric(d) Then clbWeekdayOff.SetItemChecked(d, True)
             Next

@@ -20,9 +20,15 @@ Public Class DoctorStuffTests
         Return f.gridDoctorStuff.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(1).Value.ToString()).ToList()
     End Function
 
-    ''' <summary>Fills the Data tab: names, designation Doctor, specialty General, 09:00-10:00 every 30 minutes, break 09:30-10:00.</summary>
+    ''' <summary>Fills the Data tab: title Mr., names, e-mail, S.S.N, degree, joining date, week start Monday, designation Doctor, specialty General, 09:00-10:00 every 30 minutes, break 09:30-10:00.</summary>
     Private Shared Sub FillDoctor(f As frmDoctorStuff, first As String, last As String)
+        f.cmbTitle.SelectedIndex = Texts(f.cmbTitle.Items).IndexOf("Mr.")
         f.txtFirstname.Text = first
+        f.TXTEmail.Text = "house@ppth.org"
+        f.TxtSSN.Text = "123-45-6789"
+        f.txtDegree.Text = "MD"
+        f.DTPJoin.Value = New Date(2020, 3, 2)
+        f.CmbWSDay.SelectedIndex = 1
         f.txtLastName.Text = last
         f.cmbDesignation.SelectedIndex = Texts(f.cmbDesignation.Items).IndexOf("Doctor")
         f.cmbSpeciality.SelectedIndex = Texts(f.cmbSpeciality.Items).IndexOf("General")
@@ -89,6 +95,10 @@ Public Class DoctorStuffTests
         f.CmbFrom.SelectedIndex = 0
         f.cmdSave.PerformClick()
         Assert.NotEqual("", f.Err.GetError(f.CmbFrom))
+        FillDoctor(f, "GREGORY", "HOUSE")
+        f.TXTEmail.Text = ""
+        f.cmdSave.PerformClick()
+        Assert.Equal("Cannot leave this Field blank", f.Err.GetError(f.TXTEmail))
         Pump()
         Assert.Equal(1L, Scalar("select count(*) from EMPLOYEES"))
         Assert.Empty(Messages)
@@ -111,9 +121,16 @@ Public Class DoctorStuffTests
         Assert.Equal("10:00", f.CmbTo.Text)
         Assert.Equal({2}, f.clbWeekdayOff.CheckedIndices.Cast(Of Integer)())
         Assert.Equal("NPI-77", f.txtNPI.Text)
+        Assert.Equal("Mr.", f.cmbTitle.Text)
+        Assert.Equal("house@ppth.org", f.TXTEmail.Text)
+        Assert.Equal("123-45-6789", f.TxtSSN.Text)
+        Assert.Equal("MD", f.txtDegree.Text)
+        Assert.Equal(New Date(2020, 3, 2), f.DTPJoin.Value.Date)
+        Assert.Equal("Monday", f.CmbWSDay.Text)
         Assert.False(f.cmdSave.Enabled)
         Assert.True(f.cmdEdit.Enabled)
         f.txtLastName.Text = "WILSON"
+        f.TXTEmail.Text = "wilson@ppth.org"
         f.CmbFrom.SelectedIndex = 1
         f.cmdEdit.PerformClick()
         Pump()
@@ -121,6 +138,7 @@ Public Class DoctorStuffTests
         Assert.Equal(RMadule.msgEdited, Messages.Last())
         Dim row = Query("select * from EMPLOYEES where emp_firstname='GREGORY'").Rows(0)
         Assert.Equal("WILSON", row("emp_lastname"))
+        Assert.Equal("wilson@ppth.org", row("emp_email"))
         Assert.Equal(New Date(1899, 12, 30, 9, 0, 0), row("emp_Break_from"))
         Assert.Equal(2L, Scalar("select count(*) from EMPLOYEES"))
         Assert.Contains("GREGORY WILSON", GridNames(f))

@@ -25,6 +25,20 @@ Public Class TreatmentTests
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.gridTreatment, {New DataGridViewCellEventArgs(2, row)})
     End Sub
 
+    ''' <summary>Answers the next showing of the file dialog with a path, as a user typing it and clicking Open (as MainTests does).</summary>
+    Private Shared Sub ChooseFile(dialog As FileDialog, path As String)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim box = CType(GetType(CommonDialog).GetField("form", flags).GetValue(dialog), Form)
+                               If box Is Nothing OrElse Not box.Visible Then Return
+                               t.Dispose()
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     Private Const Seeded As String = "INSERT INTO Treatments (treatId, Code, treat_name, treat_price, T_S_Id, Charge_Id, companies, Insurances) VALUES (5, '1', 'XRAY', 100, '9', 0, '', '')"
 
     <Fact>
@@ -106,6 +120,30 @@ Public Class TreatmentTests
         Assert.True(f.cbInsPrice.Checked)
         Assert.True(f.rbInsPercent.Checked)
         Assert.Equal({False, True}, {f.ClbIns.GetItemChecked(0), f.ClbIns.GetItemChecked(1)})
+        Assert.Empty(Errors)
+    End Sub
+
+    ''' <summary>Tools > Import Service &amp; Treatments with the sample sheet (a title row, then three services): the services alone are saved and listed in Charges.</summary>
+    <Fact>
+    Public Sub ImportSavesTheSheetServicesWithoutItsTitleRow()
+        Dim m = StartMain()
+        m.ImportToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.ChargeTransfer
+        Dim sheet = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database", "Chargs.xls")
+        f.sfdBackup.InitialDirectory = IO.Path.GetDirectoryName(sheet)
+        ChooseFile(f.sfdBackup, sheet)
+        f.cmdBrowse.PerformClick()
+        Pump()
+        f.clbSpiciality.SetItemChecked(IndexOf(f.clbSpiciality, "General"), True)
+        f.Button2.PerformClick()
+        Pump()
+        Assert.Equal({"Transfer Complete"}, Messages)
+        Dim t = Query("SELECT treat_name, treat_price FROM Treatments ORDER BY treatId")
+        Assert.Equal({"Consultation 25", "Dressing 10", "Blood Test 15"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1)))
+        m.TrearmentsToolStripMenuItem.PerformClick()
+        Pump()
+        Assert.Equal({"Blood Test", "Consultation", "Dressing"}, Forms.frmTreatment.gridTreatment.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(2).Value)))
         Assert.Empty(Errors)
     End Sub
 

@@ -57,7 +57,13 @@ CREATE TABLE EMPLOYEES (
   emp_Break_to DATETIME,
   emp_appointment INTEGER DEFAULT 0,
   emp_dayoff TEXT,
-  Emp_NPI TEXT
+  Emp_NPI TEXT,
+  emp_title INTEGER DEFAULT 0,
+  emp_email TEXT,
+  emp_ssn TEXT,
+  emp_degree TEXT,
+  emp_joindate DATETIME,
+  emp_wsday INTEGER DEFAULT 0
 );
 
 CREATE TABLE Rights (
