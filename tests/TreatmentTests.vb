@@ -142,7 +142,6 @@ Public Class TreatmentTests
         Dim t = Query("SELECT treat_name, treat_price FROM Treatments ORDER BY treatId")
         Assert.Equal({"Consultation 25", "Dressing 10", "Blood Test 15"}, t.Rows.Cast(Of DataRow)().Select(Function(r) r(0) & " " & r(1)))
         m.TrearmentsToolStripMenuItem.PerformClick()
-        Pump()
         Assert.Equal({"Blood Test", "Consultation", "Dressing"}, Forms.frmTreatment.gridTreatment.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(2).Value)))
         Assert.Empty(Errors)
     End Sub
