@@ -67,7 +67,9 @@ Public Class ReportTests
         StartMainWith(Patient).PatientMedicalRecordToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Forms.frmPatMedical
-        f.txtsearchname.Text = "ANN LEE"
+        f.txtsearchname.Text = "LEE"
+        Pump()
+        ClickCell(f.Gridsepat, 0)
         f.CB1.Checked = True
         f.cmdPrint.PerformClick()
         Pump()
