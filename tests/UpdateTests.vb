@@ -107,7 +107,8 @@ Public Class UpdateTests
     <Fact>
     Public Sub SameVersionEntitledIsTheLatest()
         Dim m = StartMainHere()
-        Served("version.txt") = WelraNor.My.MyProject.Application.Info.Version.ToString()
+        ' The program's version (its My.Application.Info, first read from here, would describe this test assembly).
+        Served("version.txt") = GetType(WelraNor.Main).Assembly.GetName().Version.ToString()
         erract.IsUpdateP = True
         m.CheckForUpdateToolStripMenuItem.PerformClick()
         WaitFor(Function() Notice() IsNot Nothing)
