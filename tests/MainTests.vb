@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports WelraNor
 
 ''' <summary>The login's refusal, the trial state Main starts in, and Main's menu and toolbar events.</summary>
@@ -8,20 +7,6 @@ Public Class MainTests
     Private Shared Function Child(Of T As Form)(m As WelraNor.Main) As T
         Return Application.OpenForms.OfType(Of T)().SingleOrDefault(Function(f) f.MdiParent Is m AndAlso f.Visible)
     End Function
-
-    ''' <summary>Answers the next showing of the file dialog with a path, as a user typing it and clicking Open.</summary>
-    Private Shared Sub ChooseFile(dialog As FileDialog, path As String)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim box = CType(GetType(CommonDialog).GetField("form", flags).GetValue(dialog), Form)
-                               If box Is Nothing OrElse Not box.Visible Then Return
-                               t.Dispose()
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
-                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
 
     Private Shared Function Backups() As String()
         Dim dir = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "Backup")

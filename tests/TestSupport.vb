@@ -146,6 +146,20 @@ Public Module TestSupport
         Pump()
     End Sub
 
+    ''' <summary>Answers the next showing of the file dialog with a path, as a user typing it and clicking Open.</summary>
+    Public Sub ChooseFile(dialog As FileDialog, path As String)
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim box = CType(GetType(CommonDialog).GetField("form", flags).GetValue(dialog), Form)
+                               If box Is Nothing OrElse Not box.Visible Then Return
+                               t.Dispose()
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     Private Sub Answerer_Tick(sender As Object, e As EventArgs) Handles Answerer.Tick
         For Each f As Form In New ArrayList(Application.OpenForms)
             If f.GetType() Is BoxType AndAlso f.Visible Then

@@ -25,20 +25,6 @@ Public Class TreatmentTests
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.gridTreatment, {New DataGridViewCellEventArgs(2, row)})
     End Sub
 
-    ''' <summary>Answers the next showing of the file dialog with a path, as a user typing it and clicking Open (as MainTests does).</summary>
-    Private Shared Sub ChooseFile(dialog As FileDialog, path As String)
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               Dim box = CType(GetType(CommonDialog).GetField("form", flags).GetValue(dialog), Form)
-                               If box Is Nothing OrElse Not box.Visible Then Return
-                               t.Dispose()
-                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = path
-                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
     Private Const Seeded As String = "INSERT INTO Treatments (treatId, Code, treat_name, treat_price, T_S_Id, Charge_Id, companies, Insurances) VALUES (5, '1', 'XRAY', 100, '9', 0, '', '')"
 
     <Fact>
