@@ -369,6 +369,7 @@ Public Class frmnewPatPhoto
 
         Dim o As String = ""
 
+        Dim psath As String = System.IO.Path.Combine(PICPath, "'" & doctorid & "'", Trim(txtPatient.Text))
         For Each item As String In arr
             Dim items = Split(item, "\")
             Try
@@ -376,8 +377,9 @@ Public Class frmnewPatPhoto
                 ' The file keeps its name in the target folder: "D:\scan\a.jpg" goes in as "a.jpg".
                 ' File.Copy does not overwrite, so a file already in the folder throws and is
                 ' left out of o.
-                File.Copy(item, System.IO.Path.Combine(PICPath, "'" & doctorid & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item)))
-                item = System.IO.Path.Combine(PICPath, "'" & doctorid & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item))
+                Dim target As String = System.IO.Path.Combine(psath, System.IO.Path.GetFileName(item))
+                File.Copy(item, target)
+                item = target
 
                 If o = "" Then
                     o = item
@@ -395,7 +397,6 @@ Public Class frmnewPatPhoto
 
 
         State()
-        Dim psath As String = System.IO.Path.Combine(PICPath, "'" & doctorid & "'", Trim(txtPatient.Text))
         ' Notes and photopath are the two '?' placeholders. OLE DB ignores parameter names, so the
         ' AddWithValue calls must stay in this order.
         cmd.CommandText = "insert into Rxphotos(patientId,Photo_dt,Notes,photopath,doctorid)values('" & _
@@ -459,12 +460,14 @@ Public Class frmnewPatPhoto
         Dim arrr As String
         Dim o As String = ""
 
+        Dim psath As String = System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text))
         For Each item As String In arr
             Dim items = Split(item, "\")
             Try
 
-                File.Copy(item, System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item)))
-                item = System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text), System.IO.Path.GetFileName(item))
+                Dim target As String = System.IO.Path.Combine(psath, System.IO.Path.GetFileName(item))
+                File.Copy(item, target)
+                item = target
 
                 If o = "" Then
                     o = item
@@ -480,7 +483,6 @@ Public Class frmnewPatPhoto
 
         State()
 
-        Dim psath As String = System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text))
         ' The parameter order must match the '?' order: Notes first, then photopath.
         Sql = "update Rxphotos set patientId='" & _
               patientid & "',Photo_dt='" & _
