@@ -191,6 +191,7 @@ Partial Public Class FrmAdmissionsSt
                         Else
                             ' A free cell starts a new admission, whatever stay the editor showed before.
                             frmAdmissionAp.AdmissionApID = 0 : frmAdmissionAp.Txtpatient.Text = "" : frmAdmissionAp.PatientId = 0 : frmAdmissionAp.TxtMobile.Text = "" : frmAdmissionAp.PnlPatient.Visible = False
+                            frmAdmissionAp.TxtNotes.Text = "" : frmAdmissionAp.cmbDoctor.SelectedIndex = 0 : frmAdmissionAp.cmbStatus.SelectedIndex = 0
                             FormValidate(frmAdmissionAp) : frmAdmissionAp.cmdEdit.Enabled = False : frmAdmissionAp.CmdInvoice.Enabled = False
                         End If
                     End With

@@ -414,6 +414,7 @@ Partial Public Class frmDoctorStuff
         For i As Integer = 0 To clbWeekdayOff.Items.Count - 1
             clbWeekdayOff.SetItemChecked(i, False)
         Next
+        DTPJoin.Value = Today
         Err.Clear()
         cmdSave.Enabled = True
         cmdEdit.Enabled = False
@@ -530,6 +531,11 @@ Partial Public Class frmDoctorStuff
         cmd.CommandText = "Insert into EMPLOYEES(emp_firstname,emp_lastname,emp_designation,emp_dept,emp_starttime,emp_closetime,emp_appointment,emp_Break_from,emp_Break_to,emp_dayoff,Emp_NPI,emp_title,emp_email,emp_ssn,emp_degree,emp_joindate,emp_wsday) values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
         cmd.ExecuteNonQuery()
         cmd.Parameters.Clear()
+        ' The login's employee lists take the new id, so he is found without a new login.
+        cmd.CommandText = "Select Max(empId) from EMPLOYEES"
+        Dim NewId As String = cmd.ExecuteScalar
+        MRights.All_Doctors &= "," & NewId
+        Doctors_Ava.allEmp &= "," & NewId
         MsgBox(msgSuccess, , msgTitle)
         clearMe()
         LoadDoctors()
@@ -597,7 +603,7 @@ Partial Public Class frmDoctorStuff
             TXTEmail.Text = Dr("emp_email").ToString
             TxtSSN.Text = Dr("emp_ssn").ToString
             txtDegree.Text = Dr("emp_degree").ToString
-            If Not IsDBNull(Dr("emp_joindate")) Then DTPJoin.Value = Dr("emp_joindate")
+            If IsDBNull(Dr("emp_joindate")) Then DTPJoin.Value = Today Else DTPJoin.Value = Dr("emp_joindate")
             CmbWSDay.SelectedIndex = Dr("emp_wsday")
             For Each d As String In Split(Dr("emp_dayoff").ToString, "|")
                 If IsNumeric(d) Then clbWeekdayOff.SetItemChecked(d, True)

@@ -271,7 +271,7 @@ Partial Public Class frmPatMedical
             Exit Sub
         End If
 
-        Dim myFullPath As String = AppDomain.CurrentDomain.BaseDirectory + "Images\1.jpg"
+        Dim myFullPath As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Images", "1.jpg")
         Dim fs As System.IO.FileStream
         ' If Images\1.jpg is missing, Images\null.jpg is used instead. If neither file exists, the
         ' FileStream constructor throws FileNotFoundException.

@@ -422,10 +422,10 @@ Partial Public Class frmPatMedical
 
 
                 LoadRadio(rxId)
-                System.IO.File.Delete(System.AppDomain.CurrentDomain.BaseDirectory & "Images\1.jpg")
+                Dim strr As String = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "Images", "1.jpg")
+                System.IO.File.Delete(strr)
                 PictureBox3.BringToFront()
                 Dim imag As Bitmap = GetFormImage(False)
-                Dim strr As String = System.AppDomain.CurrentDomain.BaseDirectory & "Images\1.jpg"
                 imag.Save(strr)
                 PictureBox3.SendToBack()
                 TabControl1.SelectTab(0)

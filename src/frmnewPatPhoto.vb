@@ -461,6 +461,8 @@ Public Class frmnewPatPhoto
         Dim o As String = ""
 
         Dim psath As String = System.IO.Path.Combine(PICPath, "'" & GetItemData(cmbdoctor, -1) & "'", Trim(txtPatient.Text))
+        ' A picked record keeps its own folder (txtPatient then lacks the middle name).
+        If tmpArrPhoto <> "" Then psath = tmpArrPhoto
         For Each item As String In arr
             Dim items = Split(item, "\")
             Try

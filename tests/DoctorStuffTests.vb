@@ -83,6 +83,14 @@ Public Class DoctorStuffTests
         Assert.Contains("GREGORY HOUSE", Texts(f.clbDoctors.Items))
         Assert.Contains("GREGORY HOUSE", Texts(f.cmbDoctor.Items))
         Assert.Equal("", f.txtFirstname.Text)
+        ' Without a new login, the name lookup finds him and Patient File's search finds his patient.
+        f.txtNameSearch.Text = "GREG"
+        Pump()
+        Assert.Equal("GREGORY HOUSE", CStr(f.gridse_Doc.Rows(0).Cells(1).Value))
+        Query("insert into PATIENT_DETAILS (patient_regno, patient_firstname, patient_lastname, patient_doctor) values ('77', 'LISA', 'CUDDY', " & row("empId") & ")")
+        Forms.Main.PatientFileToolStripMenuItem.PerformClick()
+        Pump()
+        Assert.Contains("77", Forms.frmPatFile.gridPatient.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(1).Value)))
     End Sub
 
     <Fact>
@@ -142,6 +150,11 @@ Public Class DoctorStuffTests
         Assert.Equal(New Date(1899, 12, 30, 9, 0, 0), row("emp_Break_from"))
         Assert.Equal(2L, Scalar("select count(*) from EMPLOYEES"))
         Assert.Contains("GREGORY WILSON", GridNames(f))
+        ' The cleared form and a doctor with no stored date show today, not the last date shown.
+        Assert.Equal(Date.Today, f.DTPJoin.Value.Date)
+        ClickCell(f.gridDoctorStuff, GridNames(f).IndexOf("GREGORY WILSON"))
+        ClickCell(f.gridDoctorStuff, GridNames(f).IndexOf("Administrator "))
+        Assert.Equal(Date.Today, f.DTPJoin.Value.Date)
     End Sub
 
     <Fact>

@@ -145,6 +145,9 @@ Public Class HospitalTests
         Pick(b.CmbRoom, "Room 102")
         ClickCell(grid, 5, 1)
         Assert.Equal("", ap.Txtpatient.Text)
+        Assert.Equal("", ap.TxtNotes.Text)
+        Assert.Equal(0, ap.cmbDoctor.SelectedIndex)
+        Assert.Equal(0, ap.cmbStatus.SelectedIndex)
         ap.Txtpatient.Text = "Mary"
         Pump()
         ap.grdpatient.CurrentCell = ap.grdpatient.Rows(0).Cells(1)

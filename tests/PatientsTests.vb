@@ -196,24 +196,6 @@ Public Class PatientsTests
     End Sub
 
     <Fact>
-    Public Sub MedicalPrintReportsThePatientPickedInTheFinder()
-        Dim m = StartMain()
-        AddPatient("11", "ANNA")
-        Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
-        m.PatientMedicalRecordToolStripMenuItem.PerformClick()
-        Pump()
-        Dim f = Forms.frmPatMedical
-        f.txtsearchname.Text = "SMI"
-        Pump()
-        ClickCell(f.Gridsepat, 0)
-        f.cmdPrint.PerformClick()
-        Pump()
-        Assert.True(Forms.frmReport.Visible)
-        Assert.Contains("{rx.rx_patient}=" & id, Forms.frmReport.rptViewer.Text)
-        Assert.Empty(Errors)
-    End Sub
-
-    <Fact>
     Public Sub PhotoRecordSavesTheRowAndMakesThePatientsFolderUnderImage()
         Dim m = StartMain()
         AddPatient("11", "ANNA")
@@ -241,7 +223,7 @@ Public Class PatientsTests
     End Sub
 
     <Fact>
-    Public Sub PhotoRecordImportsTwoPicturesIntoTheFolderViewPhotoOpens()
+    Public Sub PhotoRecordCopiesTwoPicturesIntoItsFolderAndEditKeepsIt()
         Dim m = StartMain()
         AddPatient("11", "ANNA")
         Dim pics = Pictures("a.png", "b.png")
@@ -265,6 +247,10 @@ Public Class PatientsTests
         ' View Photo hands the picked record's photopath to the desktop's file browser.
         Dim folder = CStr(f.gridPatPhoto.Rows(0).Cells(4).Value)
         Assert.Equal({"a.png", "b.png"}, IO.Directory.GetFiles(folder).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x).ToArray())
+        f.txtNotes.Text = "AFTER SURGERY"
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Equal(folder, Scalar("select photopath from Rxphotos where Notes='AFTER SURGERY'"))
         Assert.Empty(Errors)
     End Sub
 

@@ -102,6 +102,10 @@ Public Class ReportTests
         Pump()
         Assert.Contains("Report: CRPT_DentalGraph", PhotoReport())
         Assert.Empty(Messages)
+        ' The report's picture is the chart that the visit click saved.
+        Dim rpt = CType(Forms.frmphotoreport.CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim chart = CType(rpt.OpenSubreport("crpttest.rpt").DataSource, DataSet).Tables("phototo").Rows(0)(0)
+        Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Images", "1.jpg")), chart)
     End Sub
 
     <Fact>
@@ -128,6 +132,19 @@ Public Class ReportTests
         Assert.Empty(Messages)
         Assert.Contains("Report: CRT_INVOICE_BRITISH" & Environment.NewLine, t)
         Assert.Contains("Pm-INVOICES.inv_id = 7", t)
+    End Sub
+
+    <Fact>
+    Public Sub PrintGraphOnAFreshPatientFileTakesWholeDays()
+        StartMainWith(Patient).PatientFileToolStripMenuItem.PerformClick()
+        Pump()
+        Dim f = Forms.frmPatFile
+        f.Cmbgraph.SelectedIndex = 1
+        f.cmdgr.PerformClick()
+        Pump()
+        Dim t = Report()
+        Assert.Contains(">=#" & Date.Today.ToShortDateString & " 00:00:00#", t)
+        Assert.Contains("<= #" & Date.Today.ToShortDateString & " 23:59:59#", t)
     End Sub
 
     <Fact>
