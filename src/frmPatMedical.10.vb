@@ -263,6 +263,10 @@ Partial Public Class frmPatMedical
         Return cropped_bm
 
     End Function
+
+    ''' <summary>The dental chart picture that a visit click saves and the dental print reads.</summary>
+    Private ReadOnly DentalChart As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Images", "1.jpg")
+
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ' The report is built only for a chosen visit. Without one, the click shows a message and
         ' returns before any file is opened.
@@ -271,7 +275,7 @@ Partial Public Class frmPatMedical
             Exit Sub
         End If
 
-        Dim myFullPath As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Images", "1.jpg")
+        Dim myFullPath As String = DentalChart
         Dim fs As System.IO.FileStream
         ' If Images\1.jpg is missing, Images\null.jpg is used instead. If neither file exists, the
         ' FileStream constructor throws FileNotFoundException.

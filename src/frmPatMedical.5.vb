@@ -422,10 +422,10 @@ Partial Public Class frmPatMedical
 
 
                 LoadRadio(rxId)
-                Dim strr As String = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "Images", "1.jpg")
-                System.IO.File.Delete(strr)
+                System.IO.File.Delete(DentalChart)
                 PictureBox3.BringToFront()
                 Dim imag As Bitmap = GetFormImage(False)
+                Dim strr As String = DentalChart
                 imag.Save(strr)
                 PictureBox3.SendToBack()
                 TabControl1.SelectTab(0)
