@@ -15,13 +15,7 @@ Public Class ModuleTests
 
     ''' <summary>Fills the fields frmPatFile requires and saves.</summary>
     Private Sub SavePatient(f As frmPatFile, first As String, Optional doctor As String = "Administrator ")
-        f.cmbTitle.SelectedIndex = IndexOf(f.cmbTitle, "Mr.")
-        f.txtFirstname.Text = first
-        f.txtLastName.Text = "Smith"
-        f.cmbSex.SelectedIndex = IndexOf(f.cmbSex, "Male")
-        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, doctor)
-        f.txtMobile.Text = "0551234"
-        f.clbDisease.SetItemChecked(IndexOf(f.clbDisease, "None"), True)
+        FillPatient(f, first, doctor)
         f.cmdSave.PerformClick()
         Pump()
     End Sub

@@ -53,13 +53,7 @@ Public Class PatientsTests
         m.PatientFileToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Forms.frmPatFile
-        f.cmbTitle.SelectedIndex = IndexOf(f.cmbTitle, "Mr.")
-        f.txtFirstname.Text = "ANNA"
-        f.txtLastName.Text = "Smith"
-        f.cmbSex.SelectedIndex = IndexOf(f.cmbSex, "Male")
-        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, "Administrator ")
-        f.txtMobile.Text = "0551234"
-        f.clbDisease.SetItemChecked(IndexOf(f.clbDisease, "None"), True)
+        FillPatient(f, "ANNA")
         Answers.Enqueue("No")
         f.cmdSave.PerformClick()
         Pump()
@@ -152,13 +146,7 @@ Public Class PatientsTests
         m.PatientFileToolStripMenuItem.PerformClick()
         Pump()
         Dim f = Forms.frmPatFile
-        f.cmbTitle.SelectedIndex = IndexOf(f.cmbTitle, "Mr.")
-        f.txtFirstname.Text = "ANNA"
-        f.txtLastName.Text = "Smith"
-        f.cmbSex.SelectedIndex = IndexOf(f.cmbSex, "Male")
-        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, "Administrator ")
-        f.txtMobile.Text = "0551234"
-        f.clbDisease.SetItemChecked(IndexOf(f.clbDisease, "None"), True)
+        FillPatient(f, "ANNA")
         ChooseFiles(png)
         f.cmdUpload.PerformClick()
         f.cmdSave.PerformClick()

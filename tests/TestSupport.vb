@@ -146,6 +146,17 @@ Public Module TestSupport
         Pump()
     End Sub
 
+    ''' <summary>Fills the fields Patient File requires: Mr. first Smith, male, mobile 0551234, disease None.</summary>
+    Public Sub FillPatient(f As frmPatFile, first As String, Optional doctor As String = "Administrator ")
+        f.cmbTitle.SelectedIndex = IndexOf(f.cmbTitle, "Mr.")
+        f.txtFirstname.Text = first
+        f.txtLastName.Text = "Smith"
+        f.cmbSex.SelectedIndex = IndexOf(f.cmbSex, "Male")
+        f.cmbDoctor.SelectedIndex = IndexOf(f.cmbDoctor, doctor)
+        f.txtMobile.Text = "0551234"
+        f.clbDisease.SetItemChecked(IndexOf(f.clbDisease, "None"), True)
+    End Sub
+
     ''' <summary>Answers the next showing of the file dialog with a path, as a user typing it and clicking Open.</summary>
     Public Sub ChooseFile(dialog As FileDialog, path As String)
         Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
