@@ -83,7 +83,8 @@ Public Class DownloadUPdate
             ReDim buffer(0 To 4095)
             read = response.GetResponseStream.Read(buffer, 0, 4096)
             position += read
-            Dim percent As Int16 = (position * 100) / lenOfFile
+            ' A length the server does not give (-1 or 0) shows no progress.
+            Dim percent As Int16 = IIf(lenOfFile > 0, position * 100L / lenOfFile, 0)
 
             Try
                 Me.Invoke(changeTextsMethod, New Object() {lenOfFile, position, percent, speed})

@@ -279,11 +279,11 @@ Partial Public Class FrmAdmissionsSt
                     If Not Ralation = 0 Then
                         If Not Dr.IsClosed Then Dr.Close()
                         If RdRoom.Checked Then condition = " where Room_Id = " & StrRoom Else condition = " where Bed_Id = " & StrBed
-                        ' An admission matches when its in-date or its out-date falls in the
-                        ' picker's month and year. For example, with March 2024 picked, a stay
-                        ' from 28 Feb to 2 Mar matches. Of those, the one that covers the clicked
-                        ' day fills the form.
-                        cmd.CommandText = "Select * from Admission " & condition & " and (( month(Ad_DateIn)= " & Month & " and Year(Ad_DateIn)=" & Year & ") or ( month(Ad_DateOut)= " & Month & " and Year(Ad_DateOut)=" & Year & "))"
+                        ' An admission of the found patient matches when its in-date or its
+                        ' out-date falls in the picker's month and year. For example, with March
+                        ' 2024 picked, a stay from 28 Feb to 2 Mar matches. Of those, the one that
+                        ' covers the clicked day fills the form.
+                        cmd.CommandText = "Select * from Admission " & condition & " and Ad_patientId=" & Ralation & " and (( month(Ad_DateIn)= " & Month & " and Year(Ad_DateIn)=" & Year & ") or ( month(Ad_DateOut)= " & Month & " and Year(Ad_DateOut)=" & Year & "))"
                         Dr = cmd.ExecuteReader()
 
                         Dim AppointDate As Date, ToDate1 As Date, FromDate As Date, DateOut As Date

@@ -62,9 +62,9 @@ Partial Public Class frmInsuraceClaim
                 Exit Sub
             End If
         Else
-            ' Only the text is checked here. The row is written with whatever PatientId currently
-            ' holds, which the search resets to 0 when the box is emptied.
-            If txtPatient.Text = "" Then
+            ' The row is written with PatientId, which only a picked search row sets; typing in
+            ' the box or emptying it resets it to 0.
+            If txtPatient.Text = "" Or PatientId = 0 Then
                 err.SetError(txtPatient, "Cannot leave this Field blank")
                 txtPatient.Focus()
                 Exit Sub
@@ -321,7 +321,8 @@ Partial Public Class frmInsuraceClaim
 #Region "Search Support"
     Private Sub txtPatient_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPatient.TextChanged
         ' Errors that escape PASESR are swallowed so typing in the patient box is never
-        ' interrupted by an exception.
+        ' interrupted by an exception. Typed text no longer names the picked patient.
+        If txtPatient.Focused Then PatientId = 0
         Try
             PASESR()
         Catch ex As Exception

@@ -12,7 +12,7 @@ Partial Public Class frmInsuraceClaim
     ''' <summary>
     ''' Fills the whole claim form from the clicked grid row by fixed column position, then loads
     ''' that claim's charge lines into six fixed slots. Any exception ends the fill where it
-    ''' happened and is swallowed by the Catch.
+    ''' happened, and the Catch reports it.
     ''' </summary>
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
         Try
@@ -333,6 +333,7 @@ Partial Public Class frmInsuraceClaim
             End With
         Catch ex As Exception
             If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical, Clinic)
         End Try
     End Sub
 

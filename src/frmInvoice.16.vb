@@ -92,9 +92,15 @@ Partial Public Class frmInvoice
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             If Dr.IsClosed = False Then Dr.Close()
-            Sql = "Drop view inv_Doctors"
-            cmd.CommandText = Sql
-            cmd.ExecuteNonQuery()
+            ' With no view to drop, the create failed for another reason: that is reported.
+            Try
+                Sql = "Drop view inv_Doctors"
+                cmd.CommandText = Sql
+                cmd.ExecuteNonQuery()
+            Catch
+                MsgBox(ex.Message, MsgBoxStyle.Critical, Clinic)
+                Exit Sub
+            End Try
 
             Sql = "Create View inv_Doctors As SELECT inv_treatments.inv_transid, Invoices.inv_date, inv_treatments.inv_id, inv_treatments.inv_treatid, IIf(Treatments.Charge_Id=0,Treatments.treat_name,IIf(Treatments.Charge_Id=1,LabTest.LabTest,IIf(Treatments.Charge_Id=2,Vaccination.Vaccination_name,Products.Item_name))) AS Name, inv_treatments.inv_qty, inv_treatments.inv_price, inv_treatments.inv_qty*inv_treatments.inv_price AS amount, IIf(Treatments.Charge_Id=0,'Treatments',IIf(Treatments.Charge_Id=1,'Labs',IIf(Treatments.Charge_Id=2,'Vaccination','Products'))) AS FildName, Treatments.Charge_Id, IIf(Treatments.Charge_Id=0,inv_treatments.inv_qty*inv_treatments.inv_price,0) AS Teart, IIf(Treatments.Charge_Id=1,inv_treatments.inv_qty*inv_treatments.inv_price,0) AS Labs, IIf(Treatments.Charge_Id=2,inv_treatments.inv_qty*inv_treatments.inv_price,0) AS Vaccination, IIf(Treatments.Charge_Id=3,inv_treatments.inv_qty*inv_treatments.inv_price,0) AS Products, TITLES.Title+' '+PATIENT_DETAILS.patient_firstname+' '+PATIENT_DETAILS.patient_lastname AS Ptientname,'Dr. ' +''+EMPLOYEES.emp_firstname+' '+EMPLOYEES.emp_lastname as DoctorName  FROM ((((inv_treatments INNER JOIN (((Treatments LEFT JOIN LabTest ON Treatments.Lab_Id = LabTest.Id) LEFT JOIN Vaccination ON Treatments.Vaccination_Id = Vaccination.VaccinationId) LEFT JOIN Products ON Treatments.Product_Id = Products.Product_Id) ON inv_treatments.inv_treatid = Treatments.treatId) INNER JOIN Invoices ON inv_treatments.inv_id = Invoices.inv_id) INNER JOIN PATIENT_DETAILS ON Invoices.inv_patientid = PATIENT_DETAILS.patientId) INNER JOIN TITLES ON PATIENT_DETAILS.patient_title = TITLES.TitleId) INNER JOIN EMPLOYEES ON Invoices.inv_doctorid = EMPLOYEES.empId  WHERE Invoices.inv_doctorid = " & GetItemData(cmbSeDoctor, -1) & "  and  " & strDate & " GROUP BY inv_treatments.inv_transid, Invoices.inv_date, inv_treatments.inv_id, inv_treatments.inv_treatid, IIf(Treatments.Charge_Id=0,Treatments.treat_name,IIf(Treatments.Charge_Id=1,LabTest.LabTest,IIf(Treatments.Charge_Id=2,Vaccination.Vaccination_name,Products.Item_name))), inv_treatments.inv_qty, inv_treatments.inv_price, Treatments.Charge_Id, TITLES.Title, PATIENT_DETAILS.patient_firstname, PATIENT_DETAILS.patient_lastname, EMPLOYEES.emp_firstname, EMPLOYEES.emp_lastname"
 

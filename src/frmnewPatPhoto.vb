@@ -4,6 +4,8 @@ Public Class frmnewPatPhoto
     Dim pathpat As String = System.AppDomain.CurrentDomain.BaseDirectory
     Dim rxid As Integer
     Dim patientid As Integer
+    ''' <summary>The patient picked in the search box; patientid stays the record's.</summary>
+    Dim SePatientId As Integer
     Dim wCond As String = ""
 
     Dim imagecoll As New Collection
@@ -173,7 +175,7 @@ Public Class frmnewPatPhoto
 
 
         ' Each assignment fires SelectedIndexChanged and runs PASESR or PASESR1. With empty search
-        ' text those only reset patientid.
+        ' text those only reset patientid and SePatientId.
         cmbpn.SelectedIndex = 1
         cmbrec.SelectedIndex = 1
         cmbSepn.SelectedIndex = 1
@@ -331,7 +333,7 @@ Public Class frmnewPatPhoto
 
         doctorid = GetItemData(cmbdoctor, -1)
 
-        If Trim(txtPatient.Text) = "" Then
+        If Trim(txtPatient.Text) = "" Or patientid = 0 Then
             Err.SetError(txtPatient, "Cannot leave this Field blank")
             txtPatient.Focus()
             Exit Sub
@@ -439,7 +441,7 @@ Public Class frmnewPatPhoto
         edit()
     End Sub
     Sub edit()
-        If Trim(txtPatient.Text) = "" Then
+        If Trim(txtPatient.Text) = "" Or patientid = 0 Then
             Err.SetError(txtPatient, "Cannot leave this Field blank")
             txtPatient.Focus()
             Exit Sub
@@ -554,7 +556,7 @@ Public Class frmnewPatPhoto
         Try
             If Trim(txtsepat.Text) = "" Then
                 ' Return leaves the method, so with empty text the result panel is not shown.
-                patientid = 0 : Return
+                SePatientId = 0 : Return
             End If
 
             N = IsNumeric(Trim(txtsepat.Text))
@@ -644,7 +646,7 @@ Public Class frmnewPatPhoto
                 edit_row = .CurrentCell.RowIndex
                 ' Setting txtsepat.Text below fires TextChanged, which runs PASESR1 and shows the
                 ' panel again. That is why the panel is hidden after this block and not before it.
-                patientid = .Rows(edit_row).Cells(0).Value
+                SePatientId = .Rows(edit_row).Cells(0).Value
                 txtsepat.Text = .Rows(edit_row).Cells(1).Value.ToString
             End With
 
@@ -674,13 +676,13 @@ Public Class frmnewPatPhoto
             End If
         End If
 
-        ' Any non-empty search text turns this filter on. It filters by the patientid last picked
-        ' from a result grid, not by the typed text.
+        ' Any non-empty search text turns this filter on. It filters by the SePatientId last picked
+        ' from the search grid, not by the typed text.
         If txtsepat.Text <> "" Then
             If wCond = "" Then
-                wCond = "Rxphotos.patientId=" & patientid
+                wCond = "Rxphotos.patientId=" & SePatientId
             Else
-                wCond += " and Rxphotos.patientId=" & patientid
+                wCond += " and Rxphotos.patientId=" & SePatientId
             End If
         End If
         State()
@@ -734,6 +736,7 @@ Public Class frmnewPatPhoto
         End If
 
         ' Each import replaces the current thumbnails and pending paths instead of adding to them.
+        imagecoll.Clear()
         i = 0
         Limglst.Images.Clear()
         lvImgs.Items.Clear()
@@ -767,8 +770,8 @@ Public Class frmnewPatPhoto
                 Try
                     ' Keyed by bare file name. Collection.Add throws on a duplicate key, so for
                     ' two picks with the same name the first path is kept. RefreshImage looks
-                    ' images up by this key.
-                    imagecoll.Add(rgpath, arr(0))
+                    ' images up by this key, and so does the removal of a thumbnail.
+                    imagecoll.Add(rgpath, shortName)
                 Catch
 
                 End Try
@@ -853,6 +856,8 @@ Public Class frmnewPatPhoto
                 If MsgBox("Are you sure to delete selected image(s) ?", MsgBoxStyle.YesNo, msgTitle) = vbYes Then
                     For Each lvi As ListViewItem In lvImgs.SelectedItems
                         lvImgs.Items.Remove(lvi)
+                        ' Its path leaves the pending list too, so Save does not copy it.
+                        allPathPhot = Replace("," & allPathPhot & ",", "," & imagecoll(Split(lvi.Text, vbCrLf)(0)) & ",", ",").Trim(","c)
                     Next
                 End If
             Else
@@ -1026,6 +1031,8 @@ Public Class frmnewPatPhoto
     End Sub
 
     Private Sub txtPatient_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPatient.TextChanged
+        ' Typed text no longer names the picked patient.
+        If txtPatient.Focused Then patientid = 0
         PASESR()
     End Sub
     Private Sub PASESR()
@@ -1126,8 +1133,8 @@ Public Class frmnewPatPhoto
 
                 patientid = .Rows(edit_row).Cells(0).Value
                 ' Setting txtPatient.Text fires PASESR, which shows pPoss again, so pPoss is
-                ' hidden afterwards. PASESR only resets patientid when the text is empty, so the
-                ' id picked here is kept.
+                ' hidden afterwards. patientid is reset only for empty or typed text, so the id
+                ' picked here is kept.
                 txtPatient.Text = .Rows(edit_row).Cells(1).Value.ToString
             End With
 

@@ -256,6 +256,8 @@ Public Class HospitalTests
         f.txtPatient.Text = "Smith"
         Pump()
         Dim row = f.DataGridView2.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToInt32(r.Cells(0).Value) = 5)
+        ' A click on the row moves the focus to the list.
+        f.DataGridView2.Focus()
         f.DataGridView2.CurrentCell = row.Cells(1)
         Raise(f.DataGridView2, "OnCellClick", New DataGridViewCellEventArgs(1, row.Index))
         Pump()
@@ -275,6 +277,28 @@ Public Class HospitalTests
         Assert.Equal(1L, Scalar("select count(*) from ClamInsurance where Clam_Patient = 5 and Clam_DocId = 1"))
         Assert.Equal(1L, Scalar("select count(*) from ChargeClaim c join ClamInsurance i on i.Clam_Id = c.Clam_Id where c.Service = 'Consultation' and c.HcpCs = '99213' and c.charges1 = 120 and c.charges2 = 50"))
         Assert.Equal(1, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+
+        ' Edit keeps quotes in the text and both charge parts of every line.
+        ClickCell(f.DataGridView1, 0)
+        f.txtInsuNumber.Text = "Q'12"
+        f.txtServices1.Text = "Doctor's consultation"
+        f.txtServices5.Text = "Nurse's visit"
+        f.txtcharges5E1.Text = "30"
+        f.txtcharges5E2.Text = "25"
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Contains(msgEdited, Messages)
+        Assert.Equal("Q'12", Scalar("select Clam_Insurance_No from ClamInsurance where Clam_Patient = 5"))
+        Assert.Equal(1L, Scalar("select count(*) from ChargeClaim where Service = 'Doctor''s consultation' and charges1 = 120 and charges2 = 50"))
+        Assert.Equal(1L, Scalar("select count(*) from ChargeClaim where Service = 'Nurse''s visit' and charges1 = 30 and charges2 = 25"))
+        ' A typed name that no row was picked for is refused.
+        ClickCell(f.DataGridView1, 0)
+        f.txtPatient.Focus()
+        f.txtPatient.Text = "Jones"
+        Pump()
+        f.cmdEdit.PerformClick()
+        Pump()
+        Assert.Equal(1, Messages.Where(Function(x) x = msgEdited).Count())
 
         ' Print shows the saved claims in the claim form report.
         f.cmdPrint.PerformClick()

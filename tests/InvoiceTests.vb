@@ -131,6 +131,8 @@ Public Class InvoiceTests
         Assert.Equal(New String() {}, Errors.Select(Function(x) x.ToString).ToArray)
         Assert.Equal(2L, Scalar("SELECT count(*) FROM invoices"))
         Assert.Equal(1L, Scalar("SELECT count(*) FROM invoices WHERE Inv_Inv=2"))
+        ' A patient filed without a middle initial (as an import leaves him) keeps his name.
+        Query("UPDATE PATIENT_DETAILS SET patient_mi = NULL")
         Forms.Main.RecieptsToolStripMenuItem.PerformClick()
         Pump()
         Dim r = Forms.frmReciepts

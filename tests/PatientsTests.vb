@@ -208,6 +208,7 @@ Public Class PatientsTests
     Public Sub PhotoRecordSavesTheRowAndMakesThePatientsFolderUnderImage()
         Dim m = StartMain()
         AddPatient("11", "ANNA")
+        AddPatient("12", "BORIS")
         Dim id = Scalar("select patientId from PATIENT_DETAILS where patient_firstname='ANNA'")
         Dim image = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "Image")
         If IO.Directory.Exists(image) Then IO.Directory.Delete(image, True)
@@ -216,8 +217,12 @@ Public Class PatientsTests
         Dim f = Forms.frmnewPatPhoto
         f.txtPatient.Text = "SMI"
         Pump()
-        ClickCell(f.gridResult, 0)
+        ClickCell(f.gridResult, f.gridResult.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value).StartsWith("ANNA")).Index)
         Dim name = Trim(f.txtPatient.Text)
+        ' A patient picked in the search box below does not change the record's.
+        f.txtsepat.Text = "SMI"
+        Pump()
+        ClickCell(f.gridsepat, f.gridsepat.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value).StartsWith("BORIS")).Index)
         f.cmbdoctor.SelectedIndex = IndexOf(f.cmbdoctor, "Administrator ")
         f.txtNotes.Text = "CHEST X-RAY"
         f.cmdSave.PerformClick()
@@ -228,6 +233,13 @@ Public Class PatientsTests
         Assert.Equal(1L, CLng(row("doctorid")))
         Assert.Equal("CHEST X-RAY", row("Notes"))
         Assert.True(IO.Directory.Exists(IO.Path.Combine(image, "'1'", name)))
+        ' A typed name that no row was picked for is refused.
+        f.txtPatient.Focus()
+        f.txtPatient.Text = "BORIS SMITH"
+        f.cmbdoctor.SelectedIndex = IndexOf(f.cmbdoctor, "Administrator ")
+        f.cmdSave.PerformClick()
+        Pump()
+        Assert.Equal(1L, Scalar("select count(*) from Rxphotos"))
         Assert.Empty(Errors)
     End Sub
 
@@ -235,7 +247,7 @@ Public Class PatientsTests
     Public Sub PhotoRecordCopiesTwoPicturesIntoItsFolderAndEditKeepsIt()
         Dim m = StartMain()
         AddPatient("11", "ANNA")
-        Dim pics = Pictures("a.png", "b.png")
+        Dim pics = Pictures("a.png", "b.png", "c.png")
         Dim image = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "Image")
         If IO.Directory.Exists(image) Then IO.Directory.Delete(image, True)
         m.PatientsToolStripMenuItem1.PerformClick()
@@ -245,11 +257,20 @@ Public Class PatientsTests
         Pump()
         ClickCell(f.gridResult, 0)
         f.cmbdoctor.SelectedIndex = IndexOf(f.cmbdoctor, "Administrator ")
+        ChooseFiles(Pictures("c.png"))
+        f.cmdimport.PerformClick()
+        Pump()
+        ' A later import replaces the first one, and a picture removed from it is not copied.
         ChooseFiles(pics)
         f.cmdimport.PerformClick()
         Pump()
+        Assert.Equal(3, f.lvImgs.Items.Count)
+        Assert.Equal(3, f.lvImgs.LargeImageList.Images.Count)
+        f.lvImgs.Items.Cast(Of ListViewItem)().First(Function(x) x.Text.StartsWith("c.png")).Selected = True
+        Answers.Enqueue("Yes")
+        f.cmdClearList.PerformClick()
+        Pump()
         Assert.Equal(2, f.lvImgs.Items.Count)
-        Assert.Equal(2, f.lvImgs.LargeImageList.Images.Count)
         f.cmdSave.PerformClick()
         Pump()
         ClickCell(f.gridPatPhoto, 0)

@@ -13,7 +13,7 @@ Public Class UpdateTests
     Private ReadOnly Url As String
     ''' <summary>The texts served by name (version.txt, update.txt).</summary>
     Private ReadOnly Served As New Dictionary(Of String, String)
-    ''' <summary>The texts wait for this (at most 5 s); small.bin (12 KB) sends its first 4 KB, then waits for Rest.</summary>
+    ''' <summary>The texts wait for this (at most 5 s); small.bin (12 KB) and chunked.bin (no length given) send their first 4 KB, then wait for Rest.</summary>
     Private ReadOnly Hold As New Threading.ManualResetEvent(True), Rest As New Threading.ManualResetEvent(False)
 
     Public Sub New()
@@ -47,8 +47,8 @@ Public Class UpdateTests
             End Try
             Try
                 Dim name = c.Request.Url.AbsolutePath.TrimStart("/"c)
-                If name = "small.bin" Then
-                    c.Response.ContentLength64 = 12288
+                If name = "small.bin" OrElse name = "chunked.bin" Then
+                    If name = "small.bin" Then c.Response.ContentLength64 = 12288 Else c.Response.SendChunked = True
                     c.Response.OutputStream.Write(New Byte(4095) {}, 0, 4096)
                     c.Response.OutputStream.Flush()
                     Rest.WaitOne()
@@ -141,6 +141,26 @@ Public Class UpdateTests
         WaitFor(Function() Messages.Count > 0)
         Assert.Equal({"Download aborted"}, Messages)
         Assert.False(IO.File.Exists(saved))
+        Assert.Empty(Errors)
+    End Sub
+
+    ''' <summary>A server that gives no length: the download goes on and shows what it has.</summary>
+    <Fact>
+    Public Sub DownloadOfUnknownLengthGoesOnUntilCancelled()
+        Dim m = StartMainHere()
+        Served("version.txt") = "99.0.0.0"
+        Served("update.txt") = Url & "chunked.bin"
+        erract.IsUpdateP = True
+        m.CheckForUpdateToolStripMenuItem.PerformClick()
+        WaitFor(Function() Notice() IsNot Nothing)
+        Notice().Button1.PerformClick()
+        Dim d = Forms.DownloadUPdate
+        WaitFor(Function() d.Label4.Text.StartsWith("Downloaded 4 KB"))
+        Assert.StartsWith("Downloaded 4 KB", d.Label4.Text)
+        d.btnCancel.PerformClick()
+        Rest.Set()
+        WaitFor(Function() Messages.Count > 0)
+        Assert.Equal({"Download aborted"}, Messages)
         Assert.Empty(Errors)
     End Sub
 
